@@ -1,0 +1,52 @@
+Partial Class MDIPrincipal
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ConceptosToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ClasesDeArticuloToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents FamiliaDeArticuloToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ArticulosToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents MarcasToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents DocumentosToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents TipoInventarioToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents TipoMantenimientoToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As ToolStripSeparator
+    Friend WithEvents FlotaModeloSistemasComponenteToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ModelosDeUnidadToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents SistemasDeUnidadToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ComponentesDeUnidadToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents CatalogoDeLlantasToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ProveedoresMenuItem As ToolStripMenuItem
+    Friend WithEvents TramosDestinosmenuItem As ToolStripMenuItem
+    Friend WithEvents DestinosMenuItem As ToolStripMenuItem
+    Friend WithEvents TramosRutaMenuItem As ToolStripMenuItem
+    Friend WithEvents RegFacturasToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents GenerarOCToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents CentrosDeCostosMenuItem As ToolStripMenuItem
+    Friend WithEvents ProvicionDePagosMenuItem As ToolStripMenuItem
+    Friend WithEvents PictureBox1 As PictureBox
+    Friend WithEvents GenerarOCMenuItem As ToolStripMenuItem
+    Friend WithEvents MnuOperaciones As ToolStripMenuItem
+    Friend WithEvents PrgSalidasMenuItem As ToolStripMenuItem
+    Friend WithEvents RegistrarOTsMenuItem As ToolStripMenuItem
+    Friend WithEvents TallerToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents RegistroPedidosToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents RecepcionComprasToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents EstadosDeOrdenesToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents Grouptaller1 As GroupBox
+    Friend WithEvents btnAperturarOT As Button
+    Friend WithEvents BtnOTSinActividad As Button
+    Friend WithEvents BtnRepuestos As Button
+    Friend WithEvents btnactividad As Button
+    Friend WithEvents GroupTaller2 As GroupBox
+    Friend WithEvents btnots As Button
+    Friend WithEvents btnEditarOT As Button
+    Friend WithEvents TallerToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents ControlD2Menu As ToolStripMenuItem
+    Friend WithEvents UnidadesMenuItem As ToolStripMenuItem
+    Friend WithEvents TrasladoDeRepuestosToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents OdometroToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents RegistroCombustibleToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents UtilesToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ListadoActividadesSRLToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ProgramacionPlanMantenimientoToolStripMenuItem As ToolStripMenuItem
+End Class

@@ -1,0 +1,53 @@
+Partial Class MDIPrincipal
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents AuxToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GenerarLetrasToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DespachoInternoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RecepcionDeGuiasToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnDespacho As System.Windows.Forms.Button
+    Friend WithEvents DevolucionesVueltosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RecursosHumanosToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BtnOrdenes As System.Windows.Forms.Button
+    Friend WithEvents TxtPlaca As System.Windows.Forms.TextBox
+    Friend WithEvents ControlMMToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BtnAlertas As System.Windows.Forms.Button
+    Friend WithEvents HistoricoDeUnidadToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BtnVer As System.Windows.Forms.Button
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents GrpDiagnostico As System.Windows.Forms.GroupBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents BtnCancelar As System.Windows.Forms.Button
+    Friend WithEvents BtnActualizar As System.Windows.Forms.Button
+    Friend WithEvents TxtDiagnostico As System.Windows.Forms.TextBox
+    Friend WithEvents HojaDeRutaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ProgramarMantenimientoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BtnValidar As System.Windows.Forms.Button
+    Friend WithEvents CONSULTAToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HistoricoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AlmacenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CrearInventarioToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BtnVerAdicionales As System.Windows.Forms.Button
+    Friend WithEvents ImportarKMsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BtnAlertaPrev As System.Windows.Forms.Button
+    Friend WithEvents RegistroDePersonalToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents AsistenciaToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ActividadesPendientesToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents UtilesToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents ControlDeHerramientasToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ReportesToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents SalidaDeRepuestosToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator9 As ToolStripSeparator
+    Friend WithEvents RelacionModeloArticuloToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents Button1 As Button
+    Friend WithEvents GroupBox1 As GroupBox
+    Friend WithEvents RdBPreventiva As RadioButton
+    Friend WithEvents RdBCorrectiva As RadioButton
+    Friend WithEvents Button2 As Button
+    Friend WithEvents AbonosToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents btnImprimir As Button
+    Friend WithEvents GroupBox2 As GroupBox
+    Friend WithEvents GroupBox3 As GroupBox
+    Friend WithEvents RdBProceso As RadioButton
+    Friend WithEvents RdBAnuladas As RadioButton
+End Class
