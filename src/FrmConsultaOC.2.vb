@@ -5,7 +5,7 @@ Partial Public Class FrmConsultaOC
     ''' Sets the initial screen state: pending orders, action buttons, fuel warning and the day's
     ''' approved totals.
     ''' </summary>
-    Private Sub FrmConsultaOC_Load(sender As Object, e As EventArgs)
+    Private Sub FrmConsultaOC_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         cargardgvpedido("OC", "PENDIENTE_OC")
 

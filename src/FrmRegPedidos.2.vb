@@ -1,7 +1,7 @@
 Partial Public Class FrmRegPedidos
     Inherits Form
 
-    Private Sub FrmRegPedidos_Load(sender As Object, e As EventArgs)
+    Private Sub FrmRegPedidos_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         cad = "Select clicorp_nombre from ClienteCorporativo where clicorp_estado='Activo' order by clicorp_nombre"
         cls.LlenarCBO(CboCostos, cad)
         cad = "select Unidad From v_buses order by unidad"
@@ -430,7 +430,7 @@ Partial Public Class FrmRegPedidos
         Try
             Dim pc As DataGridView
             pc = DgvCompras
-            rowindex2 = pc.FirstDisplayedScrollingRowIndex
+            Dim rowindex2 As Integer = pc.FirstDisplayedScrollingRowIndex
             Dim pos As Long
             pos = DgvCompras.CurrentRow.Index
             cls.LLenarGridview(DgvCompras, cad)

@@ -65,7 +65,7 @@ Partial Public Class FrmRegPedidos
                 ' cargardgvdetpedido refills the grid. Reselection is by index, so the reloaded
                 ' rows must keep their order. Any failure here, including the update, is swallowed
                 ' without a message.
-                j = .FirstDisplayedScrollingRowIndex
+                Dim j As Integer = .FirstDisplayedScrollingRowIndex
                 Dim var_row As Long = DgvDetPedidos.CurrentRow.Index
                 Call cls.actualizaDato(cad)
                 cargardgvdetpedido()

@@ -44,7 +44,7 @@ Partial Public Class MDIPrincipal
     ''' Builds the work-order query for the user's location and passes it to VEROTS. Only the open
     ''' and in-progress view builds a query here.
     ''' </summary>
-    Private Sub MDIPrincipal_Activated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MDIPrincipal_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         Dim xsql As String = ""
         If RdBAperturada.Checked Then
             ' A location id of zero leaves the grid as it is, and VEROTS is not called.

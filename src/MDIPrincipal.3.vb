@@ -45,7 +45,7 @@ Partial Public Class MDIPrincipal
 
         BtnVerAdicionales.Visible = False
     End Sub
-    Private Sub MDIPrincipal_Load(sender As Object, e As EventArgs)
+    Private Sub MDIPrincipal_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' The work-order buttons start hidden on load.
         apargarbotones()
@@ -74,7 +74,7 @@ Partial Public Class MDIPrincipal
         FrmRegPedidos.Show()
     End Sub
     Private Sub ControlD2Menu_Click(sender As Object, e As EventArgs)
-        frmControlD2.Show()
+        FrmRptCombustible.Show()
     End Sub
     Private Sub ArticulosToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ArticulosToolStripMenuItem.Click
         ' ShowDialog blocks until the form closes. The Dispose that follows makes the next access
@@ -185,7 +185,7 @@ Partial Public Class MDIPrincipal
         Dim frm As New FrmConsultas : frm.MdiParent = Me : frm.Show()
     End Sub
     Private Sub OdometroToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles OdometroToolStripMenuItem.Click
-        FrmRegOdometro.Show()
+        FrmRegistroKM.Show()
     End Sub
     Private Sub RegistroCombustibleToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RegistroCombustibleToolStripMenuItem.Click
         Dim frm As New FrmRegCombustible

@@ -79,8 +79,8 @@ Partial Public Class MDIPrincipal
     End Sub
 
     Private Sub SalidaRepuestosGeneralToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SalidaRepuestosGeneralToolStripMenuItem.Click
-        Dim frm As FrmSalidaRepuestoGeneral
-        frm = New FrmSalidaRepuestoGeneral
+        Dim frm As FrmReporteOcEntregado
+        frm = New FrmReporteOcEntregado
         ' A new instance is created on every click, so several copies can be open inside this
         ' window at once.
         frm.MdiParent = Me '<--formulario padre o principal
@@ -149,7 +149,7 @@ Partial Public Class MDIPrincipal
     End Sub
 
     Private Sub RegistrarComrprasToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RegistrarComrprasToolStripMenuItem.Click
-        FrmCompras.Show()
+        FrmNuevoCompra.Show()
     End Sub
 
     Private Sub ProyeccionConsumoD2ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ProyeccionConsumoD2ToolStripMenuItem.Click
@@ -177,7 +177,7 @@ Partial Public Class MDIPrincipal
     End Sub
 
     Private Sub AbastecimientoDeCombustibleToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AbastecimientoDeCombustibleToolStripMenuItem.Click
-        FrmReporteAbastecimientoCombustible.Show()
+        FrmRptCombustible.Show()
     End Sub
 
     Private Sub ControlLlantasToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ControlLlantasToolStripMenuItem.Click
@@ -185,7 +185,7 @@ Partial Public Class MDIPrincipal
     End Sub
 
     Private Sub ComprasToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ComprasToolStripMenuItem.Click
-        FrmConsultaCompras.Show()
+        FrmConsultaOCDetalles.Show()
     End Sub
 
     Private Sub GroupTaller2_Enter(sender As Object, e As EventArgs) Handles GroupTaller2.Enter
@@ -253,7 +253,7 @@ Partial Public Class MDIPrincipal
 
 
             Dim wc As New System.Net.WebClient()
-            Dim TC As String = wc.DownloadString("https://api.apis.net.pe/v1/tipo-cambio-sunat?fecha=" & fecha)
+            Dim TC As String = wc.DownloadString(My.Settings.TipoCambioServicio & "/v1/tipo-cambio-sunat?fecha=" & fecha)
             Dim jtc As Newtonsoft.Json.Linq.JObject
             jtc = Newtonsoft.Json.Linq.JObject.Parse(TC)
             ' Item returns Nothing for a missing key, so ToString throws. The outer Catch then

@@ -210,9 +210,10 @@ Public Class clsBd
     End Sub
 
 
-    Public Function ValidaUser(ByVal cadsql As String) As Boolean
+    Public Function ValidaUser(ByVal cadsql As String, Optional parametros As List(Of SqlParameter) = Nothing) As Boolean
         Dim da As New SqlClient.SqlDataAdapter(cadsql, cadenasql)
         Dim dt As New DataTable
+        If parametros IsNot Nothing Then da.SelectCommand.Parameters.AddRange(parametros.ToArray)
 
         da.Fill(dt)
 

@@ -1,7 +1,7 @@
 Partial Public Class frmEmpleados
     Inherits System.Windows.Forms.Form
 
-    Private Sub frmEmpleados_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmEmpleados_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         picCopia.Visible = False
         ' Day and month are both 01, so CDate reads this the same under any regional date order.
         dtfechaInduc1.Value = CDate("01/01/1900")

@@ -49,6 +49,15 @@ Namespace My
                 Return CType(Me("BDJAKSAConnectionString"),String)
             End Get
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://api.apis.net.pe")>  _
+        Public ReadOnly Property TipoCambioServicio() As String
+            Get
+                Return CType(Me("TipoCambioServicio"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 

@@ -1,0 +1,2 @@
+Public Class FrmDashboard
+End Class

@@ -1,0 +1,236 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class FrmProveedor
+    Inherits System.Windows.Forms.Form
+
+    'Form reemplaza a Dispose para limpiar la lista de componentes.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Requerido por el Diseñador de Windows Forms
+    Private components As System.ComponentModel.IContainer
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox
+        Me.Label1 = New System.Windows.Forms.Label
+        Me.TxtId = New System.Windows.Forms.TextBox
+        Me.Label2 = New System.Windows.Forms.Label
+        Me.TxtNombre = New System.Windows.Forms.TextBox
+        Me.Label3 = New System.Windows.Forms.Label
+        Me.TxtRuc = New System.Windows.Forms.TextBox
+        Me.Label4 = New System.Windows.Forms.Label
+        Me.CboEstado = New System.Windows.Forms.ComboBox
+        Me.BtnNuevo = New System.Windows.Forms.Button
+        Me.BtnModifica = New System.Windows.Forms.Button
+        Me.BtnGuardar = New System.Windows.Forms.Button
+        Me.BtnCerrar = New System.Windows.Forms.Button
+        Me.LblBuscar = New System.Windows.Forms.Label
+        Me.txtdato = New System.Windows.Forms.TextBox
+        Me.DataGridView1 = New System.Windows.Forms.DataGridView
+        Me.GroupBox1.SuspendLayout()
+        CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'GroupBox1
+        '
+        Me.GroupBox1.Controls.Add(Me.Label1)
+        Me.GroupBox1.Controls.Add(Me.TxtId)
+        Me.GroupBox1.Controls.Add(Me.Label2)
+        Me.GroupBox1.Controls.Add(Me.TxtNombre)
+        Me.GroupBox1.Controls.Add(Me.Label3)
+        Me.GroupBox1.Controls.Add(Me.TxtRuc)
+        Me.GroupBox1.Controls.Add(Me.Label4)
+        Me.GroupBox1.Controls.Add(Me.CboEstado)
+        Me.GroupBox1.Enabled = False
+        Me.GroupBox1.Location = New System.Drawing.Point(12, 9)
+        Me.GroupBox1.Name = "GroupBox1"
+        Me.GroupBox1.Size = New System.Drawing.Size(370, 139)
+        Me.GroupBox1.TabIndex = 0
+        Me.GroupBox1.TabStop = False
+        Me.GroupBox1.Text = "Proveedor"
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New System.Drawing.Point(10, 24)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(60, 13)
+        Me.Label1.TabIndex = 0
+        Me.Label1.Text = "Id :"
+        '
+        'TxtId
+        '
+        Me.TxtId.Location = New System.Drawing.Point(90, 21)
+        Me.TxtId.Name = "TxtId"
+        Me.TxtId.ReadOnly = True
+        Me.TxtId.Size = New System.Drawing.Size(80, 20)
+        Me.TxtId.TabIndex = 1
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Location = New System.Drawing.Point(10, 52)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(60, 13)
+        Me.Label2.TabIndex = 2
+        Me.Label2.Text = "Nombre :"
+        '
+        'TxtNombre
+        '
+        Me.TxtNombre.Location = New System.Drawing.Point(90, 49)
+        Me.TxtNombre.MaxLength = 120
+        Me.TxtNombre.Name = "TxtNombre"
+        Me.TxtNombre.Size = New System.Drawing.Size(260, 20)
+        Me.TxtNombre.TabIndex = 3
+        '
+        'Label3
+        '
+        Me.Label3.AutoSize = True
+        Me.Label3.Location = New System.Drawing.Point(10, 80)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(60, 13)
+        Me.Label3.TabIndex = 4
+        Me.Label3.Text = "RUC :"
+        '
+        'TxtRuc
+        '
+        Me.TxtRuc.Location = New System.Drawing.Point(90, 77)
+        Me.TxtRuc.MaxLength = 11
+        Me.TxtRuc.Name = "TxtRuc"
+        Me.TxtRuc.Size = New System.Drawing.Size(120, 20)
+        Me.TxtRuc.TabIndex = 5
+        '
+        'Label4
+        '
+        Me.Label4.AutoSize = True
+        Me.Label4.Location = New System.Drawing.Point(10, 108)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Size = New System.Drawing.Size(60, 13)
+        Me.Label4.TabIndex = 6
+        Me.Label4.Text = "Estado :"
+        '
+        'CboEstado
+        '
+        Me.CboEstado.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.CboEstado.FormattingEnabled = True
+        Me.CboEstado.Items.AddRange(New Object() {"Activo", "Inactivo"})
+        Me.CboEstado.Location = New System.Drawing.Point(90, 105)
+        Me.CboEstado.Name = "CboEstado"
+        Me.CboEstado.Size = New System.Drawing.Size(120, 20)
+        Me.CboEstado.TabIndex = 7
+        '
+        'BtnNuevo
+        '
+        Me.BtnNuevo.Location = New System.Drawing.Point(395, 12)
+        Me.BtnNuevo.Name = "BtnNuevo"
+        Me.BtnNuevo.Size = New System.Drawing.Size(90, 28)
+        Me.BtnNuevo.TabIndex = 1
+        Me.BtnNuevo.Text = "&Nuevo"
+        Me.BtnNuevo.UseVisualStyleBackColor = True
+        '
+        'BtnModifica
+        '
+        Me.BtnModifica.Location = New System.Drawing.Point(395, 44)
+        Me.BtnModifica.Name = "BtnModifica"
+        Me.BtnModifica.Size = New System.Drawing.Size(90, 28)
+        Me.BtnModifica.TabIndex = 2
+        Me.BtnModifica.Text = "&Modificar"
+        Me.BtnModifica.UseVisualStyleBackColor = True
+        '
+        'BtnGuardar
+        '
+        Me.BtnGuardar.Enabled = False
+        Me.BtnGuardar.Location = New System.Drawing.Point(395, 76)
+        Me.BtnGuardar.Name = "BtnGuardar"
+        Me.BtnGuardar.Size = New System.Drawing.Size(90, 28)
+        Me.BtnGuardar.TabIndex = 3
+        Me.BtnGuardar.Text = "&Guardar"
+        Me.BtnGuardar.UseVisualStyleBackColor = True
+        '
+        'BtnCerrar
+        '
+        Me.BtnCerrar.Location = New System.Drawing.Point(395, 108)
+        Me.BtnCerrar.Name = "BtnCerrar"
+        Me.BtnCerrar.Size = New System.Drawing.Size(90, 28)
+        Me.BtnCerrar.TabIndex = 4
+        Me.BtnCerrar.Text = "&Cerrar"
+        Me.BtnCerrar.UseVisualStyleBackColor = True
+        '
+        'LblBuscar
+        '
+        Me.LblBuscar.AutoSize = True
+        Me.LblBuscar.Location = New System.Drawing.Point(12, 160)
+        Me.LblBuscar.Name = "LblBuscar"
+        Me.LblBuscar.Size = New System.Drawing.Size(46, 13)
+        Me.LblBuscar.TabIndex = 5
+        Me.LblBuscar.Text = "Buscar :"
+        '
+        'txtdato
+        '
+        Me.txtdato.Location = New System.Drawing.Point(90, 157)
+        Me.txtdato.Name = "txtdato"
+        Me.txtdato.Size = New System.Drawing.Size(292, 20)
+        Me.txtdato.TabIndex = 6
+        '
+        'DataGridView1
+        '
+        Me.DataGridView1.AllowUserToAddRows = False
+        Me.DataGridView1.AllowUserToDeleteRows = False
+        Me.DataGridView1.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.DataGridView1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.DataGridView1.Location = New System.Drawing.Point(12, 185)
+        Me.DataGridView1.MultiSelect = False
+        Me.DataGridView1.Name = "DataGridView1"
+        Me.DataGridView1.ReadOnly = True
+        Me.DataGridView1.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.DataGridView1.Size = New System.Drawing.Size(473, 250)
+        Me.DataGridView1.TabIndex = 7
+        '
+        'FrmProveedor
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(497, 447)
+        Me.Controls.Add(Me.DataGridView1)
+        Me.Controls.Add(Me.txtdato)
+        Me.Controls.Add(Me.LblBuscar)
+        Me.Controls.Add(Me.BtnCerrar)
+        Me.Controls.Add(Me.BtnGuardar)
+        Me.Controls.Add(Me.BtnModifica)
+        Me.Controls.Add(Me.BtnNuevo)
+        Me.Controls.Add(Me.GroupBox1)
+        Me.Name = "FrmProveedor"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Proveedores"
+        Me.GroupBox1.ResumeLayout(False)
+        Me.GroupBox1.PerformLayout()
+        CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents TxtId As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents TxtNombre As System.Windows.Forms.TextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents TxtRuc As System.Windows.Forms.TextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents CboEstado As System.Windows.Forms.ComboBox
+    Friend WithEvents BtnNuevo As System.Windows.Forms.Button
+    Friend WithEvents BtnModifica As System.Windows.Forms.Button
+    Friend WithEvents BtnGuardar As System.Windows.Forms.Button
+    Friend WithEvents BtnCerrar As System.Windows.Forms.Button
+    Friend WithEvents LblBuscar As System.Windows.Forms.Label
+    Friend WithEvents txtdato As System.Windows.Forms.TextBox
+    Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
+End Class

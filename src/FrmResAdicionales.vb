@@ -1,0 +1,2 @@
+Public Class FrmResAdicionales
+End Class
