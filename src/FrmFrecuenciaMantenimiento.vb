@@ -20,8 +20,8 @@ Public Class FrmFrecuenciaMantenimiento
 
     Private Sub BtnSemaforo_Click(sender As Object, e As EventArgs) Handles BtnSemaforo.Click
         ' FrmAlertasMantenimiento enables this form again when it closes.
-        Me.Enabled = False
         FrmAlertasMantenimiento.Show()
+        Me.Enabled = False
     End Sub
 
     Private Sub BtnHistorico_Click(sender As Object, e As EventArgs) Handles BtnHistorico.Click
@@ -32,8 +32,8 @@ Public Class FrmFrecuenciaMantenimiento
         bus_id_externo = DgvBuses.CurrentRow.Cells("bus_id").Value
         unidad = "" & DgvBuses.CurrentRow.Cells("Unidad").Value
         ' FrmHistoricoMantxBus enables this form again when it closes.
-        Me.Enabled = False
         FrmHistoricoMantxBus.Show()
+        Me.Enabled = False
     End Sub
 
     Private Sub BtnVencimientos_Click(sender As Object, e As EventArgs) Handles BtnVencimientos.Click

@@ -460,7 +460,10 @@ Partial Public Class Motor
             Enlazar(cmd, ctx)
             Using rd As SqliteDataReader = cmd.ExecuteReader()
                 For i As Integer = 0 To rd.FieldCount - 1
-                    res.Columnas.Add(New ColumnaResultado With {.Nombre = rd.GetName(i)})
+                    ' An expression without alias has no name in SQL Server (SQLite names it after its text).
+                    Dim nombre As String = rd.GetName(i)
+                    If nombre.Contains("(") OrElse nombre.Contains("||") OrElse nombre.Length > 128 Then nombre = ""
+                    res.Columnas.Add(New ColumnaResultado With {.Nombre = nombre})
                     declarados.Add(Declarado(rd, i))
                 Next
                 While rd.Read()
