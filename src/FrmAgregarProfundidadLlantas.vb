@@ -5,17 +5,18 @@ Public Class FrmAgregarProfundidadLlantas
     Dim dt As DataTable
 
     Private Sub FrmAgregarProfundidadLlantas_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        ' Una fila por llanta montada de la unidad buscada en FrmControlProfundidadLlantas.
-        dt = cls.LlenarDT(FrmControlProfundidadLlantas.cadenaq)
-        ' Las columnas m1 a m4 traen la ultima lectura de cada llanta como valor inicial.
+        ' Una fila por llanta montada de la unidad buscada en FrmControlProfundidadLlantas; las
+        ' columnas m1 a m4 traen la ultima lectura como valor inicial y se editan como decimales.
+        Dim origen As DataTable = cls.LlenarDT(FrmControlProfundidadLlantas.cadenaq)
+        dt = origen.Clone()
         For Each nombre As String In New String() {"m1", "m2", "m3", "m4"}
-            If Not dt.Columns.Contains(nombre) Then
-                dt.Columns.Add(nombre, GetType(Double))
-                For Each fila As DataRow In dt.Rows
-                    fila(nombre) = 0
-                Next
-            End If
+            If Not dt.Columns.Contains(nombre) Then dt.Columns.Add(nombre)
+            dt.Columns(nombre).DataType = GetType(Double)
+            dt.Columns(nombre).DefaultValue = 0.0
             dt.Columns(nombre).ReadOnly = False
+        Next
+        For Each fila As DataRow In origen.Rows
+            dt.ImportRow(fila)
         Next
         DataGridViewProfundidadAgregar.DataSource = dt
 

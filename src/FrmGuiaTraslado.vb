@@ -2,8 +2,8 @@ Imports System.Data.SqlClient
 
 ''' <summary>
 ''' Moves stock from one warehouse to another on one slip (OTArticulos, no OT): each line leaves
-''' the origin (Inventario type 2) and enters the destination (type 1) at the origin's price,
-''' and the ArticuloAlmacen stock of both warehouses is updated.
+''' the origin (Inventario type 2, document = slip) and enters the destination (type 1, no
+''' document) at the origin's price, and the ArticuloAlmacen stock of both warehouses is updated.
 ''' </summary>
 Public Class FrmGuiaTraslado
     Dim cls As New clsBd
@@ -120,7 +120,8 @@ Public Class FrmGuiaTraslado
 
             For Each fila As DataRow In lineas.Rows
                 moverStock(cn, origen, 2, iddoc, fila("art_id"), fila("Cantidad"), fila("Precio"))
-                moverStock(cn, destino, 1, iddoc, fila("art_id"), fila("Cantidad"), fila("Precio"))
+                ' The entry carries no document: purchase entries use the OC id there.
+                moverStock(cn, destino, 1, 0, fila("art_id"), fila("Cantidad"), fila("Precio"))
             Next
         End Using
 
