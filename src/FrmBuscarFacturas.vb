@@ -5,8 +5,8 @@ Public Class FrmBuscarFacturas
     Dim xnew As Boolean
 
     Private Sub TxtRuc_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtRuc.KeyPress
-        ' Runs only on Enter; clearing the label first lets an empty result read as a missing
-        ' supplier.
+        ' Runs only on Enter; an empty result or the "0" that buscarDatostr gives for no row
+        ' reads as a missing supplier.
         If e.KeyChar = Chr(13) Then
             LblRazon.Text = ""
             ' Quotes are doubled to stay inside the literal.
@@ -14,7 +14,7 @@ Public Class FrmBuscarFacturas
 
             LblRazon.Text = cls.buscarDatostr(cad)
 
-            If LblRazon.Text = "" Then
+            If LblRazon.Text = "" OrElse LblRazon.Text = "0" Then
                 MsgBox("Proveedor no Existe", MsgBoxStyle.Information, "Validar Proveedor")
             Else
                 ' Only rows with an invoice number are listed.

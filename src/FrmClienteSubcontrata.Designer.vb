@@ -26,6 +26,7 @@ Partial Class FrmClienteSubcontrata
         Dim DataGridViewCellStyle5 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Dim DataGridViewCellStyle6 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Me.CboCliMaster = New System.Windows.Forms.ComboBox()
+        Me.CboSubContrata = New System.Windows.Forms.ComboBox()
         Me.BtnAgregar = New System.Windows.Forms.Button()
         Me.DgvSubContrata = New System.Windows.Forms.DataGridView()
         Me.id = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -47,6 +48,14 @@ Partial Class FrmClienteSubcontrata
         Me.CboCliMaster.Name = "CboCliMaster"
         Me.CboCliMaster.Size = New System.Drawing.Size(208, 21)
         Me.CboCliMaster.TabIndex = 63
+        '
+        'CboSubContrata
+        '
+        Me.CboSubContrata.FormattingEnabled = True
+        Me.CboSubContrata.Location = New System.Drawing.Point(89, 6)
+        Me.CboSubContrata.Name = "CboSubContrata"
+        Me.CboSubContrata.Size = New System.Drawing.Size(208, 21)
+        Me.CboSubContrata.TabIndex = 57
         '
         'BtnAgregar
         '
@@ -179,6 +188,7 @@ Partial Class FrmClienteSubcontrata
         Me.Controls.Add(Me.LblItem)
         Me.Controls.Add(Me.LblIdCli)
         Me.Controls.Add(Me.CboCliMaster)
+        Me.Controls.Add(Me.CboSubContrata)
         Me.Controls.Add(Me.DgvSubContrata)
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.LblSubContrata)
@@ -191,6 +201,7 @@ Partial Class FrmClienteSubcontrata
     End Sub
 
     Friend WithEvents CboCliMaster As ComboBox
+    Friend WithEvents CboSubContrata As ComboBox
     Friend WithEvents BtnAgregar As Button
     Friend WithEvents DgvSubContrata As DataGridView
     Friend WithEvents BtnCCosto As Button

@@ -9,6 +9,7 @@ Public Class FrmClienteSubcontrata
         cad = "Select  cli_RazonSocial From Cliente where cli_tipocliente='MASTER'"
 
         cls.LlenarCBO(CboCliMaster, cad)
+        cls.LlenarCBO(CboSubContrata, "Select cli_RazonSocial From Cliente where cli_tipocliente<>'MASTER' Order by 1")
 
         cargardata(subc_id)
 
@@ -53,6 +54,18 @@ Public Class FrmClienteSubcontrata
         Catch ex As Exception
 
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Picking the sub-contract client sets LblIdCli, which Agregar saves the links for.
+    ''' </summary>
+    Private Sub CboSubContrata_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CboSubContrata.SelectedIndexChanged
+        Dim da As New SqlClient.SqlDataAdapter("Select cli_id From Cliente Where cli_RazonSocial=@nombre", cadenasql)
+        da.SelectCommand.Parameters.AddWithValue("@nombre", CboSubContrata.Text)
+        Dim dt As New DataTable
+        da.Fill(dt)
+        LblIdCli.Text = If(dt.Rows.Count > 0, dt.Rows(0)(0), 0)
+        cargardata(Val(LblIdCli.Text))
     End Sub
 
     Private Sub CboCliMaster_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CboCliMaster.SelectedIndexChanged

@@ -14,11 +14,12 @@ Public Class FrmDetraccion
     End Sub
 
     Private Sub BtnNuevo_Click(sender As Object, e As EventArgs) Handles BtnNuevo.Click
+        ' The search box is cleared first: its reload refills the fields from the first row.
+        txtdato.Text = ""
         TxtId.Text = ""
         TxtDetraccion.Text = ""
         TxtTasa.Text = ""
         TxtLimite.Text = ""
-        txtdato.Text = ""
         xnew = True
         TxtDetraccion.Focus()
         BtnGuardar.Enabled = True

@@ -9,11 +9,11 @@ Public Class FrmIngFact
 
     ''' <summary>
     ''' Reads the selected row of FrmIngAlmacen's order grid, so that grid must have a current cell.
-    ''' Column 0 is the order id used as inv_doc_id and column 1 is the value shown in LblPedido2.
+    ''' NroCom is the order id used as inv_doc_id and nroped is the request shown in LblPedido2.
     ''' </summary>
     Private Sub cargardgvdetpedido()
-        nroped = FrmIngAlmacen.DgvPedidos(0, FrmIngAlmacen.DgvPedidos.CurrentCell.RowIndex).Value
-        pedid = FrmIngAlmacen.DgvPedidos(1, FrmIngAlmacen.DgvPedidos.CurrentCell.RowIndex).Value
+        nroped = FrmIngAlmacen.DgvPedidos("NroCom", FrmIngAlmacen.DgvPedidos.CurrentCell.RowIndex).Value
+        pedid = FrmIngAlmacen.DgvPedidos("nroped", FrmIngAlmacen.DgvPedidos.CurrentCell.RowIndex).Value
         nomprov = FrmIngAlmacen.DgvPedidos("Proveedor", FrmIngAlmacen.DgvPedidos.CurrentCell.RowIndex).Value
         monto = FrmIngAlmacen.DgvPedidos("Monto", FrmIngAlmacen.DgvPedidos.CurrentCell.RowIndex).Value
 
@@ -37,8 +37,8 @@ Public Class FrmIngFact
         cls.actualizaDato(cad)
         regprovision()
         RegArticulo()
-        Dim NewFrm As New FrmIngAlmacen
-        NewFrm.Show(Me)
+        FrmIngAlmacen.VerPedido("AUTORIZADO", "REGISTRADO", "REGISTRADO")
+        Me.Close()
     End Sub
 
     Private Sub regprovision()

@@ -708,7 +708,7 @@ Partial Class FrmRegPagos
         'CboEstado
         '
         Me.CboEstado.FormattingEnabled = True
-        Me.CboEstado.Items.AddRange(New Object() {"Activo", "Inactivo"})
+        Me.CboEstado.Items.AddRange(New Object() {"Activo", "Inactivo", "AUTORIZADO"})
         Me.CboEstado.Location = New System.Drawing.Point(298, 15)
         Me.CboEstado.Name = "CboEstado"
         Me.CboEstado.Size = New System.Drawing.Size(98, 21)

@@ -109,8 +109,9 @@ Public Class FrmRegPagos
     Private Sub DgvProvision_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DgvProvision.CellContentClick
         BtnModificar.Enabled = True
         ' A row whose check cell reads True here is written back as PENDIENTE in black, otherwise
-        ' as PROCESO in red. CANCELADO rows are never changed. This runs for content clicks in any
-        ' column and updates the row in LblId, which SelectionChanged sets.
+        ' as PROCESO in red. CANCELADO rows are never changed. Only a click on the check column
+        ' counts, and it updates the row in LblId, which SelectionChanged sets.
+        If e.ColumnIndex <> 0 Then Exit Sub
         Dim xtic As Boolean = DgvProvision(0, DgvProvision.CurrentCell.RowIndex).Value
         Dim xest As String = DgvProvision("EstPago", DgvProvision.CurrentCell.RowIndex).Value
         If xest <> "CANCELADO" Then

@@ -57,6 +57,7 @@ Partial Class MDIPrincipal
     Friend WithEvents CajasToolStripMenuItem1 As ToolStripMenuItem
     Friend WithEvents TiposDeIngresoToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents MultiConsultasToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ValidarDocumentosToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents FinanzasCajasToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents GastosPorRendirToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents IngresosToolStripMenuItem As ToolStripMenuItem

@@ -239,7 +239,17 @@ Partial Public Class MDIPrincipal
 
     End Sub
     Private Sub DetalleDeLetraToolStripMenuItem_Click(sender As Object, e As EventArgs)
-        Dim frm As New FrmLetras
+        Dim frm As New FrmFacLetras
+        frm.MdiParent = Me
+        frm.Show()
+    End Sub
+    Private Sub ValidarDocumentosToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ValidarDocumentosToolStripMenuItem.Click
+        Dim frm As New FrmBuscarFacturas
+        frm.MdiParent = Me
+        frm.Show()
+    End Sub
+    Private Sub ClientesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ClientesToolStripMenuItem.Click
+        Dim frm As New FrmClienteSubcontrata
         frm.MdiParent = Me
         frm.Show()
     End Sub

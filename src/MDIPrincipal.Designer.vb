@@ -98,6 +98,7 @@ Partial Class MDIPrincipal
         Me.GastosTallerToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.GastosLetrasYPagaresToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.MultiConsultasToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ValidarDocumentosToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.FinanzasCajasToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuconsultaope = New System.Windows.Forms.ToolStripMenuItem()
         Me.RecursosHumanosToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -709,7 +710,7 @@ Partial Class MDIPrincipal
         '
         'AdministracionToolStripMenuItem
         '
-        Me.AdministracionToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.VentasPorTeminalBoletosToolStripMenuItem, Me.VentasPorTerminalCargasEncomiendasServTuristicoToolStripMenuItem, Me.ToolStripMenuItem1, Me.ConsumoDePetroleoToolStripMenuItem, Me.GastosDeTerminalesToolStripMenuItem, Me.GastosDeOficinaToolStripMenuItem, Me.MultiConsultasToolStripMenuItem, Me.FinanzasCajasToolStripMenuItem})
+        Me.AdministracionToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.VentasPorTeminalBoletosToolStripMenuItem, Me.VentasPorTerminalCargasEncomiendasServTuristicoToolStripMenuItem, Me.ToolStripMenuItem1, Me.ConsumoDePetroleoToolStripMenuItem, Me.GastosDeTerminalesToolStripMenuItem, Me.GastosDeOficinaToolStripMenuItem, Me.MultiConsultasToolStripMenuItem, Me.ValidarDocumentosToolStripMenuItem, Me.FinanzasCajasToolStripMenuItem})
         Me.AdministracionToolStripMenuItem.Name = "AdministracionToolStripMenuItem"
         Me.AdministracionToolStripMenuItem.Size = New System.Drawing.Size(217, 26)
         Me.AdministracionToolStripMenuItem.Text = "Administracion"
@@ -798,6 +799,12 @@ Partial Class MDIPrincipal
         Me.MultiConsultasToolStripMenuItem.Name = "MultiConsultasToolStripMenuItem"
         Me.MultiConsultasToolStripMenuItem.Size = New System.Drawing.Size(475, 26)
         Me.MultiConsultasToolStripMenuItem.Text = "Multi Consultas"
+        '
+        'ValidarDocumentosToolStripMenuItem
+        '
+        Me.ValidarDocumentosToolStripMenuItem.Name = "ValidarDocumentosToolStripMenuItem"
+        Me.ValidarDocumentosToolStripMenuItem.Size = New System.Drawing.Size(475, 26)
+        Me.ValidarDocumentosToolStripMenuItem.Text = "Validar Documentos"
         '
         'FinanzasCajasToolStripMenuItem
         '

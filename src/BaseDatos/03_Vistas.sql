@@ -748,7 +748,7 @@ SELECT pp.prov_id AS Id, pp.prov_fecha AS FechaProvision, pp.prov_fechavence AS 
        ISNULL(pp.prov_concepto, '') AS Concepto, ISNULL(td.tipodoc_nombre, '') AS Documento, ISNULL(pp.prov_nrodoc, '') AS NroDoc,
        pp.prov_origen_id AS Origenid, pp.prov_estado AS Estado, pp.prov_estpago AS EstPago,
        CASE WHEN ISNULL(pp.prov_FormaPago, '') <> '' THEN pp.prov_FormaPago ELSE ISNULL(f.forma_nombre, '') END AS FormaPago,
-       ISNULL(c.oc_observacion, '') AS MotivoOc, ISNULL(pe.ped_observacion, '') AS MotivoPed, pe.ped_id AS NroPed,
+       ISNULL(c.oc_observacion, '') AS MotivoOc, ISNULL(pe.ped_observacion, '') AS MotivoPed, ISNULL(c.oc_ped_id, 0) AS NroPed,
        ISNULL(pe.ped_tipopedido, ISNULL(c.oc_tipopedido, '')) AS TipoPedido,
        ISNULL(e.emp_apellidos + ', ' + e.emp_nombres, '') AS Solicitante,
        pe.ped_fecha AS FechaSolicita, c.oc_fechaautoriza AS FechaAutoriza
