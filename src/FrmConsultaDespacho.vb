@@ -1,7 +1,8 @@
 Imports System.Data.SqlClient
 
 ''' <summary>
-''' The direct issues (Frmdespacho, document 0) of one warehouse on one day, per unit.
+''' The direct issues to units (Frmdespacho: document 0, the bus as cost centre) of one
+''' warehouse on one day.
 ''' </summary>
 Public Class FrmConsultaDespacho
     Dim cls As New clsBd
@@ -15,7 +16,7 @@ Public Class FrmConsultaDespacho
 
     Private Sub verSalidas()
         Dim da As New SqlDataAdapter("Select Unidad, Articulo, Cantidad, Precio, Importe, inv_id From V_Inventario " &
-            "Where inv_tipoInv_id=2 And inv_doc_id=0 And Almacen=@alm And Fecha=@fecha Order by Unidad, Articulo", cadenasql)
+            "Where inv_tipoInv_id=2 And inv_doc_id=0 And inv_cc_id<>0 And Almacen=@alm And Fecha=@fecha Order by Unidad, Articulo", cadenasql)
         da.SelectCommand.Parameters.AddWithValue("@alm", CboAlmacen.Text)
         da.SelectCommand.Parameters.AddWithValue("@fecha", DtpFecha.Value.Date)
         Dim dt As New DataTable
