@@ -835,7 +835,7 @@ ELSE RIGHT( 'AAAAAAAAAA' + bus_nro, 10 ) END"
     End Sub
     ''' <summary>
     ''' Returns the position whose margin box strictly contains the whole button, or 0 if none does.
-    ''' margen2's box is tested first, for 1, then margen1's, for 2, and margenN for N after that. A
+    ''' margen2's box is tested first, for 2, then margen1's, for 1, and margenN for N after that. A
     ''' 120x98 box leaves 13 px of horizontal and 14 px of vertical slack around a 107x84 tire. For
     ''' example, Pic3 at (323, 17) to (430, 101) lies inside margen3 at (316, 10) to (436, 108).
     ''' Buttons and boxes all sit in Panel1, so their locations share one coordinate space.
@@ -894,10 +894,10 @@ ELSE RIGHT( 'AAAAAAAAAA' + bus_nro, 10 ) END"
 
 
         If x3 > x1 And x4 < x2 And y3 > y1 And y4 < y2 Then
-            Return 1
+            Return 2
         End If
         If x3 > w1 And x4 < w2 And y3 > a1 And y4 < a2 Then
-            Return 2
+            Return 1
         End If
         If x3 > z1 And x4 < z2 And y3 > b1 And y4 < b2 Then
             Return 3

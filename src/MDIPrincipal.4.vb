@@ -184,6 +184,10 @@ Partial Public Class MDIPrincipal
         FrmControlLlantas.Show()
     End Sub
 
+    Private Sub ProfundidadLlantasToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ProfundidadLlantasToolStripMenuItem.Click
+        FrmControlProfundidadLlantas.Show()
+    End Sub
+
     Private Sub ComprasToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ComprasToolStripMenuItem.Click
         FrmConsultaOCDetalles.Show()
     End Sub

@@ -123,6 +123,7 @@ Partial Class MDIPrincipal
         Me.CostoMantenimientoXUnidadToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.AbastecimientoDeCombustibleToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ControlLlantasToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ProfundidadLlantasToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolsMenu = New System.Windows.Forms.ToolStripMenuItem()
         Me.OptionsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.CtrlAlertasToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -905,7 +906,7 @@ Partial Class MDIPrincipal
         '
         'ReportesToolStripMenuItem
         '
-        Me.ReportesToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SalidaDeRepuestosToolStripMenuItem, Me.SalidaRepuestosGeneralToolStripMenuItem, Me.ReporteDeOTsToolStripMenuItem, Me.ProyeccionConsumoD2ToolStripMenuItem, Me.CostoMantenimientoXUnidadToolStripMenuItem, Me.AbastecimientoDeCombustibleToolStripMenuItem, Me.ControlLlantasToolStripMenuItem})
+        Me.ReportesToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SalidaDeRepuestosToolStripMenuItem, Me.SalidaRepuestosGeneralToolStripMenuItem, Me.ReporteDeOTsToolStripMenuItem, Me.ProyeccionConsumoD2ToolStripMenuItem, Me.CostoMantenimientoXUnidadToolStripMenuItem, Me.AbastecimientoDeCombustibleToolStripMenuItem, Me.ControlLlantasToolStripMenuItem, Me.ProfundidadLlantasToolStripMenuItem})
         Me.ReportesToolStripMenuItem.Name = "ReportesToolStripMenuItem"
         Me.ReportesToolStripMenuItem.Size = New System.Drawing.Size(82, 24)
         Me.ReportesToolStripMenuItem.Text = "Reportes"
@@ -951,6 +952,12 @@ Partial Class MDIPrincipal
         Me.ControlLlantasToolStripMenuItem.Name = "ControlLlantasToolStripMenuItem"
         Me.ControlLlantasToolStripMenuItem.Size = New System.Drawing.Size(303, 26)
         Me.ControlLlantasToolStripMenuItem.Text = "Control llantas"
+        '
+        'ProfundidadLlantasToolStripMenuItem
+        '
+        Me.ProfundidadLlantasToolStripMenuItem.Name = "ProfundidadLlantasToolStripMenuItem"
+        Me.ProfundidadLlantasToolStripMenuItem.Size = New System.Drawing.Size(303, 26)
+        Me.ProfundidadLlantasToolStripMenuItem.Text = "Profundidad de llantas"
         '
         'ToolsMenu
         '

@@ -44,6 +44,7 @@ Partial Public Class MDIPrincipal
     Friend WithEvents CostoMantenimientoXUnidadToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AbastecimientoDeCombustibleToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ControlLlantasToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ProfundidadLlantasToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ComprasToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     ''' <summary>
     ''' Unlike the fields above, this field and the grid fields below use unqualified type names.

@@ -22,6 +22,7 @@ Partial Public Class Traductor
         Public Tipo As Char = "?"c  ' T text, N number, D date, B bit, ? unknown
         Public Clase As Char        ' E expression, L string literal, C column, V variable, K keyword, O operator, A alias, ","
         Public Crudo As String      ' the literal's text, for L
+        Public Fraccion As Boolean  ' a column declared decimal, numeric, float, real or money
         Public Sub New(texto As String, clase As Char, Optional tipo As Char = "?"c)
             Me.Texto = texto : Me.Clase = clase : Me.Tipo = tipo
         End Sub
@@ -256,27 +257,40 @@ Partial Public Class Traductor
     End Function
 
     Private Function TipoColumna(tabla As String, columna As String) As Char
+        Return TipoDeclarado(DeclaradoColumna(tabla, columna))
+    End Function
+
+    Private Function DeclaradoColumna(tabla As String, columna As String) As String
         Dim cols = Columnas(tabla)
-        If cols Is Nothing Then Return "?"c
+        If cols Is Nothing Then Return Nothing
         For Each c In cols
-            If String.Equals(c.Nombre, columna, StringComparison.OrdinalIgnoreCase) Then Return TipoDeclarado(c.Tipo)
+            If String.Equals(c.Nombre, columna, StringComparison.OrdinalIgnoreCase) Then Return c.Tipo
         Next
-        Return "?"c
+        Return Nothing
     End Function
 
     ' type of a column reference: a.col or col (searched in the statement's tables)
     Private Function TipoReferencia(partes As List(Of String)) As Char
+        Return TipoDeclarado(DeclaradoReferencia(partes))
+    End Function
+
+    Private Function DeclaradoReferencia(partes As List(Of String)) As String
         Dim col = partes(partes.Count - 1)
         If partes.Count > 1 Then
             Dim tabla As String = Nothing
-            If tablas.TryGetValue(partes(partes.Count - 2), tabla) Then Return TipoColumna(tabla, col)
-            Return "?"c
+            If tablas.TryGetValue(partes(partes.Count - 2), tabla) Then Return DeclaradoColumna(tabla, col)
+            Return Nothing
         End If
         For Each tabla In New HashSet(Of String)(tablas.Values, StringComparer.OrdinalIgnoreCase)
-            Dim tp = TipoColumna(tabla, col)
-            If tp <> "?"c Then Return tp
+            Dim tp = DeclaradoColumna(tabla, col)
+            If TipoDeclarado(tp) <> "?"c Then Return tp
         Next
-        Return "?"c
+        Return Nothing
+    End Function
+
+    Private Function Fraccionaria(partes As List(Of String)) As Boolean
+        Dim t = If(DeclaradoReferencia(partes), "").ToLowerInvariant()
+        Return t.Contains("dec") OrElse t.Contains("num") OrElse t.Contains("float") OrElse t.Contains("real") OrElse t.Contains("money")
     End Function
 
 End Class

@@ -81,7 +81,7 @@ Partial Public Class Traductor
                             p.Add(Funcion(partes(partes.Count - 1), Partir(t, i + 1, f)))
                             i = f + 1
                         Else
-                            p.Add(New Pieza(String.Join(".", textos), "C"c, TipoReferencia(partes)))
+                            p.Add(New Pieza(String.Join(".", textos), "C"c, TipoReferencia(partes)) With {.Fraccion = Fraccionaria(partes)})
                         End If
                     End If
             End Select
@@ -102,7 +102,7 @@ Partial Public Class Traductor
         End If
         If p.Count = 1 AndAlso p(0).EsOperando Then
             Dim r As New Pieza(texto, p(0).Clase, p(0).Tipo)
-            r.Crudo = p(0).Crudo
+            r.Crudo = p(0).Crudo : r.Fraccion = p(0).Fraccion
             Return r
         End If
         Return New Pieza(texto, "E"c)

@@ -34,6 +34,8 @@ Partial Public Class Traductor
                 Return New Pieza(Ahora, "E"c, "D"c)
             Case "ISNULL"
                 If a.Count = 2 Then Normalizar(a(1), a(0).Tipo)
+                ' ISNULL(decimal column, 0) stays decimal when every row takes the replacement
+                If a.Count = 2 AndAlso a(0).Fraccion AndAlso a(1).Tipo = "N"c Then a(1).Texto = "CAST(" & a(1).Texto & " AS REAL)"
                 Return New Pieza("IFNULL(" & String.Join(", ", a.Select(Function(x) x.Texto)) & ")", "E"c, a(0).Tipo)
             Case "COALESCE"
                 For Each x In a.Skip(1) : Normalizar(x, a(0).Tipo) : Next
