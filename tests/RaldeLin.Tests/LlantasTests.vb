@@ -22,7 +22,7 @@ Public Class LlantasTests
 
     ' --- data of each test, written straight to the database ---
     Private Shared Function NuevoBus(nro As String, Optional estado As String = "Activo") As Integer
-        Dim id As Integer = CInt(Escalar("SELECT ISNULL(MAX(bus_id),0)+1 FROM T_Buses"))
+        Dim id As Integer = CInt(Escalar("SELECT ISNULL(MAX(bus_id),7000)+1 FROM T_Buses WHERE bus_id>7000"))
         Programa.Ejecutar("INSERT INTO T_Buses (bus_id, bus_nro, bus_placa, bus_estado) VALUES (@p0,@p1,@p2,@p3)", id, nro, "P" & nro, estado)
         Return id
     End Function
@@ -135,7 +135,7 @@ Public Class LlantasTests
                      f.txtSerie.Text = "S-77"
                      f.txtAnchoBanda.Text = (295.5).ToString()
                      f.txtDiametroLlanta.Text = "80"
-                     f.txtDiametroAro.Text = "22,5".Replace(",", Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
+                     f.txtDiametroAro.Text = (22.5).ToString()
                      f.txtKM.Text = "1200"
                      f.txtObservacion.Text = "Compra"
                      f.DTFecha.Value = New Date(2026, 3, 15)
