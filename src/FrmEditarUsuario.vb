@@ -19,7 +19,7 @@ Public Class FrmEditarUsuario
         us_id = Val(lbl_id.Text)
         usuario = txtUsuario.Text
         clave1 = txtclaveA.Text
-        clave2 = txtclaveA.Text
+        clave2 = txtClave2a.Text
         priv_local = cbopriv_local.Text
         coperaciones = cbocoperacion.Text
         nivel = Val(cboNivel.Text)

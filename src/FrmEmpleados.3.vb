@@ -32,8 +32,8 @@ Partial Public Class frmEmpleados
                 cbocargo.Text = "" & dgvdatos(10, dgvdatos.CurrentCell.RowIndex).Value
                 cbocatego.Text = "" & dgvdatos(11, dgvdatos.CurrentCell.RowIndex).Value
                 txtnrolicencia.Text = "" & dgvdatos(12, dgvdatos.CurrentCell.RowIndex).Value
-                txtpuntoslic.Text = "" & dgvdatos(13, dgvdatos.CurrentCell.RowIndex).Value
-                cboestado.Text = "" & dgvdatos(14, dgvdatos.CurrentCell.RowIndex).Value
+                txtpuntoslic.Text = "" & dgvdatos("puntoslic", dgvdatos.CurrentCell.RowIndex).Value
+                cboestado.Text = "" & dgvdatos("Estado", dgvdatos.CurrentCell.RowIndex).Value
                 ' The save handlers read the employee ID back from this label, taking the text
                 ' before the first "|". Changing this format breaks every save. For example,
                 ' "00000123| Perez,Ana" yields 123.
@@ -41,7 +41,7 @@ Partial Public Class frmEmpleados
                 CboLocalasig.Text = "" & dgvdatos("nomlocal", dgvdatos.CurrentCell.RowIndex).Value
 
                 'Foto
-                If IsDBNull(dgvdatos(15, dgvdatos.CurrentCell.RowIndex).Value) Then
+                If IsDBNull(dgvdatos("foto", dgvdatos.CurrentCell.RowIndex).Value) Then
                     picFoto.Image = picFoto.InitialImage
                     picCopia.Image = picCopia.InitialImage
                 Else
@@ -176,6 +176,7 @@ Partial Public Class frmEmpleados
         xnew = False
         grupo1.Enabled = True
         grupo2.Enabled = True
+        If TabPage2.Parent Is Nothing Then TabControl1.TabPages.AddRange({TabPage2, TabPage3, TabPage4, TabPage5, TabPage6})
         txtapellido.Focus()
     End Sub
     Private Sub txtdato_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtdato.KeyPress

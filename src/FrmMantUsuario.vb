@@ -12,7 +12,11 @@ Public Class FrmMantUsuario
             cad = "select us_id, Empleado,Usuario, Clave,Clave2,priv_local,Coperaciones,Nivel,loc_Asignado,Estado from V_Usuarios where Usuario like  '" + Replace(XX, "'", "''") + "%' "
         End If
         If cboMantUsuario.Text <> "" Then
-            cad = "select us_id, Empleado,Usuario, Clave,Clave2,priv_local,Coperaciones,Nivel,loc_Asignado,Estado from V_Usuarios  where estado Like 'Activo'"
+            cad = "select us_id, Empleado,Usuario, Clave,Clave2,priv_local,Coperaciones,Nivel,loc_Asignado,Estado from V_Usuarios  where estado Like 'Activo' and loc_Asignado like '" + Replace(Xlocal, "'", "''") + "'"
+        End If
+        If XX = "" And Xlocal = "" Then
+            VerDatos()
+            Exit Sub
         End If
         cls.LLenarGridview(DataGridView1, cad)
     End Sub

@@ -50,7 +50,8 @@ Partial Public Class frmEmpleados
         ctrl.LlenarCBO(cboMotivocese, ssql)
         ssql = "Select doc_nombre from docRenovable Order by 1"
         ctrl.LlenarLST(listDoc, ssql)
-        ' Detaching the pages removes them from the tab control, so only the first page is shown.
+        ' Detaching the pages removes them from the tab control, so only the first page is shown
+        ' until Modificar attaches them again.
         TabPage2.Parent = Nothing
         TabPage3.Parent = Nothing
         TabPage4.Parent = Nothing
@@ -63,7 +64,7 @@ Partial Public Class frmEmpleados
 
     Private Sub btnfoto_Click(sender As Object, e As EventArgs) Handles btnfoto.Click
 
-        OpenFileDialog1.Filter = "Formato de Imagenes |*.jpg;*.Gif,*.png"
+        OpenFileDialog1.Filter = "Formato de Imagenes |*.jpg;*.gif;*.png"
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Dim stream As New System.IO.FileStream(OpenFileDialog1.FileName, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.Read)
             Dim tam As String
@@ -187,11 +188,11 @@ Partial Public Class frmEmpleados
             micon2.ExecuteNonQuery()
 
             Cn.Close()
-            ' The local is written by a separate statement after the procedure has run and the
-            ' connection has been closed. idloc is numeric, so it is concatenated without quotes.
-            ssql = "UPDATE T_EMPLEADOS SET emp_local_id=" & idloc & " Where emp_id=" & id
-            ctrl.GuardarDatos(ssql)
         End If
+        ' The local is written by a separate statement after the procedure has run and the
+        ' connection has been closed. idloc is numeric, so it is concatenated without quotes.
+        ssql = "UPDATE T_EMPLEADOS SET emp_local_id=" & idloc & " Where emp_id=" & id
+        ctrl.GuardarDatos(ssql)
         ' Filtering by document number shows the saved row even when its state is not 'Activo'.
         ' Apostrophes are doubled so the literal stays closed.
         ssql = " Where Documento='" & docide.Replace("'", "''") & "'"
@@ -250,6 +251,11 @@ Partial Public Class frmEmpleados
 
     Private Sub DataGridView1_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgvdatos.CellContentClick
 
+    End Sub
+
+    Private Sub dgvdatos_CellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs) Handles dgvdatos.CellFormatting
+        ' Mono's image cell cannot convert a NULL photo: it is shown as no image.
+        If IsDBNull(e.Value) AndAlso e.ColumnIndex = foto.Index Then e.Value = Nothing : e.FormattingApplied = True
     End Sub
 
     ''' <summary>

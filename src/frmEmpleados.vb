@@ -49,17 +49,17 @@ Partial Public Class frmEmpleados
     Friend WithEvents nomlocal As DataGridViewTextBoxColumn
 
     ''' <summary>
-    ''' Dim at class level declares a Private field. ctrl is Nothing until it is assigned, so any
-    ''' member call on it before then throws a NullReferenceException.
+    ''' Dim at class level declares a Private field, built with the form.
     ''' </summary>
-    Dim ctrl As clsBd
+    Dim ctrl As New clsBd
     ''' <summary>
     ''' A Boolean field starts as False, so xnew reads False until some code sets it.
     ''' </summary>
     Dim xnew As Boolean
     ''' <summary>
-    ''' Cn is Nothing until it is assigned. It is not declared WithEvents, so its StateChange and
-    ''' InfoMessage events cannot be handled with a Handles clause, only with AddHandler.
+    ''' Cn is built with the form on the program's connection string. It is not declared
+    ''' WithEvents, so its StateChange and InfoMessage events cannot be handled with a Handles
+    ''' clause, only with AddHandler.
     ''' </summary>
-    Dim Cn As SqlConnection
+    Dim Cn As New SqlConnection(cadenasql)
 End Class
