@@ -106,6 +106,7 @@ Public Class PersonalTests
     End Sub
 
     Private Shared Sub Elegir(combo As ComboBox, texto As String)
+        combo.SelectedIndex = -1
         combo.SelectedIndex = combo.Items.IndexOf(texto)
         Assert.Equal(texto, combo.Text)
     End Sub
@@ -126,7 +127,7 @@ Public Class PersonalTests
         Assert.True(clic.IsCompleted)
     End Sub
 
-    Private Shared Function Foto(ancho As Integer, alto As Integer) As String
+    Private Shared Function ImagenPng(ancho As Integer, alto As Integer) As String
         Dim ruta As String = Path.Combine(Path.GetTempPath(), "foto-" & Guid.NewGuid().ToString("N") & ".png")
         Using bmp As New Bitmap(ancho, alto), g As Graphics = Graphics.FromImage(bmp)
             g.Clear(Color.SteelBlue)
@@ -134,6 +135,29 @@ Public Class PersonalTests
         End Using
         Return ruta
     End Function
+
+    ''' <summary>Opens the form with a new employee found, selected and under "Modificar"; returns his id.</summary>
+    Private Shared Function EmpleadoEnFicha(apellidos As String) As Integer
+        AbrirPersonal()
+        Dim id As Integer = NuevoEmpleado(apellidos, "Pedro", "Activo")
+        Releer(id)
+        Return id
+    End Function
+
+    ''' <summary>Finds the employee by his document and selects him again, as a user coming back to him.</summary>
+    Private Shared Sub Releer(id As Integer)
+        Buscar(Valor("select emp_documento from T_EMPLEADOS where emp_id=@p0", id), porDni:=True)
+        Seleccionar(id)
+    End Sub
+
+    ''' <summary>Runs an action that shows a modal dialog of type T, fills the dialog and waits for both to end.</summary>
+    Private Shared Sub ConDialogo(Of T As Form)(abrir As Action, llenar As Action(Of T))
+        Dim clic As Task = Task.Run(Sub() Ejecutar(abrir))
+        Esperar(Function() Application.OpenForms.OfType(Of T).Any(Function(f) f.Visible))
+        Ejecutar(Sub() llenar(Application.OpenForms.OfType(Of T).First()))
+        clic.Wait(TimeSpan.FromSeconds(60))
+        Assert.True(clic.IsCompleted)
+    End Sub
 
     ' ===================== jobs =====================
 
@@ -157,5 +181,232 @@ Public Class PersonalTests
         Assert.Equal("Activo", Leer(Function() Emp.cboestado.Text))
         Assert.StartsWith(Format(activo, "00000000") & "| Quispe Buscado,Ana", Leer(Function() Emp.lblempleado.Text))
         Assert.Empty(Mensajes)
+    End Sub
+    <Fact>
+    Public Sub RegistrarUnEmpleadoConFoto()
+        AbrirPersonal()
+        Dim archivo As String = ImagenPng(40, 50)
+        Ejecutar(Sub()
+                     Emp.btnnuevo.PerformClick()
+                     Emp.txtapellido.Text = "Mamani Nuevo"
+                     Emp.txtnombre.Text = "Rosa"
+                     Elegir(Emp.cbotpdoc, "DNI")
+                     Emp.txtdnrodoc.Text = "40112233"
+                     Elegir(Emp.cboestadocivil, "C")
+                     Emp.txtnrohijos.Text = "2"
+                     Emp.txthijosmenores.Text = "1"
+                     Emp.dtfechanac.Value = New Date(1985, 3, 7)
+                     Elegir(Emp.cbonacion, "Lima")
+                     Elegir(Emp.cbocargo, "Conductor")
+                     Elegir(Emp.cbocatego, "AIIIB")
+                     Emp.txtnrolicencia.Text = "Q40112233"
+                     Emp.txtpuntoslic.Text = "15"
+                     Elegir(Emp.cboestado, "Activo")
+                     Elegir(Emp.CboLocalasig, "Operaciones")
+                 End Sub)
+        ConArchivo(Function() Emp.btnfoto, Function() Emp.OpenFileDialog1, archivo)
+        Ejecutar(Sub() Emp.btnguardar1.PerformClick())
+        Assert.Empty(Mensajes)
+        Dim fila As DataRow = Consultar("select * from V_Empleados where Documento='40112233'").Rows(0)
+        Dim id As Integer = CInt(fila("emp_id"))
+        Assert.Equal(CInt(Escalar("select max(emp_id) from T_EMPLEADOS")), id)
+        Assert.Equal({"Mamani Nuevo", "Rosa", "DNI", "C", "2", "1", "Lima", "Conductor", "AIIIB", "Q40112233", "15", "Activo", "Operaciones"},
+                     {"Apellidos", "Nombres", "TpDocumento", "estadocivil", "nrohijos", "hijosmenores", "Nacionalidad", "Cargo", "LicenciaCategoria", "Licencia", "puntoslic", "Estado", "NomLocal"}.Select(Function(c) fila(c).ToString()))
+        Assert.Equal(New Date(1985, 3, 7), CDate(fila("Fechanac")))
+        ' The photo is stored as the bytes of the PNG chosen, and read back from the grid.
+        Dim bytes() As Byte = CType(Escalar("select emp_foto from T_EMPLEADOS where emp_id=@p0", id), Byte())
+        Using leida As Image = Image.FromStream(New MemoryStream(bytes))
+            Assert.Equal(New Size(40, 50), leida.Size)
+        End Using
+        Assert.Equal(Format(id, "00000000"), Leer(Function() Emp.txtID.Text))
+        Assert.Equal(1, Leer(Function() Emp.dgvdatos.Rows.Count))
+        Seleccionar(id)
+        Assert.Equal(New Size(40, 50), Leer(Function() Emp.picFoto.Image.Size))
+        Assert.Equal("15", Leer(Function() Emp.txtpuntoslic.Text))
+        Assert.Equal("Operaciones", Leer(Function() Emp.CboLocalasig.Text))
+        Assert.Empty(Mensajes)
+    End Sub
+
+    <Fact>
+    Public Sub UnaFotoDeMasDe200KBNoSeCarga()
+        AbrirPersonal()
+        Dim grande As String = Path.Combine(Path.GetTempPath(), "grande-" & Guid.NewGuid().ToString("N") & ".jpg")
+        File.WriteAllBytes(grande, New Byte(200 * 1024) {})
+        Ejecutar(Sub() Emp.btnnuevo.PerformClick())
+        Dim antes As Image = Leer(Function() Emp.picFoto.Image)
+        ConArchivo(Function() Emp.btnfoto, Function() Emp.OpenFileDialog1, grande)
+        Assert.Contains("El tamaño excede los 200 KB, favor ajuste el tamaño de imagen", Mensajes)
+        Assert.Same(antes, Leer(Function() Emp.picFoto.Image))
+    End Sub
+
+    <Fact>
+    Public Sub ModificarLosDatosGeneralesDeUnEmpleado()
+        AbrirPersonal()
+        Dim id As Integer = NuevoEmpleado("Flores Antes", "Juan", "Activo")
+        Buscar("Flores Antes")
+        Seleccionar(id)
+        Ejecutar(Sub()
+                     Emp.txtapellido.Text = "Flores Despues"
+                     Elegir(Emp.cbocargo, "Jefe de Personal")
+                     Emp.txtpuntoslic.Text = "80"
+                     Elegir(Emp.cboestado, "Inactivo")
+                     Elegir(Emp.CboLocalasig, "Logistica")
+                     Emp.btnguardar1.PerformClick()
+                 End Sub)
+        Assert.Empty(Mensajes)
+        Dim fila As DataRow = Consultar("select * from V_Empleados where emp_id=@p0", id).Rows(0)
+        Assert.Equal({"Flores Despues", "Juan", "Jefe de Personal", "80", "Inactivo", "Logistica"},
+                     {"Apellidos", "Nombres", "Cargo", "puntoslic", "Estado", "NomLocal"}.Select(Function(c) fila(c).ToString()))
+        Assert.Equal(1, CInt(Escalar("select count(*) from T_EMPLEADOS where emp_id=@p0", id)))
+        ' The grid now shows the saved row, found by its document even though it is inactive.
+        Assert.Equal({"Flores Despues"}, Leer(Function() Emp.dgvdatos.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("Apellidos").Value)).ToList()))
+    End Sub
+
+    <Fact>
+    Public Sub GuardarUbicacionYContacto()
+        AbrirPersonal()
+        Dim id As Integer = NuevoEmpleado("Rojas Ubicado", "Pedro", "Activo")
+        Assert.Equal(1, Leer(Function() Emp.TabControl1.TabPages.Count))
+        Releer(id)
+        Assert.Equal(6, Leer(Function() Emp.TabControl1.TabPages.Count))
+        Ejecutar(Sub()
+                     Emp.TabControl1.SelectedTab = Emp.TabPage2
+                     Elegir(Emp.cbodepa, "Lima")
+                     Elegir(Emp.cboprov, "Lima")
+                     Elegir(Emp.cboDistrito, "Surco")
+                     Emp.txtdireccion.Text = "Av. Benavides 123"
+                     Emp.txttelefono.Text = "987654321"
+                     Emp.txtcorreo.Text = "projas@correo.pe"
+                     Emp.btnGuardarDU.PerformClick()
+                 End Sub)
+        Assert.Empty(Mensajes)
+        Dim fila As DataRow = Consultar("select * from V_Empleados where emp_id=@p0", id).Rows(0)
+        Assert.Equal({"Av. Benavides 123", "Lima", "Lima", "Surco", "987654321", "projas@correo.pe"},
+                     {"dirDomicilio", "Departamento", "Provincia", "Distrito", "Telefonos", "Correo"}.Select(Function(c) fila(c).ToString()))
+        Releer(id)
+        Assert.Equal("Surco", Leer(Function() Emp.cboDistrito.Text))
+        Assert.Equal("Av. Benavides 123", Leer(Function() Emp.txtdireccion.Text))
+    End Sub
+
+    <Fact>
+    Public Sub UnaUbicacionQueNoExisteNoSeGuarda()
+        Dim id As Integer = EmpleadoEnFicha("Rojas Sin Ubicacion")
+        Ejecutar(Sub()
+                     Emp.TabControl1.SelectedTab = Emp.TabPage2
+                     Elegir(Emp.cbodepa, "Junin")
+                     Emp.cboprov.Text = "Huancayo"
+                     Emp.cboDistrito.Text = "Miraflores"
+                     Emp.txtdireccion.Text = "Jr. Real 1"
+                     Emp.btnGuardarDU.PerformClick()
+                 End Sub)
+        Assert.Equal({"Los datos de ubicacion no son correctas"}, Mensajes.Distinct())
+        Assert.True(IsDBNull(Escalar("select emp_direccion from T_EMPLEADOS where emp_id=@p0", id)))
+    End Sub
+
+    <Fact>
+    Public Sub GuardarInduccionIngresoYCese()
+        Dim id As Integer = EmpleadoEnFicha("Rojas Cronologico")
+        Ejecutar(Sub()
+                     Emp.TabControl1.SelectedTab = Emp.TabPage3
+                     Emp.dtfechaInduc1.Value = New Date(2025, 2, 3)
+                     Emp.dtfechaInduc2.Value = New Date(2025, 2, 14)
+                     Elegir(Emp.cboresponsable, "Jefe, Induccion")
+                     Emp.dtfechaIng.Value = New Date(2025, 2, 17)
+                     Emp.dtfechaSal.Value = New Date(2026, 1, 31)
+                     Elegir(Emp.cboMotivocese, "Renuncia")
+                     Emp.txtMotivo.Text = "Viaja al extranjero"
+                     Emp.btnGuardarDC.PerformClick()
+                 End Sub)
+        Assert.Empty(Mensajes)
+        Dim fila As DataRow = Consultar("select * from V_Empleados where emp_id=@p0", id).Rows(0)
+        Assert.Equal({#2/3/2025#, #2/14/2025#, #2/17/2025#, #1/31/2026#},
+                     {"FechaInducIni", "FechaInducFin", "Fechaing", "FechaSalida"}.Select(Function(c) CDate(fila(c))))
+        Assert.Equal({"Jefe, Induccion", "Renuncia", "Viaja al extranjero"},
+                     {"respInduccion", "MotivoSalida", "DetalleSalida"}.Select(Function(c) fila(c).ToString()))
+        Releer(id)
+        Assert.Equal(#2/17/2025#, Leer(Function() Emp.dtfechaIng.Value.Date))
+        Assert.Equal("Renuncia", Leer(Function() Emp.cboMotivocese.Text))
+    End Sub
+
+    <Fact>
+    Public Sub GuardarDatosLaborales()
+        Dim id As Integer = EmpleadoEnFicha("Rojas Laboral")
+        Ejecutar(Sub()
+                     Emp.TabControl1.SelectedTab = Emp.TabPage4
+                     Elegir(Emp.cboJefeinmediato, "Jefe de Personal")
+                     Elegir(Emp.cbomodalidad, "Plazo Fijo")
+                     Elegir(Emp.cboCcostos, "Flota Norte")
+                     Elegir(Emp.cboEstructuraPago, "Mensual")
+                     Elegir(Emp.CboSituacionlab, "En Planilla")
+                     Elegir(Emp.cboTipoServ, "Interprovincial")
+                     Elegir(Emp.CboEmpresa, "Grupo Norte")
+                     Emp.btnGuardarDL.PerformClick()
+                 End Sub)
+        Assert.Empty(Mensajes)
+        Dim fila As DataRow = Consultar("select * from V_Empleados where emp_id=@p0", id).Rows(0)
+        Assert.Equal({"Jefe de Personal", "Plazo Fijo", "Flota Norte", "Mensual", "En Planilla", "Interprovincial", "Grupo Norte"},
+                     {"jefeInmediato", "Modalidad", "AreaCostos", "EstructPagos", "SitLaboral", "TpServicio", "GrpEmpresa"}.Select(Function(c) fila(c).ToString()))
+        Releer(id)
+        Assert.Equal("Grupo Norte", Leer(Function() Emp.CboEmpresa.Text))
+    End Sub
+
+    <Fact>
+    Public Sub GuardarDatosDePlanillaYPension()
+        Dim id As Integer = EmpleadoEnFicha("Rojas Planilla")
+        Ejecutar(Sub()
+                     Emp.TabControl1.SelectedTab = Emp.TabPage5
+                     Elegir(Emp.cbobancocta, "Banco Uno")
+                     Emp.txtNroCta.Text = "191-0001"
+                     Elegir(Emp.cbobancocts, "Banco Dos")
+                     Emp.txtNroCts.Text = "200-0002"
+                     Elegir(Emp.cboSistemaPension, "AFP")
+                     Elegir(Emp.cboAfp, "Prima")
+                     Elegir(Emp.cboTipoComi, "Mixta")
+                     Emp.txtMontocomi.Text = "1.55"
+                     Emp.txtcodigoAfp.Text = "CUSPP123"
+                     Emp.txtSueldoBasico.Text = "1500.50"
+                     Emp.txtSueldoPactado.Text = "1800"
+                     Emp.txtMovilidad.Text = "120"
+                     Emp.TxtRefrigerio.Text = "90"
+                     Emp.txtProductividad.Text = "50"
+                     Emp.TxtAdePantado.Text = "300"
+                     Emp.btnguardarDP.PerformClick()
+                 End Sub)
+        Assert.Empty(Mensajes)
+        Dim fila As DataRow = Consultar("select * from V_Empleados where emp_id=@p0", id).Rows(0)
+        Assert.Equal({"Banco Uno", "191-0001", "Banco Dos", "200-0002", "AFP", "Prima", "Mixta", "CUSPP123"},
+                     {"BancoCta", "NroCta", "BancoCts", "NroCts", "SistPensionario", "Afp", "TipoComisionAfp", "CodigoDocAfp"}.Select(Function(c) fila(c).ToString()))
+        Assert.Equal({1.55D, 1500.5D, 1800D, 120D, 90D, 50D, 300D},
+                     {"MontoComisionAfp", "SueldoBasico", "SueldoPactado", "movilidad", "refrigerio", "produccion", "condtrabajo"}.Select(Function(c) CDec(fila(c))))
+        Releer(id)
+        Assert.Equal(1500.5, Val(Leer(Function() Emp.txtSueldoBasico.Text)))
+    End Sub
+
+    <Fact>
+    Public Sub SeguirDocumentosRenovables()
+        Dim id As Integer = EmpleadoEnFicha("Rojas Documentos")
+        Ejecutar(Sub() Emp.TabControl1.SelectedTab = Emp.TabPage6)
+        For Each d In {("Licencia de Conducir", #1/10/2025#, #1/10/2031#, "Brevete A-IIIB"), ("Examen Medico", #1/5/2024#, #1/5/2025#, "Anual")}
+            Dim doc = d
+            ConDialogo(Of frmAgregarcontrolDoc)(Sub() Emp.cmdagregar.PerformClick(),
+                                               Sub(f)
+                                                   Elegir(f.cbodoc, doc.Item1)
+                                                   f.dtfecha1.Value = doc.Item2
+                                                   f.dtfecha2.Value = doc.Item3
+                                                   f.txtobserva.Text = doc.Item4
+                                                   f.btnagregar.PerformClick()
+                                               End Sub)
+        Next
+        Assert.Empty(Mensajes)
+        Dim filas = Consultar("select Documento, FechaInicio, FechaFinal, Observacion, Estado from v_ControlDocumentos where emp_id=@p0 order by Documento", id)
+        Assert.Equal({"Examen Medico|05/01/2024|05/01/2025|Anual|Caducado", "Licencia de Conducir|10/01/2025|10/01/2031|Brevete A-IIIB|Vigente"},
+                     filas.Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r(0), Format(r(1), "dd/MM/yyyy"), Format(r(2), "dd/MM/yyyy"), r(3), r(4))))
+        ' The dialog refreshed the "Vencimientos" grid; a type in the list filters it, "Ver todos" lists all again.
+        Dim documentos = Function() Leer(Function() Emp.datagridDocs.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("TipoDocumento").Value)).OrderBy(Function(x) x).ToList())
+        Assert.Equal({"Examen Medico", "Licencia de Conducir"}, documentos())
+        Ejecutar(Sub() Emp.listDoc.SelectedItem = "Examen Medico")
+        Assert.Equal({"Examen Medico"}, documentos())
+        Ejecutar(Sub() Emp.chkvertodos.Checked = True)
+        Assert.Equal({"Examen Medico", "Licencia de Conducir"}, documentos())
     End Sub
 End Class
