@@ -47,7 +47,7 @@ Public Class FrmMantUsuario
     End Sub
 
     Private Sub btnEditar_Click(sender As Object, e As EventArgs) Handles btnEditar.Click
-        FrmEditarUsuario.lbl_id.Text = "" & DataGridView1.Item("us_id", DataGridView1.CurrentCell.RowIndex).Value
+        FrmEditarUsuario.lbl_id.Text = "" & DataGridView1.Item("Us_Id", DataGridView1.CurrentCell.RowIndex).Value
         FrmEditarUsuario.cboEmpleado.Text = "" & DataGridView1.Item("Empleado", DataGridView1.CurrentCell.RowIndex).Value
         FrmEditarUsuario.txtUsuario.Text = "" & DataGridView1.Item("Usuario", DataGridView1.CurrentCell.RowIndex).Value
         FrmEditarUsuario.txtclaveA.Text = DataGridView1.Item("Clave", DataGridView1.CurrentCell.RowIndex).Value

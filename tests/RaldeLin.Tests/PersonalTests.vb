@@ -153,7 +153,8 @@ Public Class PersonalTests
     ''' <summary>Runs an action that shows a modal dialog of type T, fills the dialog and waits for both to end.</summary>
     Private Shared Sub ConDialogo(Of T As Form)(abrir As Action, llenar As Action(Of T))
         Dim clic As Task = Task.Run(Sub() Ejecutar(abrir))
-        Esperar(Function() Application.OpenForms.OfType(Of T).Any(Function(f) f.Visible))
+        Esperar(Function() clic.IsCompleted OrElse Application.OpenForms.OfType(Of T).Any(Function(f) f.Visible))
+        If clic.IsFaulted Then Throw clic.Exception.InnerException
         Ejecutar(Sub() llenar(Application.OpenForms.OfType(Of T).First()))
         clic.Wait(TimeSpan.FromSeconds(60))
         Assert.True(clic.IsCompleted)
@@ -408,5 +409,167 @@ Public Class PersonalTests
         Assert.Equal({"Examen Medico"}, documentos())
         Ejecutar(Sub() Emp.chkvertodos.Checked = True)
         Assert.Equal({"Examen Medico", "Licencia de Conducir"}, documentos())
+    End Sub
+
+    ' ===================== users =====================
+
+    Private Shared ReadOnly Property Usu As FrmMantUsuario
+        Get
+            Return RaldeLin.My.MyProject.Forms.FrmMantUsuario
+        End Get
+    End Property
+
+    ''' <summary>Logs in and opens Utiles › Control de Usuarios from its menu item, as a fresh form.</summary>
+    Private Shared Sub AbrirUsuarios()
+        Listas()
+        IngresarAdmin()
+        Limpiar()
+        Ejecutar(Sub()
+                     For Each f In Application.OpenForms.OfType(Of FrmMantUsuario).ToList()
+                         f.Close()
+                     Next
+                     Principal.ControlDeUsuariosToolStripMenuItem.PerformClick()
+                 End Sub)
+        Assert.True(Leer(Function() Usu.Visible))
+    End Sub
+
+    Private Shared Function UsuariosListados() As List(Of String)
+        Return Leer(Function() Usu.DataGridView1.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("Usuario").Value)).OrderBy(Function(x) x).ToList())
+    End Function
+
+    ''' <summary>A user written straight into the database, for an employee of his own.</summary>
+    Private Shared Sub NuevoUsuario(usuario As String, local As String, estado As String)
+        Dim emp As Integer = NuevoEmpleado("Usuario " & usuario, "Prueba", "Activo")
+        Ejecutar("exec spUsuario_insert 0, @p0, @p1, 'clave', 'clave2', 'Sistemas', 'Almacen-Lima', 3, (select loc_id from Locales where loc_nombre=@p2), '', @p3", emp, usuario, local, estado)
+    End Sub
+
+    <Fact>
+    Public Sub ListarYFiltrarLosUsuarios()
+        NuevoUsuario("lst_ana", "Gerencia", "Activo")
+        NuevoUsuario("lst_beto", "Administracion", "Activo")
+        NuevoUsuario("lst_carla", "Gerencia", "Inactivo")
+        AbrirUsuarios()
+        Assert.Contains("admin", UsuariosListados())
+        Assert.Contains("lst_carla", UsuariosListados())
+        Ejecutar(Sub()
+                     Usu.txtUsuario.Text = "lst_"
+                     Usu.btnVer.PerformClick()
+                 End Sub)
+        Assert.Equal({"lst_ana", "lst_beto", "lst_carla"}, UsuariosListados())
+        ' A local chosen in CARGO LOCAL lists the active users of that local, and so does VER.
+        Dim deGerencia = Sub()
+                             Dim filas = Leer(Function() Usu.DataGridView1.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("Usuario").Value & "|" & r.Cells("loc_Asignado").Value & "|" & r.Cells("Estado").Value).ToList())
+                             Assert.Contains("lst_ana|Gerencia|Activo", filas)
+                             Assert.All(filas, Sub(f) Assert.EndsWith("|Gerencia|Activo", f))
+                         End Sub
+        Ejecutar(Sub() Elegir(Usu.cboMantUsuario, "Gerencia"))
+        deGerencia()
+        Ejecutar(Sub()
+                     Usu.txtUsuario.Text = ""
+                     Usu.btnVer.PerformClick()
+                 End Sub)
+        deGerencia()
+        ' With both boxes empty VER lists the users again.
+        Ejecutar(Sub()
+                     Usu.cboMantUsuario.Text = ""
+                     Usu.btnVer.PerformClick()
+                 End Sub)
+        Assert.Contains("admin", UsuariosListados())
+        Assert.Contains("lst_carla", UsuariosListados())
+        ' The employee's name filters as it is typed.
+        Ejecutar(Sub() Usu.TxtEmpleado.Text = "Usuario lst_b")
+        Assert.Equal({"lst_beto"}, UsuariosListados())
+        Assert.Empty(Mensajes)
+    End Sub
+
+    <Fact>
+    Public Sub CrearUnUsuarioQueLuegoIngresa()
+        NuevoEmpleado("Vargas Usuaria", "Elena", "Activo")
+        AbrirUsuarios()
+        ConDialogo(Of FrmEditarUsuario)(Sub() Usu.btnNuevo.PerformClick(),
+                                        Sub(f)
+                                            Elegir(f.cboEmpleado, "Vargas Usuaria, Elena")
+                                            f.txtUsuario.Text = "evargas"
+                                            f.txtclaveA.Text = "Clave.Uno1"
+                                            f.txtClaveB.Text = "Clave.Uno1"
+                                            f.txtClave2a.Text = "Clave.Dos2"
+                                            f.txtClave2b.Text = "Clave.Dos2"
+                                            Elegir(f.cbopriv_local, "Logistica")
+                                            Elegir(f.cbocoperacion, "Almacen-Lima")
+                                            f.cboNivel.Text = "4"
+                                            f.cboEstado.Text = "Activo"
+                                            Elegir(f.cbolocal, "Operaciones")
+                                            f.btnGuardar.PerformClick()
+                                        End Sub)
+        Assert.Empty(Mensajes)
+        Dim fila As DataRow = Consultar("select * from V_Usuarios where Usuario='evargas'").Rows(0)
+        Assert.Equal({"Vargas Usuaria, Elena", "Clave.Uno1", "Clave.Dos2", "Logistica", "Almacen-Lima", "4", "Operaciones", "Activo"},
+                     {"Empleado", "Clave", "Clave2", "Priv_local", "Coperaciones", "Nivel", "loc_Asignado", "Estado"}.Select(Function(c) fila(c).ToString()))
+        Assert.False(Leer(Function() Application.OpenForms.OfType(Of FrmEditarUsuario).Any()))
+        Assert.Contains("evargas", UsuariosListados())
+        Ingresar("evargas", "Clave.Uno1")
+        Assert.Equal("evargas", modgen.Xus)
+        Assert.Equal(4, modgen.xnivel)
+        Assert.Equal("Logistica", modgen.xlocal)
+        Assert.Equal(CInt(fila("emp_id")), modgen.emp_id)
+    End Sub
+
+    ''' <summary>Selects the user's row in Control de Usuarios, presses EDITAR, changes the dialog and saves.</summary>
+    Private Shared Sub EditarUsuario(usuario As String, cambiar As Action(Of FrmEditarUsuario))
+        Ejecutar(Sub()
+                     Usu.txtUsuario.Text = usuario
+                     Usu.btnVer.PerformClick()
+                     Usu.DataGridView1.CurrentCell = Usu.DataGridView1.Rows(0).Cells("Usuario")
+                 End Sub)
+        ConDialogo(Of FrmEditarUsuario)(Sub() Usu.btnEditar.PerformClick(),
+                                        Sub(f)
+                                            cambiar(f)
+                                            f.btnGuardar.PerformClick()
+                                        End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub EditarLaClaveYElNivelDeUnUsuario()
+        NuevoUsuario("edit_luz", "Gerencia", "Activo")
+        Dim id As Integer = CInt(Escalar("select us_id from T_Privempleado where priv_usuario='edit_luz'"))
+        AbrirUsuarios()
+        Dim vistos As String = ""
+        EditarUsuario("edit_luz", Sub(f)
+                                      vistos = String.Join("|", f.lbl_id.Text, f.cboEmpleado.Text, f.cboEmpleado.Enabled, f.txtclaveA.Text, f.txtClave2a.Text, f.cboNivel.Text, f.cbolocal.Text, f.cboEstado.Text)
+                                      f.txtclaveA.Text = "Nueva.Clave9"
+                                      f.txtClaveB.Text = "Nueva.Clave9"
+                                      f.cboNivel.Text = "9"
+                                      Elegir(f.cbolocal, "Logistica")
+                                  End Sub)
+        Assert.Equal(String.Join("|", id, "Usuario edit_luz, Prueba", False, "clave", "clave2", 3, "Gerencia", "Activo"), vistos)
+        Assert.Empty(Mensajes)
+        Dim fila As DataRow = Consultar("select * from V_Usuarios where us_id=@p0", id).Rows(0)
+        Assert.Equal({"edit_luz", "Usuario edit_luz, Prueba", "Nueva.Clave9", "clave2", "9", "Logistica", "Activo"},
+                     {"Usuario", "Empleado", "Clave", "Clave2", "Nivel", "loc_Asignado", "Estado"}.Select(Function(c) fila(c).ToString()))
+        Assert.Equal(1, CInt(Escalar("select count(*) from T_Privempleado where priv_usuario='edit_luz'")))
+        Ingresar("edit_luz", "Nueva.Clave9")
+        Assert.Equal(9, modgen.xnivel)
+    End Sub
+
+    <Fact>
+    Public Sub LaClaveAnteriorYUnUsuarioInactivoNoIngresan()
+        NuevoUsuario("edit_mar", "Gerencia", "Activo")
+        AbrirUsuarios()
+        EditarUsuario("edit_mar", Sub(f)
+                                      f.txtclaveA.Text = "Otra.Clave7"
+                                      f.txtClaveB.Text = "Otra.Clave7"
+                                  End Sub)
+        Ingresar("edit_mar", "clave")
+        Assert.Contains("Usuario o clave incorrectos", Mensajes)
+        Assert.Equal("", modgen.Xus)
+        Ejecutar(Sub() RaldeLin.My.MyProject.Forms.FrmLogin.Close())
+        AbrirUsuarios()
+        EditarUsuario("edit_mar", Sub(f) f.cboEstado.Text = "Inactivo")
+        Assert.Equal("Inactivo", Valor("select priv_estado from T_Privempleado where priv_usuario='edit_mar'"))
+        Ingresar("edit_mar", "Otra.Clave7")
+        Assert.Contains("Usuario o clave incorrectos", Mensajes)
+        Assert.Equal("", modgen.Xus)
+        Ejecutar(Sub() RaldeLin.My.MyProject.Forms.FrmLogin.Close())
+        IngresarAdmin()
     End Sub
 End Class
