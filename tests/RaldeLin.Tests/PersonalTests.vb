@@ -512,6 +512,7 @@ Public Class PersonalTests
         Assert.Equal(4, modgen.xnivel)
         Assert.Equal("Logistica", modgen.xlocal)
         Assert.Equal(CInt(fila("emp_id")), modgen.emp_id)
+        IngresarAdmin()
     End Sub
 
     ''' <summary>Selects the user's row in Control de Usuarios, presses EDITAR, changes the dialog and saves.</summary>
@@ -549,6 +550,7 @@ Public Class PersonalTests
         Assert.Equal(1, CInt(Escalar("select count(*) from T_Privempleado where priv_usuario='edit_luz'")))
         Ingresar("edit_luz", "Nueva.Clave9")
         Assert.Equal(9, modgen.xnivel)
+        IngresarAdmin()
     End Sub
 
     <Fact>
