@@ -12,7 +12,11 @@ Public Class FrmMantUsuario
             cad = "select us_id, Empleado,Usuario, Clave,Clave2,priv_local,Coperaciones,Nivel,loc_Asignado,Estado from V_Usuarios where Usuario like  '" + Replace(XX, "'", "''") + "%' "
         End If
         If cboMantUsuario.Text <> "" Then
-            cad = "select us_id, Empleado,Usuario, Clave,Clave2,priv_local,Coperaciones,Nivel,loc_Asignado,Estado from V_Usuarios  where estado Like 'Activo'"
+            cad = "select us_id, Empleado,Usuario, Clave,Clave2,priv_local,Coperaciones,Nivel,loc_Asignado,Estado from V_Usuarios  where estado Like 'Activo' and loc_Asignado like '" + Replace(Xlocal, "'", "''") + "'"
+        End If
+        If XX = "" And Xlocal = "" Then
+            VerDatos()
+            Exit Sub
         End If
         cls.LLenarGridview(DataGridView1, cad)
     End Sub
@@ -43,7 +47,7 @@ Public Class FrmMantUsuario
     End Sub
 
     Private Sub btnEditar_Click(sender As Object, e As EventArgs) Handles btnEditar.Click
-        FrmEditarUsuario.lbl_id.Text = "" & DataGridView1.Item("us_id", DataGridView1.CurrentCell.RowIndex).Value
+        FrmEditarUsuario.lbl_id.Text = "" & DataGridView1.Item("Us_Id", DataGridView1.CurrentCell.RowIndex).Value
         FrmEditarUsuario.cboEmpleado.Text = "" & DataGridView1.Item("Empleado", DataGridView1.CurrentCell.RowIndex).Value
         FrmEditarUsuario.txtUsuario.Text = "" & DataGridView1.Item("Usuario", DataGridView1.CurrentCell.RowIndex).Value
         FrmEditarUsuario.txtclaveA.Text = DataGridView1.Item("Clave", DataGridView1.CurrentCell.RowIndex).Value
