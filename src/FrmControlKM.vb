@@ -10,7 +10,6 @@ Public Class FrmControlKM
         TxtKM.Text = ""
         DtpDesde.Value = DtpDesde.MinDate
         DtpHasta.Value = Now.Date
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES")
     End Sub
 
 
@@ -152,8 +151,8 @@ Public Class FrmControlKM
         ' For example, Hasta 10/03 queries up to 11/03 00:00, and BETWEEN includes that bound.
         hasta = DtpHasta.Value.Date.AddDays(1)
 
-        ' The dates are turned into text with the es-ES culture set on load, so they reach the
-        ' query day-first.
+        ' The dates are turned into text with the program's culture, so they reach the query
+        ' day-first.
         cad = "select ckm_id,Sede,CCosto,Fecha,Placa,Medida from V_ControlKM where Fecha between '" & desde & "' and '" & hasta & "' order by Placa,Medida,Fecha"
 
         cls.LLenarGridview(DgvKilometrajes, cad)
@@ -170,8 +169,7 @@ Public Class FrmControlKM
         ' Val always reads "." as the decimal point and ignores the culture.
         Dim kmNuevo As Double = Val(TxtKM.Text)
         Dim id As Integer = Val(lblckmid.Text)
-        ' Invariant culture keeps "." as the decimal separator. Under es-ES, 1234.5 would
-        ' otherwise become "1234,5".
+        ' Invariant culture keeps "." as the decimal separator whatever the culture.
         cad = "UPDATE CONTROLKM SET CKM_KM=" & kmNuevo.ToString(Globalization.CultureInfo.InvariantCulture) & " WHERE CKM_ID=" & id
         cls.actualizaDato(cad)
         BtnConsulta_Click(sender, e)

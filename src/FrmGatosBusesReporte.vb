@@ -313,7 +313,7 @@ ELSE RIGHT( 'AAAAAAAAAA' + Unidad, 10 ) END"
 
             h = 1
             Do
-                ws.Range("E1").Offset(h, 0).NumberFormat = "_(* #,##0.00_);_(* (#,##0.00);_(* ""-""??_);_(@_)"
+                ws.Range("F1").Offset(h, 0).NumberFormat = "_(* #,##0.00_);_(* (#,##0.00);_(* ""-""??_);_(@_)"
                 h = h + 1
                 If h > 10000 Then Exit Do
             Loop
@@ -322,15 +322,15 @@ ELSE RIGHT( 'AAAAAAAAAA' + Unidad, 10 ) END"
 
 
 
-            ws.Range("D1").Offset(fil + 4, 0).Value = "Total : S/"
-            ws.Range("D1").Offset(fil + 4, 0).Font.Bold = 1
+            ws.Range("E1").Offset(fil + 4, 0).Value = "Total : S/"
+            ws.Range("E1").Offset(fil + 4, 0).Font.Bold = 1
 
 
             ' Data fills rows 2 to fil + 1, and the total goes three blank rows lower, on row fil
             ' + 5. With 10 rows, the data ends on row 11 and the total sits on row 15. The amount
             ' is read from LabelMonto, so it matches the filter that filled the grid.
-            ws.Range("E1").Offset(fil + 4, 0).Value = Microsoft.VisualBasic.FormatNumber(LabelMonto.Text, 2, , True)
-            ws.Range("E1").Offset(fil + 4, 0).Font.Bold = 1
+            ws.Range("F1").Offset(fil + 4, 0).Value = Microsoft.VisualBasic.FormatNumber(LabelMonto.Text, 2, , True)
+            ws.Range("F1").Offset(fil + 4, 0).Font.Bold = 1
 
 
             ws.Columns.AutoFit()

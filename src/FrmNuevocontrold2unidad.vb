@@ -35,6 +35,7 @@ Public Class FrmNuevocontrold2unidad
         cls.actualizaDato("spD2TRAMOBUS_INSERT " + cad)
         cad = "select * from V_D2TRAMOBUS"
         cls.LLenarGridview(frmControlD2xUnidad.DataGridView1, cad)
+        txtID.Text = "0"
         cboTramo.Text = ""
         cboBus.Text = ""
         txtCantidad.Text = ""

@@ -115,11 +115,11 @@ Public Class FrmRegCombustible
         Dim cod_local As Integer = cls.buscarCodigo("Select Loc_id FROM Locales where Loc_Nombre='" & CboLocal.Text.Replace("'", "''") & "'")
         Dim cod_cc As Integer = cls.buscarCodigo("Select cc_id FROM CCostos where cc_nombre='" & CboCCostos.Text.Replace("'", "''") & "'")
         Dim km As Double = Val(TxtKM.Text)
-        ' xnew is set only in BtnNuevo_Click and never cleared, so after one Nuevo every save
-        ' inserts until the form is reopened.
+        ' xnew is set by BtnNuevo_Click and cleared once the new entry is inserted.
         If xnew Then
             cad = "'" & fecha & "'," & cod_Prov & "," & cod_Doc & ",'" & numdoc & "'," & cod_bus & "," & cantidad & "," & precio & ",'" & cod_usuario & "'," & cod_local & "," & cod_cc & "," & km
             cls.GuardarDatos("spPetroleo_insert " & cad)
+            xnew = False
         Else
             ' The id comes from TxtCorrelativo, which the grid click and key handlers fill from
             ' the current row.
@@ -127,7 +127,7 @@ Public Class FrmRegCombustible
             cad = id & ",'" & fecha & "'," & cod_Prov & "," & cod_Doc & ",'" & numdoc & "'," & cod_bus & "," & cantidad & "," & precio & ",'" & cod_usuario & "'," & cod_local & "," & cod_cc & "," & km
             cls.GuardarDatos("spPetroleo_update " & cad)
         End If
-        cargarpetroleo(fecha, fecha)
+        cargarpetroleo(DtpFecha.Value.Date, DtpFecha.Value.Date)
     End Sub
     Private Sub BtnCargarDatos_Click(sender As Object, e As EventArgs) Handles BtnCargarDatos.Click
         Dim cdlgArchivos As New OpenFileDialog
@@ -147,7 +147,7 @@ Public Class FrmRegCombustible
                 Dim worksheetname As String = ms_xlworksheet.Name
                 ImportExcellToDataGridView(.FileName, worksheetname, DgvDatExport)
             End If
-            CObj(m_xlapp).close()
+            m_xlapp.Workbooks.Close()
         End With
     End Sub
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
@@ -393,14 +393,14 @@ Public Class FrmRegCombustible
         GrpEdit2.Enabled = False
         GrpEdit3.Enabled = False
         GrpConsulta.Enabled = True
+        PnlIngreso.Enabled = True
     End Sub
     Private Sub DgvConsumos_DoubleClick(sender As Object, e As EventArgs) Handles DgvConsumos.DoubleClick
         Try
             Dim xdato As Long
             If MsgBox("Está seguro de eliminar el registro?", vbQuestion + vbYesNo, "Eliminar Registro") = vbYes Then
-                ' The id is taken from TxtCorrelativo, which the click and key handlers set from
-                ' the current row. Any exception is ignored.
-                xdato = Val(TxtCorrelativo.Text)
+                ' The id is taken from the current row. Any exception is ignored.
+                xdato = DgvConsumos.Item("Id", DgvConsumos.CurrentCell.RowIndex).Value
                 cad = "DELETE Petroleo Where pet_id=" & xdato
                 cls.actualizaDato(cad)
                 ' Reloads the grid with the Ver Registros filter.

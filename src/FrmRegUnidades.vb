@@ -200,9 +200,9 @@ Public Class FrmRegUnidades
                 CboServicio.Text = "" & DataGridView1.Item("TipoServicio", DataGridView1.CurrentCell.RowIndex).Value
                 TxtObs.Text = "" & DataGridView1.Item("Observaciones", DataGridView1.CurrentCell.RowIndex).Value
                 TxtGalonaje.Text = "" & DataGridView1.Item("galonaje", DataGridView1.CurrentCell.RowIndex).Value
-                TxtRendimiento.Text = DataGridView1.Item("tanqueo", DataGridView1.CurrentCell.RowIndex).Value
+                TxtRendimiento.Text = "" & DataGridView1.Item("tanqueo", DataGridView1.CurrentCell.RowIndex).Value
                 TxtGPS.Text = "" & DataGridView1.Item("ReceptorGps", DataGridView1.CurrentCell.RowIndex).Value
-                CboEstado.Text = DataGridView1.Item("Estado", DataGridView1.CurrentCell.RowIndex).Value
+                CboEstado.Text = "" & DataGridView1.Item("Estado", DataGridView1.CurrentCell.RowIndex).Value
                 TxtTUC.Text = "" & DataGridView1.Item("bus_tuc", DataGridView1.CurrentCell.RowIndex).Value
                 txtejes.Text = "" & DataGridView1.Item("bus_nroejes", DataGridView1.CurrentCell.RowIndex).Value
                 CboPropietario.Text = "" & DataGridView1.Item("bus_propietario", DataGridView1.CurrentCell.RowIndex).Value

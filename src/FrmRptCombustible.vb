@@ -30,9 +30,9 @@ Public Class FrmRptCombustible
         End If
         If BusDato <> "" Then
             If WFecha = "" Then
-                WBus = " Placa='" & BusDato & "'"
+                WBus = " Bus='" & BusDato & "'"
             Else
-                WBus = " AND Placa='" & BusDato & "'"
+                WBus = " AND Bus='" & BusDato & "'"
             End If
         Else
             WBus = ""
@@ -61,5 +61,6 @@ Public Class FrmRptCombustible
         ' Buses marked Inoperativo or Inactivo are left out of the list.
         Dim cadBus As String = "Select Bus_Nro From T_buses Where Bus_estado<>'Inoperativo' and bus_estado<>'Inactivo'"
         cls.LlenarCBO(CboUnidad, cadBus)
+        cls.LlenarCBO(CboBuscaProvedor, "Select Distinct Proveedor From V_Petroleo order by 1")
     End Sub
 End Class

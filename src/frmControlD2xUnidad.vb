@@ -6,9 +6,9 @@ Public Class frmControlD2xUnidad
         cadtramo = cboDatos.Text
         If cboDatos.Text <> "" Then
             ' Quotes are doubled so a route name with an apostrophe stays inside the literal. With
-            ' no % or _ in the text, LIKE matches the name exactly. Only OPERATIVO rows are
+            ' no % or _ in the text, LIKE matches the name exactly. Only Activo rows are
             ' listed.
-            cad = "select * from v_d2tramobus where Tramo like  '" & cadtramo.Replace("'", "''") & "'and estado = 'OPERATIVO'"
+            cad = "select * from v_d2tramobus where Tramo like  '" & cadtramo.Replace("'", "''") & "'and estado = 'Activo'"
             cls.LLenarGridview(DataGridView1, cad)
         End If
 
@@ -47,6 +47,10 @@ Public Class frmControlD2xUnidad
     End Sub
 
     Private Sub btnAgregar_Click(sender As Object, e As EventArgs) Handles btnAgregar.Click
+        FrmNuevocontrold2unidad.txtID.Text = "0"
+        FrmNuevocontrold2unidad.cboTramo.Text = ""
+        FrmNuevocontrold2unidad.cboBus.Text = ""
+        FrmNuevocontrold2unidad.txtCantidad.Text = ""
         FrmNuevocontrold2unidad.Show()
     End Sub
     Private Sub VerDatos()
