@@ -73,8 +73,8 @@ Public Class FrmControlKM
             ' This runs while the grid is refilled or empty, when CurrentCell can be Nothing. The
             ' error is ignored and the labels keep their last row.
             Dim id As Integer = DgvKilometrajes.Item("id", DgvKilometrajes.CurrentCell.RowIndex).Value
-            Dim kmActual As Integer = DgvKilometrajes.Item("km", DgvKilometrajes.CurrentCell.RowIndex).Value
-            Dim placaSel As String = DgvKilometrajes.Item("placa", DgvKilometrajes.CurrentCell.RowIndex).Value
+            Dim kmActual As Integer = DgvKilometrajes.Item("KM", DgvKilometrajes.CurrentCell.RowIndex).Value
+            Dim placaSel As String = DgvKilometrajes.Item("Placa", DgvKilometrajes.CurrentCell.RowIndex).Value
             lblckmid.Text = id
             TxtKM.Text = kmActual
             LblPlaca.Text = placaSel

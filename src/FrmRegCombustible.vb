@@ -315,7 +315,7 @@ Public Class FrmRegCombustible
         TxtPrecio.Text = "" & DgvConsumos.Item("Precio", DgvConsumos.CurrentCell.RowIndex).Value
         CboRegistrado.Text = "" & DgvConsumos.Item("Usuario", DgvConsumos.CurrentCell.RowIndex).Value
         CboCCostos.Text = "" & DgvConsumos.Item("CCostos", DgvConsumos.CurrentCell.RowIndex).Value
-        TxtKM.Text = "" & DgvConsumos.Item("KM", DgvConsumos.CurrentCell.RowIndex).Value
+        TxtKM.Text = "" & DgvConsumos.Item("Km", DgvConsumos.CurrentCell.RowIndex).Value
     End Sub
     Private Sub BtnModifica_Click(sender As Object, e As EventArgs) Handles BtnModifica.Click
         ' Switches to edit mode, the reverse of BtnConsultar_Click. PnlIngreso must be enabled as
@@ -423,7 +423,7 @@ Public Class FrmRegCombustible
         TxtPrecio.Text = "" & DgvConsumos.Item("Precio", DgvConsumos.CurrentCell.RowIndex).Value
         CboRegistrado.Text = "" & DgvConsumos.Item("Usuario", DgvConsumos.CurrentCell.RowIndex).Value
         CboCCostos.Text = "" & DgvConsumos.Item("CCostos", DgvConsumos.CurrentCell.RowIndex).Value
-        TxtKM.Text = "" & DgvConsumos.Item("KM", DgvConsumos.CurrentCell.RowIndex).Value
+        TxtKM.Text = "" & DgvConsumos.Item("Km", DgvConsumos.CurrentCell.RowIndex).Value
     End Sub
     Private Sub DgvConsumos_KeyUp(sender As Object, e As KeyEventArgs) Handles DgvConsumos.KeyUp
         ' Same copy as KeyDown, so the fields match the row the key moved to.
@@ -438,7 +438,7 @@ Public Class FrmRegCombustible
         TxtPrecio.Text = "" & DgvConsumos.Item("Precio", DgvConsumos.CurrentCell.RowIndex).Value
         CboRegistrado.Text = "" & DgvConsumos.Item("Usuario", DgvConsumos.CurrentCell.RowIndex).Value
         CboCCostos.Text = "" & DgvConsumos.Item("CCostos", DgvConsumos.CurrentCell.RowIndex).Value
-        TxtKM.Text = "" & DgvConsumos.Item("KM", DgvConsumos.CurrentCell.RowIndex).Value
+        TxtKM.Text = "" & DgvConsumos.Item("Km", DgvConsumos.CurrentCell.RowIndex).Value
     End Sub
     Private Sub ExportaExcel()
         Dim excel As New Microsoft.Office.Interop.Excel.Application

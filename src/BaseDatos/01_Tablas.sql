@@ -600,7 +600,7 @@ GO
 
 CREATE TABLE dbo.Petroleo (
     pet_id int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    pet_fecha datetime NOT NULL,
+    pet_fecha date NOT NULL,
     pet_prov_id int NOT NULL,
     pet_tipodoc_id int NOT NULL,
     pet_numdoc varchar(30) NULL,
@@ -610,7 +610,8 @@ CREATE TABLE dbo.Petroleo (
     pet_us_id int NOT NULL,
     pet_loc_id int NOT NULL DEFAULT 0,
     pet_cc_id int NOT NULL DEFAULT 0,
-    pet_km decimal(12,1) NOT NULL DEFAULT 0
+    pet_km decimal(12,1) NOT NULL DEFAULT 0,
+    pet_hora datetime NULL
 )
 GO
 

@@ -495,7 +495,7 @@ GO
 
 -- Combustible.
 CREATE VIEW dbo.V_Petroleo AS
-SELECT p.pet_id, CAST(p.pet_fecha AS date) AS Fecha, p.pet_fecha AS Hora, b.bus_nro AS Bus, b.bus_placa AS Placa,
+SELECT p.pet_id, p.pet_fecha AS Fecha, p.pet_hora AS Hora, b.bus_nro AS Bus, b.bus_placa AS Placa,
        ISNULL(t.tipodoc_nombre, '') AS TipoDocumento, p.pet_numdoc AS NumDoc,
        p.pet_cantidad AS Cantidad, p.pet_precio AS Precio, CAST(p.pet_cantidad * p.pet_precio AS decimal(18,2)) AS Importe,
        ISNULL(pr.prov_nombre, '') AS Proveedor, ISNULL(u.priv_usuario, '') AS Usuario,

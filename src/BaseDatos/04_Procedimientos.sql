@@ -1162,8 +1162,8 @@ AS
 BEGIN
     SET NOCOUNT ON
     INSERT INTO Petroleo (pet_fecha, pet_prov_id, pet_tipodoc_id, pet_numdoc, pet_bus_id, pet_cantidad, pet_precio,
-        pet_us_id, pet_loc_id, pet_cc_id, pet_km)
-    VALUES (@fecha, @prov_id, @tipodoc_id, @numdoc, @bus_id, @cantidad, @precio, @us_id, @loc_id, @cc_id, @km)
+        pet_us_id, pet_loc_id, pet_cc_id, pet_km, pet_hora)
+    VALUES (@fecha, @prov_id, @tipodoc_id, @numdoc, @bus_id, @cantidad, @precio, @us_id, @loc_id, @cc_id, @km, @fecha)
 END
 GO
 
@@ -1186,7 +1186,7 @@ BEGIN
     UPDATE Petroleo
     SET pet_fecha = @fecha, pet_prov_id = @prov_id, pet_tipodoc_id = @tipodoc_id, pet_numdoc = @numdoc,
         pet_bus_id = @bus_id, pet_cantidad = @cantidad, pet_precio = @precio, pet_us_id = @us_id,
-        pet_loc_id = @loc_id, pet_cc_id = @cc_id, pet_km = @km
+        pet_loc_id = @loc_id, pet_cc_id = @cc_id, pet_km = @km, pet_hora = @fecha
     WHERE pet_id = @pet_id
 END
 GO

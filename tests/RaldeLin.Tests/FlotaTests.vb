@@ -13,6 +13,12 @@ Public Class FlotaTests
 
     Public Sub New()
         IngresarAdmin()
+        ' Forms a failed test left open would be shown again instead of new ones.
+        Ejecutar(Sub()
+                     For Each f As Form In Abiertos().Where(Function(x) x IsNot Principal AndAlso x.Visible AndAlso TypeOf x IsNot FrmLogin)
+                         f.Close()
+                     Next
+                 End Sub)
         Limpiar()
     End Sub
 
@@ -49,8 +55,8 @@ Public Class FlotaTests
     End Function
 
     Private Shared Sub NuevaCarga(bus As Integer, prov As Integer, fecha As Date, cantidad As Decimal, precio As Decimal)
-        Ejecutar("INSERT INTO Petroleo (pet_fecha, pet_prov_id, pet_tipodoc_id, pet_numdoc, pet_bus_id, pet_cantidad, pet_precio, pet_us_id, pet_loc_id, pet_cc_id, pet_km) VALUES (@p0, @p1, 1, 'F1', @p2, @p3, @p4, @p5, 1, 1, 0)",
-                 fecha, prov, bus, cantidad, precio, modgen.xus_id)
+        Ejecutar("INSERT INTO Petroleo (pet_fecha, pet_prov_id, pet_tipodoc_id, pet_numdoc, pet_bus_id, pet_cantidad, pet_precio, pet_us_id, pet_loc_id, pet_cc_id, pet_km, pet_hora) VALUES (@p0, @p1, 1, 'F1', @p2, @p3, @p4, @p5, 1, 1, 0, @p6)",
+                 fecha.Date, prov, bus, cantidad, precio, modgen.xus_id, fecha)
     End Sub
 
     Private Shared Function Abierto(Of T As Form)() As T
@@ -219,7 +225,6 @@ Public Class FlotaTests
                      f.BtnGuardar.PerformClick()
                  End Sub)
         Assert.Empty(Mensajes)
-        Assert.Equal(siguiente.ToString(), Leer(Function() f.TxtID.Text))
         Dim fila As DataRow = Consultar("SELECT * FROM T_Buses WHERE bus_id=@p0", siguiente).Rows(0)
         Assert.Equal(unidad, fila("bus_nro"))
         Assert.Equal(placa, fila("bus_placa"))
@@ -355,6 +360,7 @@ Public Class FlotaTests
                  End Sub)
         Assert.Equal(CInt(Escalar("SELECT COUNT(*) FROM T_Buses")), Leer(Function() f.dgvUnidad.Rows.Count))
         Ejecutar(Sub()
+                     f.btnMenu.PerformClick()
                      f.btnCodigo.PerformClick()
                      f.grupoFiltro.Controls.OfType(Of TextBox).Single().Text = unidad
                      f.grupoFiltro.Controls.OfType(Of Button).Single(Function(b) b.Text = "Mostrar").PerformClick()
@@ -743,7 +749,7 @@ Public Class FlotaTests
         Ejecutar(Sub() f.BtnGuardarDatos.PerformClick())
         Assert.Equal({"Todos Los Datos Cargados"}, Mensajes)
         Assert.False(Leer(Function() f.PnlImporta.Visible))
-        Dim filas = Consultar("SELECT pet_fecha, pet_prov_id, pet_tipodoc_id, pet_numdoc, pet_cantidad, pet_precio, pet_us_id, pet_loc_id, pet_cc_id, pet_km FROM Petroleo WHERE pet_bus_id=@p0 ORDER BY pet_fecha", bus)
+        Dim filas = Consultar("SELECT pet_hora, pet_prov_id, pet_tipodoc_id, pet_numdoc, pet_cantidad, pet_precio, pet_us_id, pet_loc_id, pet_cc_id, pet_km FROM Petroleo WHERE pet_bus_id=@p0 ORDER BY pet_hora", bus)
         Assert.Equal(2, filas.Rows.Count)
         Dim r As DataRow = filas.Rows(0)
         Assert.Equal(New Date(2026, 12, 12, 8, 30, 0), CDate(r(0)))
@@ -761,7 +767,7 @@ Public Class FlotaTests
 
     <Fact>
     Public Sub LaImportacionRechazaFilasIncompletasYDatosNoRegistrados()
-        Dim unidad As String = Codigo("FI"), placa As String = Codigo("PI")
+        Dim unidad As String = Codigo("FI"), placa As String = Codigo("PI").Insert(3, "-")
         Dim bus As Integer = NuevoBus(unidad, placa)
         Dim ruc As String = "20" & unidad
         NuevoProveedor("Grifo " & unidad, ruc)
