@@ -34,9 +34,9 @@ Public Class FrmRegistroKM
 
     End Sub
     Private Sub DgvRegKM_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles DgvRegKM.CellValueChanged
-        ' The cells this handler fills raise the event again; only the edited cell is handled.
-        If e.ColumnIndex <> DgvRegKM.CurrentCell.ColumnIndex Then Exit Sub
         Try
+            ' The cells this handler fills raise the event again; only the edited cell is handled.
+            If e.ColumnIndex <> DgvRegKM.CurrentCell.ColumnIndex Then Exit Sub
             Dim rowIndex = DgvRegKM.CurrentRow.Index
             Dim colIndex = DgvRegKM.CurrentCell.ColumnIndex
             Dim ValueCell As String = DgvRegKM.CurrentCell.Value

@@ -1163,7 +1163,7 @@ BEGIN
     SET NOCOUNT ON
     INSERT INTO Petroleo (pet_fecha, pet_prov_id, pet_tipodoc_id, pet_numdoc, pet_bus_id, pet_cantidad, pet_precio,
         pet_us_id, pet_loc_id, pet_cc_id, pet_km, pet_hora)
-    VALUES (@fecha, @prov_id, @tipodoc_id, @numdoc, @bus_id, @cantidad, @precio, @us_id, @loc_id, @cc_id, @km, @fecha)
+    VALUES (CAST(@fecha AS date), @prov_id, @tipodoc_id, @numdoc, @bus_id, @cantidad, @precio, @us_id, @loc_id, @cc_id, @km, @fecha)
 END
 GO
 
@@ -1184,7 +1184,7 @@ AS
 BEGIN
     SET NOCOUNT ON
     UPDATE Petroleo
-    SET pet_fecha = @fecha, pet_prov_id = @prov_id, pet_tipodoc_id = @tipodoc_id, pet_numdoc = @numdoc,
+    SET pet_fecha = CAST(@fecha AS date), pet_prov_id = @prov_id, pet_tipodoc_id = @tipodoc_id, pet_numdoc = @numdoc,
         pet_bus_id = @bus_id, pet_cantidad = @cantidad, pet_precio = @precio, pet_us_id = @us_id,
         pet_loc_id = @loc_id, pet_cc_id = @cc_id, pet_km = @km, pet_hora = @fecha
     WHERE pet_id = @pet_id

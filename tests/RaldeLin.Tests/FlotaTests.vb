@@ -10,6 +10,27 @@ Imports RaldeLin
 ''' </summary>
 <Collection("Programa")>
 Public Class FlotaTests
+    Implements IClassFixture(Of FlotaTests.AlTerminar)
+
+    ''' <summary>
+    ''' After the class the program is left as it starts, before anyone logs in (no user, the
+    ''' session's buttons hidden), for the tests that look at a fresh start.
+    ''' </summary>
+    Public Class AlTerminar
+        Implements IDisposable
+        Public Sub Dispose() Implements IDisposable.Dispose
+            Ejecutar(Sub()
+                         For Each f As Form In Abiertos().Where(Function(x) x IsNot Principal AndAlso x.Visible AndAlso TypeOf x IsNot FrmLogin)
+                             f.Close()
+                         Next
+                         GetType(MDIPrincipal).GetMethod("apargarbotones", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Principal, Nothing)
+                         modgen.Xus = ""
+                         modgen.xus_id = 0
+                         modgen.xloc_id = 0
+                         modgen.xlocal = ""
+                     End Sub)
+        End Sub
+    End Class
 
     Public Sub New()
         IngresarAdmin()
@@ -60,7 +81,11 @@ Public Class FlotaTests
     End Sub
 
     Private Shared Function Abierto(Of T As Form)() As T
-        Esperar(Function() Abiertos().OfType(Of T)().Any())
+        Try
+            Esperar(Function() Abiertos().OfType(Of T)().Any(), 20)
+        Catch ex As TimeoutException
+            Throw New TimeoutException("Abiertos: " & String.Join(", ", Abiertos().Select(Function(f) f.GetType().Name & If(f.Visible, "", "(oculto)"))) & " | " & String.Join(" / ", Mensajes))
+        End Try
         Return Abiertos().OfType(Of T)().Last()
     End Function
 
@@ -75,12 +100,10 @@ Public Class FlotaTests
 
     ''' <summary>Types a text into a grid cell and leaves it, as a user does.</summary>
     Private Shared Sub Teclear(dgv As DataGridView, fila As Integer, col As Integer, texto As String)
-        dgv.Focus()
+        ' Typing in the new row makes it a row of its own.
+        If dgv.Rows(fila).IsNewRow Then dgv.Rows.Add()
         dgv.CurrentCell = dgv(col, fila)
-        dgv.BeginEdit(True)
-        dgv.EditingControl.Text = texto
-        dgv.NotifyCurrentCellDirty(True)
-        dgv.EndEdit()
+        dgv.CurrentCell.Value = texto
     End Sub
 
     Private Shared Function Columna(dgv As DataGridView, nombre As String) As List(Of String)
@@ -299,7 +322,11 @@ Public Class FlotaTests
         Dim modelo As String = Codigo("Mo"), servicio As String = Codigo("Sv"), estado As String = Codigo("Es")
         Ejecutar(Sub() Principal.ComponentesDeUnidadToolStripMenuItem.PerformClick())
         Dim f As FrmRegUnidades = Abierto(Of FrmRegUnidades)()
-        Ejecutar(Sub() f.BtnModelo.PerformClick())
+        ' The "..." buttons sit in the editor, enabled by Nuevo or Modificar.
+        Ejecutar(Sub()
+                     f.BtnNuevo.PerformClick()
+                     f.BtnModelo.PerformClick()
+                 End Sub)
         Dim m As FrmModelo = Abierto(Of FrmModelo)()
         Ejecutar(Sub()
                      m.BtnNuevo.PerformClick()
