@@ -47,14 +47,15 @@ Public Class FlotaTests
 
     Private Shared sufijo As Integer = 0
 
-    ''' <summary>A code no other test uses, at most 8 characters (bus_nro and bus_placa hold 10).</summary>
+    ''' <summary>A code no other test uses, e.g. FBQ101 (bus_nro and bus_placa hold 10).</summary>
     Private Shared Function Codigo(prefijo As String) As String
         sufijo += 1
-        Return prefijo & (Environment.TickCount Mod 9000 + sufijo * 7).ToString("0000")
+        Return prefijo & "Q" & (100 + sufijo)
     End Function
 
     Private Shared Function NuevoBus(nro As String, placa As String, Optional estado As String = "OPERATIVO") As Integer
-        Dim id As Integer = CInt(Escalar("SELECT ISNULL(MAX(bus_id),0)+1 FROM T_Buses"))
+        ' Ids above 8000, apart from the ones other tests choose.
+        Dim id As Integer = CInt(Escalar("SELECT ISNULL(MAX(bus_id),8000)+1 FROM T_Buses WHERE bus_id>8000"))
         Ejecutar("INSERT INTO T_Buses (bus_id, bus_fechareg, bus_nro, bus_placa, bus_mar_id, bus_mod_id, bus_estado) VALUES (@p0, @p1, @p2, @p3, 1, 0, @p4)",
                  id, Date.Today, nro, placa, estado)
         Return id
