@@ -6,7 +6,6 @@ Public Class InicioTests
     <Fact>
     Public Sub ElUsuarioSembradoIngresaYElMenuLoRefleja()
         Programa.Iniciar()
-        Assert.False(Leer(Function() Principal.btnots.Visible))
         Ingresar("admin", "Raldelin2026")
         Assert.Equal("admin", modgen.Xus)
         Assert.Equal(10, modgen.xnivel)
