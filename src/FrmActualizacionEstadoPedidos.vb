@@ -100,7 +100,7 @@ Public Class FrmActualizacionEstadoPedidos
         Dim estado2 As String
         If DataGridViewTodosPedidos.CurrentCell Is Nothing Then Exit Sub
         estado1 = DataGridViewTodosPedidos.Item("EstadoSol", DataGridViewTodosPedidos.CurrentCell.RowIndex).Value
-        estado2 = DataGridViewTodosPedidos.Item("EstadoOT", DataGridViewTodosPedidos.CurrentCell.RowIndex).Value
+        estado2 = DataGridViewTodosPedidos.Item("EstadoOt", DataGridViewTodosPedidos.CurrentCell.RowIndex).Value
 
         If estado2 = "OT Concluida" Then
             MsgBox("No se puede actualizar porque la OT esta Concluida")

@@ -14,7 +14,7 @@ Public Class FrmAutorizacionOC
     End Sub
 
     Private Sub btnAutorizado_Click(sender As Object, e As EventArgs) Handles btnAutorizado.Click
-        cad = "select oc_id,locAlmacen,Fechasol,Unidad,Monto,FormaPago,Proveedor,Observacion,Estado from V_Compras where Estado = 'Autorizado'"
+        cad = "select oc_id,locAlmacen,Fechasol,Unidad,Monto,FormaPago,Proveedor,Observacion,Estado from V_Compras where Estado = 'OC-AUTORIZADO'"
         cls.LLenarGridview(DataGridView1, cad)
     End Sub
 
@@ -58,7 +58,7 @@ Public Class FrmAutorizacionOC
         Dim idOC As String = "" & DataGridView1.Item("oc_id", DataGridView1.CurrentCell.RowIndex).Value
         Dim numOC As Long
         If Not Long.TryParse(idOC, numOC) Then Exit Sub
-        cad = "update Compras set Oc_estado = 'AUTORIZADO' where Oc_id = " & idOC & ""
+        cad = "update Compras set Oc_estado = 'OC-AUTORIZADO', Oc_fechaautoriza = getdate() where Oc_id = " & idOC & ""
         cls.actualizaDato(cad)
     End Sub
 

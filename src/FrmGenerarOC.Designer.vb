@@ -920,7 +920,7 @@ Partial Class FrmGenerarOC
         'cboEstado
         '
         Me.cboEstado.FormattingEnabled = True
-        Me.cboEstado.Items.AddRange(New Object() {"OC-Nueva", "OC-Anula"})
+        Me.cboEstado.Items.AddRange(New Object() {"OC-Nueva", "OC-Anulada"})
         Me.cboEstado.Location = New System.Drawing.Point(7, 378)
         Me.cboEstado.Margin = New System.Windows.Forms.Padding(4)
         Me.cboEstado.Name = "cboEstado"

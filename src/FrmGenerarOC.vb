@@ -6,7 +6,8 @@ Public Class FrmGenerarOC
     Dim cls As New clsBd
     Dim cad As String
     ''' <summary>
-    ''' Form-level running total shown in LBLMONTO; it is not cleared between row selections.
+    ''' Form-level running total shown in LBLMONTO; it is recomputed from the lines on each row
+    ''' selection.
     ''' </summary>
     Dim totalMonto As Double
     Private Sub FrmGenerarCotizacion_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -83,7 +84,7 @@ Public Class FrmGenerarOC
         'verifica si está definibifica la oc
         'Verifica que exista
 
-        If UCase(cboEstado.Text) = "AUTORIZADO" Then
+        If UCase(cboEstado.Text) = "OC-AUTORIZADO" Or UCase(cboEstado.Text) = "COMPRA" Then
             MsgBox("La OC ya feu autorizada no puede realizar cambios", MsgBoxStyle.Critical, "E R R O R")
             Exit Sub
         End If
@@ -110,8 +111,8 @@ Public Class FrmGenerarOC
         zpm = cls.buscarCodigo("Select pm_id From PlanMantenimiento Where pm_nombre='" & SqlTexto(cbotpm.Text) & "'")
         ' Always sent as 1, whatever chkIgv says.
         zigv = 1
-        ' The header amount is the price box as it stands. The line total is summed after the
-        ' insert and only shown in LBLMONTO.
+        ' The header amount is the price box as it stands; spDTCompras_insert then sets it to the
+        ' line total, which is also shown in LBLMONTO.
         zmontoOc = Val(txtPrecio.Text)
         zobserv = txtobserva.Text
         zestado = cboEstado.Text
@@ -148,11 +149,6 @@ Public Class FrmGenerarOC
         ' all use it, so the detail follows the header id that was returned.
         ztoc = cls.actualizaDato2("spCompras_insertOC " & cad)
 
-        'Recuperamos la solicitud q dio origen a la OC
-        Dim zsol_id As Integer
-        ' Requires a current row in DataGridView1; column 0 is sol_id.
-        zsol_id = DataGridView1.Item(0, DataGridView1.CurrentCell.RowIndex).Value
-
         ' Saving replaces the whole detail. The old lines of this OC are deleted and every
         ' ListView line is inserted again, so saving twice does not duplicate lines.
         cad = " delete DetalleCompra Where dtc_oc_id=" & ztoc
@@ -163,7 +159,6 @@ Public Class FrmGenerarOC
 
         itm = 0
         ozid = 0
-        ov = DataGridView1.Item(0, DataGridView1.CurrentCell.RowIndex).Value
         ' Each ListView line is read by position. Text is vers_id, then 1 art_id, 2 name, 3
         ' quantity, 4 unit price, 5 request id, 6 line amount, 7 state. btnEnviar and verDetalles
         ' must keep this order.
@@ -347,15 +342,16 @@ Public Class FrmGenerarOC
         If e.KeyCode = Keys.Enter Then
             grupo1.Visible = True
             lblSolitem.Text = DataGridView1.Item("sol_id", DataGridView1.CurrentCell.RowIndex).Value
-            lblArt_id.Text = DataGridView1.Item("Art_id", DataGridView1.CurrentCell.RowIndex).Value
+            lblArt_id.Text = DataGridView1.Item("art_id", DataGridView1.CurrentCell.RowIndex).Value
             lblArticulo.Text = DataGridView1.Item("Repuesto", DataGridView1.CurrentCell.RowIndex).Value
             ' Concatenating with "" turns a null quantity cell into empty text.
             txtCantidad.Text = "" & DataGridView1.Item("CantSol", DataGridView1.CurrentCell.RowIndex).Value
             txtPrecio.Text = ""
             txtPrecio.Focus()
 
+            totalMonto = 0
             For Each eleme As ListViewItem In ListView1.Items
-                totalMonto += (Convert.ToDouble(eleme.SubItems(5).Text))
+                totalMonto += (Convert.ToDouble(eleme.SubItems(6).Text))
             Next
         End If
     End Sub
@@ -377,16 +373,18 @@ Public Class FrmGenerarOC
         ' SelectionChanged, which sets lblvers_id and lblArticulo from the first version row.
         lblvers_id.Text = 0
         lblSolitem.Text = DataGridView1.Item("sol_id", DataGridView1.CurrentCell.RowIndex).Value
-        lblArt_id.Text = DataGridView1.Item("Art_id", DataGridView1.CurrentCell.RowIndex).Value
+        lblArt_id.Text = DataGridView1.Item("art_id", DataGridView1.CurrentCell.RowIndex).Value
         lblArticulo.Text = DataGridView1.Item("Repuesto", DataGridView1.CurrentCell.RowIndex).Value
+        lblSolicita.Text = "" & DataGridView1.Item("Empleado", DataGridView1.CurrentCell.RowIndex).Value
         lblCantSolicitada.Text = "" & DataGridView1.Item("CantSol", DataGridView1.CurrentCell.RowIndex).Value
         txtCantidad.Text = lblCantSolicitada.Text
         txtPrecio.Text = ""
         txtCantidad.Text = lblCantSolicitada.Text
         txtPrecio.Focus()
 
+        totalMonto = 0
         For Each eleme As ListViewItem In ListView1.Items
-            totalMonto += (Convert.ToDouble(eleme.SubItems(5).Text))
+            totalMonto += (Convert.ToDouble(eleme.SubItems(6).Text))
             LBLMONTO.Text = FormatNumber(totalMonto, 2, , , TriState.True)
 
         Next

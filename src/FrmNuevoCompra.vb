@@ -181,7 +181,8 @@ Public Class FrmNuevoCompra
         Dim vecArt = art.Split("|")
         ' Entries from btnrecargar are "name|id", so index 1 is the id and index 0 the name. Text
         ' with no "|" throws at vecArt(1).
-        Dim item As New ListViewItem(vecArt(1))
+        Dim item As New ListViewItem("0")
+        item.SubItems.Add(vecArt(1))
         item.SubItems.Add(vecArt(0))
         item.SubItems.Add(Format(precio, "##,##0.00"))
         item.SubItems.Add(txtCantSolicitada.Text)
@@ -255,11 +256,11 @@ Public Class FrmNuevoCompra
 
     Private Sub ListView1_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListView1.DoubleClick
         Dim lstitem As New System.Windows.Forms.ListViewItem
-        ' Column index 4 is read as the amount subtracted from the total.
-        Dim imp As Double = Val(ListView1.SelectedItems(0).SubItems(4).Text)
+        ' Column index 5 (Importe) is read as the amount subtracted from the total shown.
+        Dim imp As Double = Val(ListView1.SelectedItems(0).SubItems(5).Text)
         Dim rpta As Object = MsgBox("Desea eliminar el item de la factura?", vbYesNo + vbQuestion, "ADVERTENCIA")
         If rpta = MsgBoxResult.Yes Then
-            totalfact = totalfact - imp
+            totalfact = Val(txtMonto.Text) - imp
             txtMonto.Text = totalfact
             ListView1.SelectedItems(0).Remove()
         Else

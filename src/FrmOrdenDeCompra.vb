@@ -91,10 +91,9 @@ Public Class FrmOrdenDeCompra
 			' here.
 			Dim NroCorrelativo As String = DataGridView1.Item(13, DataGridView1.CurrentCell.RowIndex).Value
 			FrmNuevoCompra.txtCorrelativoOC.Text = NroCorrelativo
-			' The search runs before Show, so the form appears already filled for this
-			' correlativo.
-			FrmNuevoCompra.btnbuscarOC_Click(sender, e)
+			' The search runs after Show, so Load's defaults don't overwrite the order's data.
 			FrmNuevoCompra.Show()
+			FrmNuevoCompra.btnbuscarOC_Click(sender, e)
 		Catch ex As Exception
 
 		End Try

@@ -363,6 +363,7 @@ Public Class FrmSolPedidos
 
     Private Sub DgvOTs_SelectionChanged(sender As Object, e As EventArgs) Handles DgvOTs.SelectionChanged
         Dim datos As String() = lblsolicitante.Text.Split("|"c)
+        If DgvOTs.CurrentCell Is Nothing Then Exit Sub
 
         lblPlaca.Text = DgvOTs("Placa", DgvOTs.CurrentCell.RowIndex).Value
         lblFechaApertura.Text = DgvOTs("FechaIng", DgvOTs.CurrentCell.RowIndex).Value
@@ -387,7 +388,7 @@ Public Class FrmSolPedidos
             Area_Id = 4
 
         ElseIf optSupervisor.Checked = True Then
-            Area_Id = 5
+            Area_Id = If(optCarro.Checked, 1, If(optElectrico.Checked, 2, If(optMeca.Checked, 3, If(optPintura.Checked, 4, 5))))
 
 
         Else

@@ -59,20 +59,20 @@ Public Class FrmautorizarPedido
         End Try
     End Sub
     Private Sub btnValidar_Click(sender As Object, e As EventArgs) Handles btnValidar.Click
-        ' xlocal is compared as stored here, while btnAutorizar_Click uppercases it before
-        ' comparing.
-        If xlocal = "SISTEMAS" Or xlocal = "OPERACIONES" Then
+        ' xlocal is compared in upper case, as in btnAutorizar_Click.
+        If UCase(xlocal) = "SISTEMAS" Or UCase(xlocal) = "OPERACIONES" Then
             Opcion = "VALIDAR"
             lblOpcion.Text = "VALIDACIÓN DE PEDIDOS"
             lblOpcion.BackColor = Color.DarkOrange
+            Call VerUnidades()
             Call DataGridView1_SelectionChanged(sender, e)
             btnvalidarUpdate.Text = "Guardar Validación"
         End If
 
     End Sub
     Private Sub btnAutorizar_Click(sender As Object, e As EventArgs) Handles btnAutorizar.Click
-        xlocal = UCase(xlocal)
-        If xlocal = "SISTEMAS" Or xlocal = "OPERACIONES" Or xlocal = "LOGISTICA" Then
+        Dim local As String = UCase(xlocal)
+        If local = "SISTEMAS" Or local = "OPERACIONES" Or local = "LOGISTICA" Then
             Opcion = "AUTORIZAR"
             ' The unit list is requeried first so it shows units with VALIDADO requests before
             ' their details load.
@@ -171,7 +171,7 @@ Public Class FrmautorizarPedido
             If Opcion = "VALIDAR" Then
                 For i = 0 To DgvDatos.Rows.Count - 1
                     estado = DgvDatos.Item("EstadoSol", i).Value
-                    solid = DgvDatos.Item("Sol_id", i).Value
+                    solid = DgvDatos.Item("sol_id", i).Value
                     consulta = "UPDATE OTSOLRPTOS set sol_estado='" & Replace(estado, "'", "''") & "' Where sol_id=" & solid
                     ctrl.actualizaDato(consulta)
                 Next
@@ -182,7 +182,7 @@ Public Class FrmautorizarPedido
                 Dim codUnidad As String = lblUnidad.Text
                 For i = 0 To DgvDatos.Rows.Count - 1
                     estado = DgvDatos.Item("EstadoSol", i).Value
-                    solid = DgvDatos.Item("Sol_id", i).Value
+                    solid = DgvDatos.Item("sol_id", i).Value
                     ' For units T001 and T002 every row is also marked PEDIDO_EN_COMPRA, whatever
                     ' its EstadoSol.
                     If codUnidad = "T001" Or codUnidad = "T002" Then

@@ -30,6 +30,7 @@ Partial Class MDIPrincipal
     Friend WithEvents RegistrarOTsMenuItem As ToolStripMenuItem
     Friend WithEvents TallerToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents RegistroPedidosToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ConsultaDeOCToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents RecepcionComprasToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents EstadosDeOrdenesToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents Grouptaller1 As GroupBox

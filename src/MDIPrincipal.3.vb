@@ -86,7 +86,7 @@ Partial Public Class MDIPrincipal
         FrmProveedor.ShowDialog()
         FrmProveedor.Dispose()
     End Sub
-    Private Sub ConsultaDeOCToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub ConsultaDeOCToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ConsultaDeOCToolStripMenuItem.Click
         FrmConsultaOC.ShowDialog()
         FrmConsultaOC.Dispose()
     End Sub
@@ -136,6 +136,7 @@ Partial Public Class MDIPrincipal
         frm.Show()
     End Sub
     Private Sub RegistroPedidosToolStripMenuItem_Click_1(sender As Object, e As EventArgs) Handles RegistroPedidosToolStripMenuItem.Click
+        FrmRegPedidos.Show()
     End Sub
     Private Sub btnEditarOT_Click(sender As Object, e As EventArgs) Handles btnEditarOT.Click
         Dim mot As Long

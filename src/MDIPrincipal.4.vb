@@ -188,6 +188,10 @@ Partial Public Class MDIPrincipal
         FrmConsultaOCDetalles.Show()
     End Sub
 
+    Private Sub RecepcionDeGuiasToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RecepcionDeGuiasToolStripMenuItem.Click
+        FrmVerRecepcionOC.Show()
+    End Sub
+
     Private Sub GroupTaller2_Enter(sender As Object, e As EventArgs) Handles GroupTaller2.Enter
     End Sub
 

@@ -54,6 +54,7 @@ Partial Class MDIPrincipal
         Me.ProvicionDePagosMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.OdometroToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ValidarAutorizarPedidosToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ConsultaDeOCToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.RecursosHumanosToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
         Me.RegistroDePersonalToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.AsistenciaToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -519,6 +520,13 @@ Partial Class MDIPrincipal
         Me.ValidarAutorizarPedidosToolStripMenuItem.Name = "ValidarAutorizarPedidosToolStripMenuItem"
         Me.ValidarAutorizarPedidosToolStripMenuItem.Size = New System.Drawing.Size(261, 26)
         Me.ValidarAutorizarPedidosToolStripMenuItem.Text = "Validar/Autorizar Pedidos"
+        '
+        'ConsultaDeOCToolStripMenuItem
+        '
+        Me.mnutesoreria.DropDownItems.Add(Me.ConsultaDeOCToolStripMenuItem)
+        Me.ConsultaDeOCToolStripMenuItem.Name = "ConsultaDeOCToolStripMenuItem"
+        Me.ConsultaDeOCToolStripMenuItem.Size = New System.Drawing.Size(261, 26)
+        Me.ConsultaDeOCToolStripMenuItem.Text = "Consulta de OC"
         '
         'RecursosHumanosToolStripMenuItem1
         '

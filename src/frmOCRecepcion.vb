@@ -166,9 +166,8 @@ Public Class frmOCRecepcion
                         ' lower it in the right grid before saving.
                         Dim cantidadOC As Decimal = Convert.ToDecimal(filaOrigen.Cells("CantPendiente").Value) 'Cantidad Pendiente
                         Dim Dtc_id As Long = Convert.ToInt32(filaOrigen.Cells("DTOC_ID").Value)
-                        ' Convert.ToInt64 rounds half to even, so 12.50 becomes 12 and 13.50
-                        ' becomes 14. This whole number is what later goes into OCRDet_Precio.
-                        Dim Precio As Long = Convert.ToInt64(Convert.ToDecimal(filaOrigen.Cells("Precio").Value))
+                        ' The unit price, cents included, is what later goes into OCRDet_Precio.
+                        Dim Precio As Decimal = Convert.ToDecimal(filaOrigen.Cells("Precio").Value)
 
                         Dim nuevaFila As Integer = dgvarticulorecepcion.Rows.Add()
                         Dim fila As DataGridViewRow = dgvarticulorecepcion.Rows(nuevaFila)

@@ -301,6 +301,8 @@ BEGIN
     SET NOCOUNT ON
     INSERT INTO DetalleCompra (dtc_oc_id, dtc_art_id, dtc_vers_id, dtc_Precio, dtc_cantsol, dtc_cantcomp, dtc_detitem)
     VALUES (@oc_id, @art_id, @vers_id, @precio, @cantsol, @cantcomp, @detitem)
+    UPDATE Compras SET oc_monto = (SELECT SUM(dtc_Precio * dtc_cantsol) FROM DetalleCompra WHERE dtc_oc_id = @oc_id)
+    WHERE oc_id = @oc_id
 END
 GO
 
