@@ -133,7 +133,7 @@ Public Class FrmVerRecepcionOC
             Dim ocrId As Long
             ' With an empty grid CurrentCell is Nothing, and the Catch shows the error text
             ' instead.
-            ocrId = DataGridView1.Item("OCR_ID", DataGridView1.CurrentCell.RowIndex).Value
+            ocrId = DataGridView1.Item("OCR_id", DataGridView1.CurrentCell.RowIndex).Value
             Dim listapar As New List(Of SqlParameter) From {
                                         New SqlParameter("@OCR_id", ocrId)
                                          }

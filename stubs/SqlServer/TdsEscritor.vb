@@ -54,9 +54,11 @@ Public Class TdsEscritor
         datos.Write(b, 0, b.Length)
     End Sub
 
-    ' B_VARCHAR: length in characters (one byte), then UCS-2.
+    ' B_VARCHAR: length in characters (one byte), then UCS-2. A name (e.g. of an unaliased expression
+    ' column) is cut to the 128 characters of an identifier, so the length fits its byte.
     Public Sub TextoCorto(s As String)
         If s Is Nothing Then s = ""
+        If s.Length > 128 Then s = s.Substring(0, 128)
         Octeto(s.Length)
         Crudo(Encoding.Unicode.GetBytes(s))
     End Sub

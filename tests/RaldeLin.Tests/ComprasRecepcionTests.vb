@@ -1,0 +1,234 @@
+Imports RaldeLin
+
+''' <summary>Receptions of authorized OCs, their processing into stock, the supplier invoice and the OC detail query.</summary>
+<Collection("Programa")>
+Public Class ComprasRecepcionTests
+    Implements IDisposable
+
+    Public Sub New()
+        IngresarAdmin()
+        Limpiar()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CerrarTodo()
+    End Sub
+
+    ' An authorized OC of one line (2 units at 12.50) for a new bus.
+    Private Function OCAutorizada(ByRef art As Integer, Optional tipo As String = "Compra") As Integer
+        Dim bus = "V" & Nuevo()
+        CrearOT(bus)
+        art = CrearArticulo("Manguera " & bus)
+        Dim oc = CrearOC(bus, CrearProveedor("Mangueras " & bus), "OC-AUTORIZADO", {art, 2, 12.5D, 0})
+        Ejecutar("update Compras set oc_fechaautoriza=@p0, oc_tipopedido=@p1 where oc_id=@p2", Now.Date, tipo, oc)
+        Return oc
+    End Function
+
+    Private Function AbrirRecepciones() As FrmVerRecepcionOC
+        Ejecutar(Sub() Principal.RecepcionDeGuiasToolStripMenuItem.PerformClick())
+        Dim v = Forma(Of FrmVerRecepcionOC)()
+        Ejecutar(Sub()
+                     v.CboAlmacen.SelectedValue = 8
+                     v.btnConsultar.PerformClick()
+                 End Sub)
+        Return v
+    End Function
+
+    <Fact>
+    Public Sub SeRecibeParteDeUnaOCAutorizada()
+        Dim art As Integer
+        Dim oc = OCAutorizada(art)
+        Dim v = AbrirRecepciones()
+        Lanzar(Sub() v.BtnAgregar.PerformClick())
+        Dim r = Forma(Of frmOCRecepcion)()
+        Ejecutar(Sub()
+                     r.cmbOrdenCompra.SelectedValue = oc
+                     r.BtnVerOC.PerformClick()
+                 End Sub)
+        Assert.Equal("Almacen-Lima", Leer(Function() r.lbAlmacensugerido.Text))
+        Assert.Equal(1, Leer(Function() Filas(r.dgvArticulosOC)))
+        Ejecutar(Sub()
+                     r.dgvArticulosOC.Rows(0).Cells("Seleccionar").Value = True
+                     r.BtnEnviar.PerformClick()
+                 End Sub)
+        Assert.Contains("Artículos seleccionados transferidos correctamente.", Mensajes)
+        Ejecutar(Sub()
+                     r.dgvarticulorecepcion.Rows(0).Cells("Cant_Recibida").Value = 1D
+                     r.TxtSerie.Text = "G001"
+                     r.TxtDocumento.Text = "4567"
+                     r.TxtNroventa.Text = "12"
+                     r.cmbAlmacen.SelectedValue = 8
+                     r.txtObservacion.Text = "Llego la mitad"
+                     r.btnGuardar.PerformClick()
+                 End Sub)
+        Esperar(Function() Not r.Visible)
+        Dim c = Consultar("select ocr_alm_id, ocr_doc_serie, ocr_doc_numero, ocr_notaventa, ocr_procesado, ocr_id from OCRecepcion where ocr_oc_id=@p0", oc).Rows(0)
+        Assert.Equal({"8", "G001", "4567", "12", "False"}, {CStr(c(0)), CStr(c(1)), CStr(c(2)), CStr(c(3)), CStr(c(4))})
+        Dim d = Consultar("select ocrd_art_id, ocrd_cantrecibida, ocrd_precio from OCRecepcionDetalle where ocrd_ocr_id=@p0", c(5)).Rows(0)
+        Assert.Equal(art, CInt(d(0)))
+        Assert.Equal(1D, CDec(d(1)))
+        Assert.Equal(12.5D, CDec(d(2)))                        ' the price keeps its cents
+    End Sub
+
+    <Fact>
+    Public Sub LasRecepcionesSeProcesanAlStockSeDetallanYSeExportan()
+        Dim art, art2 As Integer
+        Dim oc = OCAutorizada(art)
+        Dim servicio = OCAutorizada(art2, "Servicio")
+        For Each o In {oc, servicio}
+            Ejecutar("insert into OCRecepcion (ocr_oc_id, ocr_fecha, ocr_alm_id, ocr_us_id, ocr_doc_serie, ocr_doc_numero) values (@p0, @p1, 8, 1, 'G002', '77')", o, Now.Date)
+            Ejecutar("insert into OCRecepcionDetalle (ocrd_ocr_id, ocrd_art_id, ocrd_cantrecibida, ocrd_precio, ocrd_dtc_id) select max(ocr_id), @p0, 2, 12.5, 0 from OCRecepcion", If(o = oc, art, art2))
+        Next
+        Dim ocr = CInt(Escalar("select ocr_id from OCRecepcion where ocr_oc_id=@p0", oc))
+        Dim v = AbrirRecepciones()
+        Dim procesar = Sub(id As Integer)
+                           Respuestas.Enqueue(DialogResult.Yes)
+                           Ejecutar(Sub()
+                                        Elegir(v.DataGridView1, "OCR_id", id)
+                                        Evento(v.DataGridView1, "OnCellContentClick", New DataGridViewCellEventArgs(v.DataGridView1.Columns("Accion").Index, v.DataGridView1.CurrentCell.RowIndex))
+                                    End Sub)
+                       End Sub
+        procesar(ocr)
+        Assert.Equal(1, CInt(Escalar("select count(*) from OCRecepcion where ocr_id=@p0 and ocr_procesado=1 and ocr_usuarioProceso=@p1", ocr, modgen.xus_id)))
+        Dim inv = Consultar("select inv_alm_id, inv_tipoInv_id, inv_cantidad, inv_precio from Inventario where inv_doc_id=@p0 and inv_art_id=@p1", oc, art).Rows(0)
+        Assert.Equal({8, 1}, {CInt(inv(0)), CInt(inv(1))})
+        Assert.Equal({2D, 12.5D}, {CDec(inv(2)), CDec(inv(3))})
+        Assert.Equal(2D, CDec(Escalar("select ArtAlm_stock from ArticuloAlmacen where ArtAlm_Art_id=@p0 and ArtAlm_Alm_id=8", art)))
+        Assert.Equal("Procesado", Leer(Function() CStr(v.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(f) CInt(f.Cells("OCR_id").Value) = ocr).Cells("EstadoRecepcion").Value)))
+
+        ' A service reception is only marked processed; a processed one is refused.
+        Dim ocrServicio = CInt(Escalar("select ocr_id from OCRecepcion where ocr_oc_id=@p0", servicio))
+        procesar(ocrServicio)
+        Assert.Equal(1, CInt(Escalar("select count(*) from OCRecepcion where ocr_id=@p0 and ocr_procesado=1", ocrServicio)))
+        Assert.Equal(0, CInt(Escalar("select count(*) from Inventario where inv_doc_id=@p0", servicio)))
+        Limpiar()
+        procesar(ocr)
+        Assert.Contains("Este registro ya fue procesado.", Mensajes)
+        Assert.Equal(1, CInt(Escalar("select count(*) from Inventario where inv_doc_id=@p0", oc)))
+
+        ' Double-click shows the received articles; Exportar writes the list.
+        Ejecutar(Sub()
+                     Elegir(v.DataGridView1, "OCR_id", ocr)
+                     Evento(v.DataGridView1, "OnDoubleClick", EventArgs.Empty)
+                 End Sub)
+        Assert.True(Leer(Function() v.Frame1.Visible))
+        Assert.Equal(1, Leer(Function() Filas(v.DgvORdetalles)))
+        Dim antes = Libros()
+        Ejecutar(Sub() v.btnExportar.PerformClick())
+        Assert.Equal(antes + 1, Libros())
+        Dim libro = UltimoLibro()
+        Assert.Contains("Registro de Recepciones", libro)
+        Assert.Contains("Mangueras ", libro)
+    End Sub
+
+    <Fact>
+    Public Sub SeRegistraLaFacturaDeUnaOCDesdeLaLista()
+        Dim art As Integer
+        Dim oc = OCAutorizada(art)
+        Ejecutar("insert into CCostos (cc_id, cc_nombre, cc_estado) select max(cc_id)+1, @p0, 'Activo' from CCostos", "Flota " & oc)
+        Ejecutar("update Compras set oc_Cc_id=(select cc_id from CCostos where cc_nombre=@p0) where oc_id=@p1", "Flota " & oc, oc)
+        Ejecutar(Sub() Principal.BtnOrdenes.PerformClick())
+        Dim o = Forma(Of FrmOrdenDeCompra)()
+        Ejecutar(Sub()
+                     o.btnAutorizada.PerformClick()
+                     Elegir(o.DataGridView1, "oc_id", oc)
+                     o.btnFacturar.PerformClick()
+                 End Sub)
+        Dim n = Forma(Of FrmNuevoCompra)()
+        Assert.Equal("Flota " & oc, Leer(Function() n.cboCentroCosto.Text))
+        Assert.Equal(1, Leer(Function() n.ListView1.Items.Count))
+        Assert.Equal(25.0, Val(Leer(Function() n.txtMonto.Text)))
+        ' Dropping the shown line takes its amount off the total.
+        Respuestas.Enqueue(DialogResult.Yes)
+        Ejecutar(Sub()
+                     n.ListView1.Items(0).Selected = True
+                     Evento(n.ListView1, "OnDoubleClick", EventArgs.Empty)
+                 End Sub)
+        Assert.Equal(0.0, Val(Leer(Function() n.txtMonto.Text)))
+        Ejecutar(Sub()
+                     n.DtFechaCompra.Value = Now.Date
+                     n.cboTipoDoc.Text = "Factura"
+                     n.txtSerieFactura.Text = "F001"
+                     n.txtNroFactura.Text = "889"
+                     n.txtNroGuia.Text = "G-55"
+                     n.cboTipomoneda.Text = "Soles"
+                     n.btnGuardar.PerformClick()
+                 End Sub)
+        Assert.Contains("Registros de Compra Actualizada Correctamente", Mensajes)
+        Dim c = Consultar("select oc_estado, oc_tipodoc_id, oc_docserie, oc_doccorrelativo, oc_guia, oc_fechacompra from Compras where oc_id=@p0", oc).Rows(0)
+        Assert.Equal({"COMPRA", "1", "F001", "889", "G-55"}, {CStr(c(0)), CStr(c(1)), CStr(c(2)), CStr(c(3)), CStr(c(4))})
+        Assert.Equal(Now.Date, CDate(c(5)).Date)
+        Assert.False(Leer(Function() n.Visible))
+    End Sub
+
+    <Fact>
+    Public Sub LaFacturaExigeFechaValidaTipoDeCambioYAvisaSiYaEsCompra()
+        Dim art As Integer
+        Dim oc = OCAutorizada(art)
+        Ejecutar("update Compras set oc_fechasol=@p0 where oc_id=@p1", Now.Date.AddDays(-2), oc)
+        Ejecutar(Sub() Principal.RegistrarComrprasToolStripMenuItem.PerformClick())
+        Dim n = Forma(Of FrmNuevoCompra)()
+        Ejecutar(Sub()
+                     n.txtCorrelativoOC.Text = CStr(oc)
+                     n.btnbuscarOC.PerformClick()
+                     n.cboTipoDoc.Text = "Factura"
+                     n.DtFechaCompra.Value = Now.Date.AddDays(-3)
+                     n.btnGuardar.PerformClick()
+                     n.DtFechaCompra.Value = Now.Date.AddDays(1)
+                     n.btnGuardar.PerformClick()
+                     n.DtFechaCompra.Value = Now.Date
+                     n.cboTipomoneda.Text = "Dolares"
+                     n.txtTC.Text = ""
+                     n.btnGuardar.PerformClick()
+                 End Sub)
+        Assert.Equal({"La Fecha de compra no puede ser menor a la Fecha Solicitada", "La Fecha de compra no puede ser mayor a la Fecha Actual", "Debe indicar el valor de tipo de cambio"}, Mensajes.ToArray())
+        Assert.Equal("OC-AUTORIZADO", Escalar("select oc_estado from Compras where oc_id=@p0", oc))
+
+        ' Searching an OC already registered asks before loading its invoice for a change.
+        Ejecutar("update Compras set oc_estado='COMPRA', oc_fechacompra=@p0, oc_tipodoc_id=2, oc_docserie='B001', oc_doccorrelativo='55', oc_guia='G1', OC_tc=0 where oc_id=@p1", Now.Date, oc)
+        Limpiar()
+        Respuestas.Enqueue(DialogResult.Yes)
+        Ejecutar(Sub() n.btnbuscarOC.PerformClick())
+        Assert.Contains("La ORDEN DE COMPRA ya fue registrado como compra, desea modificarla ?", Mensajes)
+        Assert.Equal("B001", Leer(Function() n.txtSerieFactura.Text))
+        Assert.Equal("Boleta", Leer(Function() n.cboTipoDoc.Text))
+    End Sub
+
+    <Fact>
+    Public Sub LaConsultaDeOCFiltraPorFechasProveedorYEstadoYSeExporta()
+        Dim art As Integer
+        Dim oc = OCAutorizada(art)
+        Dim prov = CStr(Escalar("select Proveedor from V_Compras where oc_id=@p0", oc))
+        Dim provId = CInt(Escalar("select oc_prov_id from Compras where oc_id=@p0", oc))
+        Ejecutar(Sub() Principal.ComprasToolStripMenuItem.PerformClick())
+        Dim q = Forma(Of FrmConsultaOCDetalles)()
+        Ejecutar(Sub()
+                     q.DtFechaInicio.Value = Now.Date.AddDays(-5)
+                     q.DTFechaFin.Value = Now.Date
+                     q.TxtProveedor.Text = prov & "|" & provId
+                     q.Cboestado.Text = "OC-AUTORIZADO"
+                     q.btnConsultar.PerformClick()
+                 End Sub)
+        Assert.Equal(1, Leer(Function() Filas(q.DataGridView1)))
+        Assert.Equal(CStr(oc), Leer(Function() CStr(q.DataGridView1.Rows(0).Cells("NroOC").Value)))
+        Dim antes = Libros()
+        Ejecutar(Sub() q.btnExportar.PerformClick())
+        Assert.Equal(antes + 1, Libros())
+        Assert.Contains("Manguera ", UltimoLibro())
+
+        ' Another state finds nothing; a range over 30 days and a supplier typed without its id are refused.
+        Ejecutar(Sub()
+                     q.Cboestado.Text = "OC-Anulada"
+                     q.btnConsultar.PerformClick()
+                 End Sub)
+        Assert.Equal(0, Leer(Function() Filas(q.DataGridView1)))
+        Ejecutar(Sub()
+                     q.DtFechaInicio.Value = Now.Date.AddDays(-40)
+                     q.btnConsultar.PerformClick()
+                     q.DtFechaInicio.Value = Now.Date
+                     q.TxtProveedor.Text = prov
+                     q.btnConsultar.PerformClick()
+                 End Sub)
+        Assert.Equal({"El rango de fechas no puede exceder los 30 días.", "Se seleccionó mal el Proveedor. Debe tener el formato: ID | Nombre"}, Mensajes.ToArray())
+    End Sub
+End Class
