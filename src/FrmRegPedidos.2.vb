@@ -93,12 +93,12 @@ Partial Public Class FrmRegPedidos
         ' requested. Other areas always exclude ANULADO, so cancelled requests are listed only
         ' here.
         If xlocal = "Sistemas" Or xlocal = "Operaciones" Or xlocal = "Logistica" Then
-            cad = "Select ped_id,fechasol,ccostos,unidad,placa,nomtaller,empsol,estado,importancia,usuariosol,TPedido,DTFormapago,NroCompra from v_Pedidos WHERE estado='" & Replace(estado, "'", "''") & "'  order by fechasol desc,1 desc "
+            cad = "Select ped_id,fechasol,ccostos,unidad,placa,nomtaller,empsol,estado,importancia,usuariosol,TPedido,DTFormapago,NroCompra,Observacion from v_Pedidos WHERE estado IN ('" & Replace(estado, "'", "''") & "'" & If(estado = "ANULADO OC", ",'ANULADO'", "") & ")  order by fechasol desc,1 desc "
         ElseIf xloc_id = 2 Then
-            cad = "Select ped_id,fechasol,ccostos,unidad,placa,nomtaller,empsol,estado,importancia,usuariosol,TPedido,DTFormapago,NroCompra from v_Pedidos where Estado <>'ANULADO' AND estado='" & Replace(estado, "'", "''") & "' and (nomtaller='" & Replace(xlocal, "'", "''") & "' OR  NOMTALLER='Taller-Lurin' OR  NOMTALLER='Taller-PtePiedra') order by fechasol desc,1 desc "
+            cad = "Select ped_id,fechasol,ccostos,unidad,placa,nomtaller,empsol,estado,importancia,usuariosol,TPedido,DTFormapago,NroCompra,Observacion from v_Pedidos where Estado <>'ANULADO' AND estado='" & Replace(estado, "'", "''") & "' and (nomtaller='" & Replace(xlocal, "'", "''") & "' OR  NOMTALLER='Taller-Lurin' OR  NOMTALLER='Taller-PtePiedra') order by fechasol desc,1 desc "
             CboCOperaciones.Enabled = False
         Else
-            cad = "Select ped_id,fechasol,ccostos,unidad,placa,nomtaller,empsol,estado,importancia,usuariosol,TPedido,DTFormapago,NroCompra from v_Pedidos where Estado <>'ANULADO' AND estado='" & Replace(estado, "'", "''") & "' and nomtaller='" & Replace(xlocal, "'", "''") & "' order by fechasol desc,1 desc "
+            cad = "Select ped_id,fechasol,ccostos,unidad,placa,nomtaller,empsol,estado,importancia,usuariosol,TPedido,DTFormapago,NroCompra,Observacion from v_Pedidos where Estado <>'ANULADO' AND estado='" & Replace(estado, "'", "''") & "' and nomtaller='" & Replace(xlocal, "'", "''") & "' order by fechasol desc,1 desc "
             CboCOperaciones.Enabled = False
         End If
         cls.LLenarGridview(DgvPedidos, cad)
@@ -210,10 +210,9 @@ Partial Public Class FrmRegPedidos
                     cls.GuardarDatos("sppedidostaller_update " & cad)
                 End If
             End If
-            ' The row position is taken before the reload so the same row can be reselected. It is
-            ' 0 when the list was empty.
-            If DgvPedidos.Rows.Count > 0 Then pos = DgvPedidos.CurrentRow.Index
+            ' After the reload the saved request's row is reselected.
             cargardata1(xestado)
+            pos = DgvPedidos.Rows.Cast(Of DataGridViewRow).First(Function(f) f.Cells(0).Value = xped_id).Index
             DgvPedidos.Rows(pos).Selected = True
             DgvPedidos.CurrentCell = DgvPedidos.Rows(pos).Cells(0)
             DgvPedidos.Rows(pos).Selected = True

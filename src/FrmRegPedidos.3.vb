@@ -8,6 +8,7 @@ Partial Public Class FrmRegPedidos
     Inherits System.Windows.Forms.Form
 
     Private Sub DgvPedidos_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DgvPedidos.SelectionChanged
+        If DgvPedidos.CurrentCell Is Nothing Then Exit Sub
         Try
             BtnModifica.Enabled = True
             BtnNuevo.Enabled = True
@@ -23,7 +24,7 @@ Partial Public Class FrmRegPedidos
             TxtPrecio.Text = ""
             TxtDetItem.Text = ""
             ' Columns are read by position: 0 is the order id, 1 the date, 2 to 6 the cost centre,
-            ' unit, plate, area and requester, and 11 the observation. Reordering the grid columns
+            ' unit, plate, area and requester; the observation by name. Reordering the grid columns
             ' breaks this mapping.
             TxtId.Text = DgvPedidos(0, DgvPedidos.CurrentCell.RowIndex).Value
             TxtOT.Text = DgvPedidos.Item("ot", DgvPedidos.CurrentCell.RowIndex).Value
@@ -33,7 +34,7 @@ Partial Public Class FrmRegPedidos
             CboPlaca.Text = DgvPedidos(4, DgvPedidos.CurrentCell.RowIndex).Value
             CboCOperaciones.Text = DgvPedidos(5, DgvPedidos.CurrentCell.RowIndex).Value
             CboSolicita.Text = DgvPedidos(6, DgvPedidos.CurrentCell.RowIndex).Value
-            TxtObservacion.Text = DgvPedidos(11, DgvPedidos.CurrentCell.RowIndex).Value
+            TxtObservacion.Text = DgvPedidos.Item("Observacion", DgvPedidos.CurrentCell.RowIndex).Value
             Dim lblimport As String = DgvPedidos(10, DgvPedidos.CurrentCell.RowIndex).Value
             BtnModifica.Enabled = True
             ' Every selection change reloads items and purchases for the order and repaints every
@@ -51,7 +52,8 @@ Partial Public Class FrmRegPedidos
         If xnivel = 1 Then Exit Sub
         Dim xcolumn As String = DgvDetPedidos.Columns(e.ColumnIndex).Name
         Dim xid As String
-        xid = DgvDetPedidos(1, DgvDetPedidos.CurrentCell.RowIndex).Value
+        xid = DgvDetPedidos.Item("id", DgvDetPedidos.CurrentCell.RowIndex).Value
+        If xcolumn <> "confirm" Then Exit Sub
         If xcolumn = "confirm" Then
             Dim estado As String
             estado = DgvDetPedidos.Item("estadodetalle", DgvDetPedidos.CurrentCell.RowIndex).Value
@@ -80,7 +82,7 @@ Partial Public Class FrmRegPedidos
 
     Private Sub DgvDetPedidos_DoubleClick(sender As Object, e As EventArgs) Handles DgvDetPedidos.DoubleClick
         Dim ddd As Long
-        ddd = DgvDetPedidos(1, DgvDetPedidos.CurrentCell.RowIndex).Value
+        ddd = DgvDetPedidos.Item("id", DgvDetPedidos.CurrentCell.RowIndex).Value
         ' Only items still in Pedido, Cotizacion or Solicita are deleted; items in any other state
         ' stay. No confirmation is asked.
         cad = "DELETE dtpedidostaller  where  (dtp_estado='Pedido' or dtp_estado='Cotizacion' or dtp_estado='Solicita') and dTP_id=" & ddd
@@ -137,7 +139,7 @@ Partial Public Class FrmRegPedidos
         End Try
     End Sub
     Private Sub pintarimportancia()
-        ' Column 8 holds the priority text and column 10 the type. Rows with any other priority
+        ' Column 8 holds the priority text and TPedido the type. Rows with any other priority
         ' text keep their previous fore colour, while the back colour is always reset.
         For Each fila As DataGridViewRow In DgvPedidos.Rows
             If fila.Cells(8).Value = "Normal" Then
@@ -147,7 +149,7 @@ Partial Public Class FrmRegPedidos
             ElseIf fila.Cells(8).Value = "Alto" Then
                 fila.DefaultCellStyle.ForeColor = Color.Red
             End If
-            If fila.Cells(10).Value = "Servicio" Then
+            If fila.Cells("TPedido").Value = "Servicio" Then
                 fila.DefaultCellStyle.BackColor = Color.LightCyan
             Else
                 fila.DefaultCellStyle.BackColor = Color.White

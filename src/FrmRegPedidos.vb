@@ -6,18 +6,17 @@ Partial Public Class FrmRegPedidos
     Private components As System.ComponentModel.IContainer
 
     ''' <summary>
-    ''' This field stays Nothing until some code assigns it, so any call made through it before then
-    ''' throws a NullReferenceException. A class-level Dim is Private, and each form instance keeps
-    ''' its own value across all of its event handlers.
+    ''' A class-level Dim is Private, and each form instance keeps its own value across all of its
+    ''' event handlers.
     ''' </summary>
-    Dim cls As clsBd
+    Dim cls As New clsBd
     Dim cad As String
     ''' <summary>
-    ''' Both flags start as False in every new instance of the form. Anything that reads them before
-    ''' they are set sees False, not an unknown state.
+    ''' xnew starts as False and xnew2 as True in every new instance of the form, so the first "<<"
+    ''' inserts a line.
     ''' </summary>
     Dim xnew As Boolean
-    Dim xnew2 As Boolean
+    Dim xnew2 As Boolean = True
     ''' <summary>
     ''' These strings start as Nothing, not as an empty string. The VB = operator treats Nothing as
     ''' equal to "", but calling a member such as Length or Trim on them before assignment throws.

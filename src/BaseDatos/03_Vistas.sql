@@ -519,7 +519,7 @@ SELECT p.ped_id, p.ped_fecha AS fechasol, ISNULL(cc.cc_nombre, '') AS CCostos, I
        p.ped_tipopedido AS TPedido, ISNULL(p.ped_observacion, '') AS Observacion, p.PED_MONTO AS Monto,
        ISNULL(e.emp_apellidos + ', ' + e.emp_nombres, '') AS EmpSol, ISNULL(p.ped_usuario, '') AS UsuarioSol,
        ISNULL((SELECT TOP 1 c3.Oc_dtformapago FROM dbo.Compras c3 WHERE c3.oc_ped_id = p.ped_id), '') AS DTFormapago,
-       (SELECT MAX(c4.oc_id) FROM dbo.Compras c4 WHERE c4.oc_ped_id = p.ped_id) AS NroCompra,
+       p.ped_ot_id AS NroCompra,
        p.ped_estado AS Estado,
        CASE p.ped_importancia WHEN 3 THEN 'Alto' WHEN 2 THEN 'Medio' ELSE 'Normal' END AS importancia
 FROM dbo.PedidosTaller p

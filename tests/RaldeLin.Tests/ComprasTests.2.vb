@@ -232,3 +232,238 @@ Public Class ComprasRecepcionTests
         Assert.Equal({"El rango de fechas no puede exceder los 30 días.", "Se seleccionó mal el Proveedor. Debe tener el formato: ID | Nombre"}, Mensajes.ToArray())
     End Sub
 End Class
+
+''' <summary>Old flow: workshop requests (PedidosTaller) with their lines, states and the state report.</summary>
+<Collection("Programa")>
+Public Class ComprasPedidosTallerTests
+    Implements IDisposable
+
+    Public Sub New()
+        IngresarAdmin()
+        Limpiar()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CerrarTodo()
+    End Sub
+
+    ' A bus with its corporate cost centre, an open OT and a mechanic who may request.
+    Private Function Unidad(ByRef ot As Integer, ByRef solicita As String, ByRef ccosto As String) As String
+        Dim n = Nuevo()
+        Dim bus = "W" & n
+        ot = CrearOT(bus)
+        ccosto = "Cliente " & n
+        Ejecutar("insert into ClienteCorporativo (clicorp_id, clicorp_nombre) values (@p0, @p1)", n, ccosto)
+        Ejecutar("insert into CcostoCliCorp (ccclicorp_id, ccclicorp_clicorp_id, ccclicorp_loc_id) values (@p0, @p0, 5)", n)
+        Ejecutar("insert into CCBUS (ccbus_cc_id, ccbus_bus_id, ccbus_FechaIng) select @p0, bus_id, @p1 from T_Buses where bus_nro=@p2", n, Now.Date, bus)
+        If CInt(Escalar("select count(*) from T_CARGOS where carg_id=1")) = 0 Then Ejecutar("insert into T_CARGOS (carg_id, carg_nombre) values (1, 'MECANICO')")
+        Ejecutar("insert into T_EMPLEADOS (emp_id, emp_apellidos, emp_nombres, emp_estado, emp_local_id, emp_carg_id) values (@p0, @p1, 'Taller', 'ACTIVO', 5, 1)", n, "Mecanico" & n)
+        solicita = "Mecanico" & n & ", Taller"
+        Return bus
+    End Function
+
+    Private Function AbrirPedidos() As FrmRegPedidos
+        Ejecutar(Sub() Principal.RegistroPedidosToolStripMenuItem.PerformClick())
+        Return Forma(Of FrmRegPedidos)()
+    End Function
+
+    Private Function CrearPedido(bus As String, estado As String, Optional ot As Integer = 0) As Integer
+        Dim id = CInt(Escalar("select isnull(max(ped_id),0)+1 from PedidosTaller"))
+        Ejecutar("exec sppedidostaller_insert @p0, @p1, @p2, 1, (select bus_id from T_Buses where bus_nro=@p3), 5, 1, 'Sistemas', 'admin', 'Compra', 'Anterior', @p4", id, ot, Now.AddDays(-1), bus, estado)
+        Return id
+    End Function
+
+    <Fact>
+    Public Sub SeRegistraUnPedidoDelTallerYQuedaSeleccionado()
+        Dim ot As Integer, solicita As String = "", ccosto As String = ""
+        Dim otro = "X" & Nuevo()
+        CrearOT(otro)
+        Dim bus = Unidad(ot, solicita, ccosto)
+        CrearPedido(otro, "PREPEDIDO")
+        CrearPedido(otro, "PREPEDIDO")
+        Dim f = AbrirPedidos()
+        Ejecutar(Sub()
+                     f.BtnSolicita.PerformClick()
+                     f.DgvPedidos.CurrentCell = f.DgvPedidos.Rows(1).Cells(0)
+                     f.BtnNuevo.PerformClick()
+                     f.CboUnidad.SelectedIndex = f.CboUnidad.FindStringExact(bus)
+                 End Sub)
+        Assert.Equal("PL-" & bus, Leer(Function() f.CboPlaca.Text))
+        Assert.Equal(ccosto, Leer(Function() f.CboCostos.Text))
+        Ejecutar(Sub()
+                     f.TxtOT.Text = CStr(ot)
+                     f.CboCOperaciones.Text = "Taller-Lima"
+                     f.CboSolicita.Text = solicita
+                     f.TxtObservacion.Text = "Frenos delanteros"
+                     f.BtnGuarda.PerformClick()
+                 End Sub)
+        Dim id = CInt(Escalar("select max(ped_id) from PedidosTaller"))
+        Dim p = Consultar("select ped_estado, ped_ot_id, ped_observacion, ped_loc_id, ped_emp_id, Ped_cc_id from PedidosTaller where ped_id=@p0", id).Rows(0)
+        Assert.Equal({"PREPEDIDO", CStr(ot), "Frenos delanteros", "5"}, {CStr(p(0)), CStr(p(1)), CStr(p(2)), CStr(p(3))})
+        Assert.Equal(CInt(Escalar("select ccclicorp_id from v_CcostoCliCorp where clicorp_nombre=@p0", ccosto)), CInt(p(5)))
+        ' The header shows the request just saved, with its observation.
+        Assert.Equal(CStr(id), Leer(Function() f.TxtId.Text))
+        Assert.Equal("Frenos delanteros", Leer(Function() f.TxtObservacion.Text))
+
+        ' Without an observation nothing is saved.
+        Ejecutar(Sub()
+                     f.BtnNuevo.PerformClick()
+                     f.CboUnidad.SelectedIndex = f.CboUnidad.FindStringExact(bus)
+                     f.TxtOT.Text = CStr(ot)
+                     f.CboCOperaciones.Text = "Taller-Lima"
+                     f.CboSolicita.Text = solicita
+                     f.BtnGuarda.PerformClick()
+                 End Sub)
+        Assert.Contains("Datos Incompletos", Mensajes)
+        Assert.Equal(id, CInt(Escalar("select max(ped_id) from PedidosTaller")))
+    End Sub
+
+    <Fact>
+    Public Sub LasLineasDelPedidoSeAgreganEditanConfirmanYBorranYSeCargaElKit()
+        Dim ot As Integer, solicita As String = "", ccosto As String = ""
+        Dim bus = Unidad(ot, solicita, ccosto)
+        Dim id = CrearPedido(bus, "PREPEDIDO", ot)
+        Dim art = CrearArticulo("Zapata " & bus)
+        Dim kit = CrearArticulo("Filtro kit " & bus)
+        Ejecutar("insert into ModeloArticulo (modart_mod_id, modart_art_id, modart_pm_id, modart_cantidad) values (1, @p0, 1, 3)", kit)
+        Dim f = AbrirPedidos()
+        Ejecutar(Sub()
+                     f.BtnSolicita.PerformClick()
+                     Elegir(f.DgvPedidos, "nrocompra", id)
+                     f.BtnModifica.PerformClick()
+                     f.TxtCodigo.Text = CStr(art)
+                     f.TxtCantidad.Text = "4"
+                     f.TxtPrecio.Text = "15.5"
+                     f.TxtDetItem.Text = "eje delantero"
+                     f.BtnAdd.PerformClick()
+                 End Sub)
+        Dim linea = CInt(Escalar("select dtp_id from DTPedidostaller where dtp_ped_id=@p0 and dtp_art_id=@p1", id, art))
+        Assert.Equal(15.5D, CDec(Escalar("select dtp_Precio from DTPedidostaller where dtp_id=@p0", linea)))
+        ' Click the line, change the quantity, "<<" again: the same line is updated.
+        Ejecutar(Sub()
+                     Elegir(f.DgvDetPedidos, "id", linea)
+                     Evento(f.DgvDetPedidos, "OnClick", EventArgs.Empty)
+                     f.TxtCantidad.Text = "6"
+                     f.BtnAdd.PerformClick()
+                 End Sub)
+        Assert.Equal(6D, CDec(Escalar("select dtp_cantsol from DTPedidostaller where dtp_id=@p0", linea)))
+        Assert.Equal(1, CInt(Escalar("select count(*) from DTPedidostaller where dtp_ped_id=@p0", id)))
+
+        ' Model + plan "Cargar" adds the kit.
+        Ejecutar(Sub()
+                     Evento(f.CboMant, "OnDropDown", EventArgs.Empty)
+                     f.CboMant.SelectedIndex = f.CboMant.FindStringExact("M")
+                     f.BtnCargar.PerformClick()
+                 End Sub)
+        Assert.Equal(3D, CDec(Escalar("select dtp_cantsol from DTPedidostaller where dtp_ped_id=@p0 and dtp_art_id=@p1", id, kit)))
+        Assert.Equal(2, Leer(Function() Filas(f.DgvDetPedidos)))
+
+        ' The "X" column toggles the clicked line Pedido <-> Solicita; other columns change nothing.
+        Dim clic = Sub(columna As String)
+                       Ejecutar(Sub()
+                                    Elegir(f.DgvDetPedidos, "id", linea)
+                                    Evento(f.DgvDetPedidos, "OnCellClick", New DataGridViewCellEventArgs(f.DgvDetPedidos.Columns(columna).Index, f.DgvDetPedidos.CurrentCell.RowIndex))
+                                End Sub)
+                   End Sub
+        clic("confirm")
+        Assert.Equal("Solicita", Escalar("select dtp_estado from DTPedidostaller where dtp_id=@p0", linea))
+        clic("articulo")
+        Assert.Equal("Solicita", Escalar("select dtp_estado from DTPedidostaller where dtp_id=@p0", linea))
+        clic("confirm")
+        Assert.Equal("Pedido", Escalar("select dtp_estado from DTPedidostaller where dtp_id=@p0", linea))
+        ' Double-click deletes that line only.
+        Ejecutar(Sub()
+                     Elegir(f.DgvDetPedidos, "id", linea)
+                     Evento(f.DgvDetPedidos, "OnDoubleClick", EventArgs.Empty)
+                 End Sub)
+        Assert.Equal({kit}, Consultar("select dtp_art_id from DTPedidostaller where dtp_ped_id=@p0", id).Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub ElPedidoPasaPorSusEstadosSeAnulaYSeRestaura()
+        Dim ot As Integer, solicita As String = "", ccosto As String = ""
+        Dim bus = Unidad(ot, solicita, ccosto)
+        Dim id = CrearPedido(bus, "PREPEDIDO", ot)
+        Dim vacio = CrearPedido(bus, "PREPEDIDO", ot)
+        Ejecutar("insert into FamiliaArt (fam_id, fam_nombre, fam_clas_id) select max(fam_id)+1, 'Servicio', 1 from FamiliaArt where not exists (select 1 from FamiliaArt where fam_nombre='Servicio')")
+        Dim serv = CrearArticulo("Rectificado " & bus, CInt(Escalar("select fam_id from FamiliaArt where fam_nombre='Servicio'")))
+        Ejecutar("exec spDtpedidos2_insert @p0, @p1, 80, 1, 0, ''", id, serv)
+        Dim f = AbrirPedidos()
+        Dim estado = Function(p As Integer) CStr(Escalar("select ped_estado + '/' + ped_tipopedido + '/' + cast(ped_importancia as varchar) from PedidosTaller where ped_id=@p0", p))
+        ' "PrePedido" list, priority Alto, "Enviar Pedido".
+        Ejecutar(Sub()
+                     f.BtnSolicita.PerformClick()
+                     Elegir(f.DgvPedidos, "nrocompra", id)
+                     f.OptAlto.PerformClick()
+                     Elegir(f.DgvPedidos, "nrocompra", id)
+                     f.BtnEnvPedido.PerformClick()
+                 End Sub)
+        Assert.Equal("PEDIDO/Servicio/3", estado(id))
+        ' A request with no lines can't be sent.
+        Ejecutar(Sub()
+                     Elegir(f.DgvPedidos, "nrocompra", vacio)
+                     f.BtnEnvPedido.PerformClick()
+                 End Sub)
+        Assert.Contains("Verificar Pedido", String.Join("|", Mensajes))
+        Assert.Equal("PREPEDIDO/Compra/1", estado(vacio))
+
+        ' Double-click cancels it; "Anulados" lists it; double-click there restores it.
+        Respuestas.Enqueue(DialogResult.Yes)
+        Ejecutar(Sub()
+                     Elegir(f.DgvPedidos, "nrocompra", vacio)
+                     Evento(f.DgvPedidos, "OnDoubleClick", EventArgs.Empty)
+                 End Sub)
+        Assert.Equal("ANULADO/Compra/1", estado(vacio))
+        Respuestas.Enqueue(DialogResult.Yes)
+        Ejecutar(Sub()
+                     f.BtnAnulado.PerformClick()
+                     Elegir(f.DgvPedidos, "nrocompra", vacio)
+                     Evento(f.DgvPedidos, "OnDoubleClick", EventArgs.Empty)
+                 End Sub)
+        Assert.Equal("PEDIDO/Compra/1", estado(vacio))
+
+        ' "Pedido" lists both; a request in process can't be cancelled; only Operaciones/Administracion approve.
+        Limpiar()
+        Dim sol = CrearPedido(bus, "SOLICITA", ot)
+        Ejecutar(Sub()
+                     f.BtnPedido.PerformClick()
+                     Elegir(f.DgvPedidos, "nrocompra", id)
+                     Evento(f.DgvPedidos, "OnDoubleClick", EventArgs.Empty)
+                     f.BtnRequiere.PerformClick()
+                     Elegir(f.DgvPedidos, "nrocompra", sol)
+                     f.BtnAprobar.PerformClick()
+                 End Sub)
+        Assert.Equal({"Este Pedido Pedido Ya Se Encuentra en Proceso!", "No tienes Autorizacion para Este Proceso"}, Mensajes.ToArray())
+        Assert.Equal("SOLICITA/Compra/1", estado(sol))
+    End Sub
+
+    <Fact>
+    Public Sub ElReporteDeEstadoDePedidosSeExporta()
+        Dim ot As Integer, solicita As String = "", ccosto As String = ""
+        Dim bus = Unidad(ot, solicita, ccosto)
+        Dim id = CrearPedido(bus, "PEDIDO", ot)
+        Dim art = CrearArticulo("Amortiguador " & bus)
+        Ejecutar("exec spDtpedidos2_insert @p0, @p1, 10, 2, 0, ''", id, art)
+        Dim f = AbrirPedidos()
+        Dim antes = Libros()
+        Ejecutar(Sub()
+                     f.BtnRepPedido.PerformClick()
+                     f.DtpDesde.Value = Now.Date.AddDays(-3)
+                     f.DtpHasta.Value = Now.Date
+                     f.ChkTodos.Checked = True
+                     f.ChkBuses.Checked = True
+                     f.BtnExpRep.PerformClick()
+                 End Sub)
+        Assert.Equal(antes + 1, Libros())
+        Assert.Contains("Amortiguador " & bus, UltimoLibro())
+        ' A range with no requests says so and writes nothing.
+        Ejecutar(Sub()
+                     f.BtnRepPedido.PerformClick()
+                     f.DtpDesde.Value = Now.Date.AddYears(-5)
+                     f.DtpHasta.Value = Now.Date.AddYears(-5)
+                     f.BtnExpRep.PerformClick()
+                 End Sub)
+        Assert.Contains("No se encuentran coincidencias", Mensajes)
+        Assert.Equal(antes + 1, Libros())
+    End Sub
+End Class
