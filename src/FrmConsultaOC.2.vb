@@ -7,6 +7,7 @@ Partial Public Class FrmConsultaOC
     ''' </summary>
     Private Sub FrmConsultaOC_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
+        xprocompra = "PENDIENTE"
         cargardgvpedido("OC", "PENDIENTE_OC")
 
         BtnAutorizar.Enabled = True

@@ -8,17 +8,17 @@ Partial Public Class FrmConsultaOC
               " and (prov_estado='AUTORIZADO' OR prov_estado ='CANCELADO') "
         ' Counts Contado provisions already due, for orders authorized from the picked moment up
         ' to one day later; a picker at 10:00 covers until 10:00 the next day.
-        Dim importe As Integer = cls.buscarDato(cad)
+        Dim importe As Double = cls.buscarDato(cad)
         LblImporteSH.Text = Format(importe, "#,###.00")
         ' Counts provisions whose due date equals the picked value exactly, for orders authorized
         ' up to that moment, whatever their payment form.
         cad = "select SUM(PROV_MONTO) from ProvisionPagos  where  prov_origen_id in (select oc_id from V_PedidosAutoriza where FechaAutoriza <= '" & DtpFecTotal.Value & "') " &
               " and PROV_Tpmoneda='SOLES'  and prov_fechavence  between '" & DtpFecTotal.Value & "'  and '" & DtpFecTotal.Value & "' " &
               " and (prov_estado='AUTORIZADO' OR prov_estado ='CANCELADO') "
-        Dim importea As Integer = cls.buscarDato(cad)
+        Dim importea As Double = cls.buscarDato(cad)
         LblImporteSA.Text = Format(importea, "#,###.00")
         ' The soles total is the sum of the two amounts above.
-        Dim totalimportesoles As Integer = importe + importea
+        Dim totalimportesoles As Double = importe + importea
         LblTotalSoles.Text = Format(totalimportesoles, "#,###.00")
         ''AUTORIZADOS CON VENCIMIENTO Y CONDICION "HOY" SON COMPRAS AUTORIZADOS POR SU INMEDIATO PAGO
         ''Importe de Autorizados Pagos Inmediatos Dolares
@@ -33,7 +33,7 @@ Partial Public Class FrmConsultaOC
               " and (prov_estado='AUTORIZADO' OR prov_estado ='CANCELADO') "
         importea = cls.buscarDato(cad)
         LblImporteDA.Text = Format(importea, "#,###.00")
-        Dim totalimportedolar As Integer = importe + importea
+        Dim totalimportedolar As Double = importe + importea
         LblTotalDolar.Text = Format(totalimportedolar, "#,###.00")
     End Sub
 
@@ -61,9 +61,6 @@ Partial Public Class FrmConsultaOC
       " Monto > 0 and  NroCuotas > 0 and Sede<>'' and CCostos<>'' and (estado='" & estado1 & "' OR estado='" & estado2 & "' OR  estado='REGISTRADO'  OR  estado='FACTURADO'" &
       "  OR ( estado='" & estado3 & "' AND FechaAutoriza > '19000101'))  order by fechasol desc"
         cls.LLenarGridview(DgvPedidos, cad)
-        ' Replaces xprocompra with the state of the current request row; an empty result leaves no
-        ' current cell and this line throws.
-        xprocompra = DgvPedidos.Item("estadoped", DgvPedidos.CurrentCell.RowIndex).Value
     End Sub
     Private Sub BtnAutorizadas_Click(sender As Object, e As EventArgs) Handles BtnAutorizadas.Click
         BtnAnular.Text = "Anular OC:::"

@@ -302,6 +302,7 @@ Partial Public Class FrmConsultaOC
 
 
     Private Sub DgvDetPedidos_SelectionChanged(sender As Object, e As EventArgs) Handles DgvDetPedidos.SelectionChanged
+        If DgvDetPedidos.CurrentCell Is Nothing Then Exit Sub
         TxtDetItem.Text = DgvDetPedidos("detitem", DgvDetPedidos.CurrentCell.RowIndex).Value
     End Sub
 

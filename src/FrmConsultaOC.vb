@@ -79,11 +79,11 @@ Partial Public Class FrmConsultaOC
     ''' </summary>
     Public op As String
     ''' <summary>
-    ''' Dim at class level makes these fields Private to the form. Until assigned, cls and the
-    ''' strings are Nothing, not empty, and the Booleans are False, so a check that runs before they
-    ''' are set sees those defaults.
+    ''' Dim at class level makes these fields Private to the form. Until assigned, the strings are
+    ''' Nothing, not empty, and the Booleans are False, so a check that runs before they are set
+    ''' sees those defaults.
     ''' </summary>
-    Dim cls As clsBd
+    Dim cls As New clsBd
     Dim cad As String
     Dim xnew As Boolean
     Dim xproceso As String

@@ -699,7 +699,7 @@ SELECT p.ped_id AS NroPedido, c.oc_id AS Oc_id, p.ped_fecha AS Fechasol,
        ISNULL(b.bus_nro, '') AS Unidad, ISNULL(b.bus_placa, '') AS Placa, ISNULL(l.loc_nombre, '') AS NomTaller,
        ISNULL(c.oc_locallog, '') AS usuarioLog,
        CASE p.ped_importancia WHEN 3 THEN 'Alto' WHEN 2 THEN 'Medio' ELSE 'Normal' END AS Importancia,
-       p.ped_tipopedido AS TPedido, c.oc_id AS NroCompra, ISNULL(UPPER(c.oc_estado), p.ped_estado) AS Estado,
+       p.ped_tipopedido AS TPedido, p.ped_ot_id AS NroCompra, ISNULL(UPPER(c.oc_estado), p.ped_estado) AS Estado,
        ISNULL(c.oc_monto, p.PED_MONTO) AS Monto, 1 AS NroCuotas, ISNULL(pr.prov_nombre, '') AS Proveedor,
        ISNULL(c.oc_tipomoneda, '') AS Tipomoneda
 FROM dbo.PedidosTaller p

@@ -467,3 +467,96 @@ Public Class ComprasPedidosTallerTests
         Assert.Equal(antes + 1, Libros())
     End Sub
 End Class
+
+''' <summary>Old flow: the OC console that authorizes, annuls and recovers the OCs of workshop requests.</summary>
+<Collection("Programa")>
+Public Class ComprasConsultaOCTests
+    Implements IDisposable
+
+    Public Sub New()
+        IngresarAdmin()
+        Limpiar()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CerrarTodo()
+    End Sub
+
+    <Fact>
+    Public Sub LaConsolaAutorizaAnulaYRecuperaLaOCDeUnPedido()
+        Dim bus = "C" & Nuevo()
+        Dim ot = CrearOT(bus)
+        Dim art = CrearArticulo("Compresor " & bus)
+        Dim prov = CrearProveedor("Aire Bus " & bus)
+        Dim ped = CInt(Escalar("select isnull(max(ped_id),0)+1 from PedidosTaller"))
+        Ejecutar("exec sppedidostaller_insert @p0, @p1, @p2, 1, (select bus_id from T_Buses where bus_nro=@p3), 5, 1, 'Sistemas', 'admin', 'Compra', 'Compresor', 'OC'", ped, ot, Now.AddDays(-1), bus)
+        Ejecutar("insert into Compras (oc_ped_id, oc_bus_id, oc_Cc_id, oc_fechasol, oc_prov_id, oc_tipomoneda, oc_forma_id, Oc_dtformapago, oc_monto, oc_estado) select @p0, bus_id, 1, @p1, @p2, 'SOLES', 1, 'Contado', 150.5, 'OC' from T_Buses where bus_nro=@p3", ped, Now.AddDays(-1), prov, bus)
+        Dim oc = CInt(Escalar("select max(oc_id) from Compras"))
+        Ejecutar("insert into DTPEDIDOSTALLER (dtp_ped_id, dtp_art_id, dtp_Precio, dtp_cantsol, dtp_cantcomp, dtp_estado, dtp_oc) values (@p0, @p1, 150.5, 1, 1, 'OC', @p2)", ped, art, oc)
+        Ejecutar("insert into ProvisionPagos values ((select max(prov_id)+1 from ProvisionPagos), @p0, @p1, 'P-1', @p2, 0, 0, '', @p0, 'SOLES', 150.5, 'PENDIENTE', 0, '', 'PENDIENTE', 1, 'Contado', '')", Now.Date, oc, prov)
+        Dim estados = Function() CStr(Escalar("select c.oc_estado + '/' + p.ped_estado + '/' + d.dtp_estado + '/' + v.prov_estado from Compras c, PedidosTaller p, DTPEDIDOSTALLER d, ProvisionPagos v where c.oc_id=@p0 and p.ped_id=c.oc_ped_id and d.dtp_oc=c.oc_id and v.prov_origen_id=c.oc_id", oc))
+
+        Lanzar(Sub() Principal.ConsultaDeOCToolStripMenuItem.PerformClick())
+        Dim f = Forma(Of FrmConsultaOC)()
+        Dim conNotas = Sub(boton As Button, notas As String)
+                           Ejecutar(Sub()
+                                        Elegir(f.DgvPedidos, "ped_id", ped)
+                                        Elegir(f.DgvCompras, "oc_id", oc)
+                                        boton.PerformClick()
+                                        f.TxtNotasAdmin.Text = notas
+                                        f.BtnAceptar.PerformClick()
+                                    End Sub)
+                       End Sub
+        ' Pending list: the request, its OC and lines; authorize with a note.
+        Ejecutar(Sub() Elegir(f.DgvPedidos, "ped_id", ped))
+        Assert.Equal("OT: " & ot, Leer(Function() f.LblOT.Text))
+        Assert.Equal(1, Leer(Function() Filas(f.DgvCompras)))
+        Assert.Equal(1, Leer(Function() Filas(f.DgvDetPedidos)))
+        conNotas(f.BtnAutorizar, "Aprobado gerencia")
+        Assert.Equal("AUTORIZADO/AUTORIZADO/AUTORIZADO/AUTORIZADO", estados())
+        Dim c = Consultar("select oc_locallog, OC_empautoriza_id, oc_fechaautoriza from Compras where oc_id=@p0", oc).Rows(0)
+        Assert.Equal("Aprobado gerencia", c(0))
+        Assert.Equal(modgen.xus_id, CInt(c(1)))
+        Assert.Equal(Now.Date, CDate(c(2)).Date)
+        Assert.Equal("150.50", Leer(Function() f.LblImporteSH.Text))       ' the day's total keeps its cents
+
+        ' "Autorizadas" lists it; annulled (confirmed) it moves to "Anuladas", where it is recovered.
+        Ejecutar(Sub() f.BtnAutorizadas.PerformClick())
+        Respuestas.Enqueue(DialogResult.Yes)
+        conNotas(f.BtnAnular, "Proveedor sin stock")
+        Assert.Equal("ANULADO OC/ANULADO OC/ANULADO OC/ANULADO OC", estados())
+        Ejecutar(Sub() f.BtnAnuladas.PerformClick())
+        Respuestas.Enqueue(DialogResult.Yes)
+        conNotas(f.BtnAnular, "Recuperada")
+        Assert.Equal("OC/OC/OC/OC", estados())
+    End Sub
+
+    <Fact>
+    Public Sub SoloAlgunasSedesAutorizanOAnulan()
+        Dim bus = "D" & Nuevo()
+        Dim ot = CrearOT(bus)
+        Dim ped = CInt(Escalar("select isnull(max(ped_id),0)+1 from PedidosTaller"))
+        Ejecutar("exec sppedidostaller_insert @p0, @p1, @p2, 1, (select bus_id from T_Buses where bus_nro=@p3), 5, 1, 'Sistemas', 'admin', 'Compra', 'Puerta', 'OC'", ped, ot, Now.AddDays(-1), bus)
+        Ejecutar("insert into Compras (oc_ped_id, oc_bus_id, oc_Cc_id, oc_fechasol, oc_prov_id, oc_tipomoneda, oc_forma_id, Oc_dtformapago, oc_monto, oc_estado) select @p0, bus_id, 1, @p1, @p2, 'SOLES', 1, 'Contado', 90, 'OC' from T_Buses where bus_nro=@p3", ped, Now.AddDays(-1), CrearProveedor("Puertas " & bus), bus)
+        Dim oc = CInt(Escalar("select max(oc_id) from Compras"))
+        Dim emp = CrearEmpleado("Jefe" & bus, "MECANICA", "j" & bus, "Taller-Lima", 5)
+        Ingresar("u" & emp, "j" & bus)
+        Try
+            Lanzar(Sub() Principal.ConsultaDeOCToolStripMenuItem.PerformClick())
+            Dim f = Forma(Of FrmConsultaOC)()
+            Ejecutar(Sub()
+                         Elegir(f.DgvPedidos, "ped_id", ped)
+                         Elegir(f.DgvCompras, "oc_id", oc)
+                         f.BtnAutorizar.PerformClick()
+                         f.BtnAceptar.PerformClick()
+                         f.BtnAnular.PerformClick()
+                         f.BtnAceptar.PerformClick()
+                     End Sub)
+            Assert.Equal({"USUARIO NO PERMITIDO PARA AUTORIZAR OC", "USUARIO NO PERMITIDO PARA ANULAR OC"}, Mensajes.ToArray())
+            Assert.Equal("OC", Escalar("select oc_estado from Compras where oc_id=@p0", oc))
+            CerrarTodo()
+        Finally
+            IngresarAdmin()
+        End Try
+    End Sub
+End Class
