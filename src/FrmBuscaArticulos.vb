@@ -55,7 +55,8 @@ Public Class FrmBuscaArticulos
     End Sub
 
     Private Sub DataGridView1_DoubleClick(sender As Object, e As EventArgs) Handles DataGridView1.DoubleClick
-        elegir()
+        ' Picked after the grid has finished handling the double-click, since picking closes the form.
+        BeginInvoke(New MethodInvoker(AddressOf elegir))
     End Sub
 
     Private Sub DataGridView1_KeyDown(sender As Object, e As KeyEventArgs) Handles DataGridView1.KeyDown

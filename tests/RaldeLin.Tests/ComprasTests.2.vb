@@ -560,3 +560,100 @@ Public Class ComprasConsultaOCTests
         End Try
     End Sub
 End Class
+
+''' <summary>The purchasing helper forms: supplier master, article search, request status view.</summary>
+<Collection("Programa")>
+Public Class ComprasMaestrosTests
+    Implements IDisposable
+
+    Public Sub New()
+        IngresarAdmin()
+        Limpiar()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CerrarTodo()
+    End Sub
+
+    <Fact>
+    Public Sub SeRegistraUnProveedorYLaOCLoOfrece()
+        Dim nombre = "Importadora " & Nuevo()
+        Lanzar(Sub() Principal.ProveedoresMenuItem.PerformClick())
+        Dim p = Forma(Of FrmProveedor)()
+        Ejecutar(Sub()
+                     p.BtnNuevo.PerformClick()
+                     p.TxtNombre.Text = nombre
+                     p.TxtRuc.Text = "20555666777"
+                     p.BtnGuardar.PerformClick()
+                 End Sub)
+        Assert.Contains("Registro guardado", Mensajes)
+        Assert.Equal("20555666777/Activo", Escalar("select prov_doc + '/' + prov_estado from Proveedores where prov_nombre=@p0", nombre))
+        ' The same name again, or none, is refused.
+        Limpiar()
+        Ejecutar(Sub()
+                     p.BtnNuevo.PerformClick()
+                     p.TxtNombre.Text = nombre
+                     p.BtnGuardar.PerformClick()
+                     p.TxtNombre.Text = ""
+                     p.BtnGuardar.PerformClick()
+                 End Sub)
+        Assert.Equal({"Ya existe un proveedor con ese nombre o RUC", "Ingrese la razon social del proveedor (sin el caracter |)"}, Mensajes.ToArray())
+        Cerrar(p)
+
+        ' From a new OC, "..." opens the master; the supplier list is re-read on return.
+        Dim otro = "Distribuidora " & Nuevo()
+        Ejecutar(Sub() Principal.BtnOrdenes.PerformClick())
+        Dim o = Forma(Of FrmOrdenDeCompra)()
+        Lanzar(Sub() o.btnNuevaOC.PerformClick())
+        Dim g = Forma(Of FrmGenerarOC)()
+        Lanzar(Sub() g.btnProv.PerformClick())
+        Esperar(Function() Abiertos().OfType(Of FrmProveedor).Any(Function(f) f.Visible))
+        p = Leer(Function() Abiertos().OfType(Of FrmProveedor).First())
+        Ejecutar(Sub()
+                     p.BtnNuevo.PerformClick()
+                     p.TxtNombre.Text = otro
+                     p.BtnGuardar.PerformClick()
+                     p.Close()
+                 End Sub)
+        Esperar(Function() g.cboProveedor.Items.Contains(otro))
+    End Sub
+
+    <Fact>
+    Public Sub ElArticuloSeBuscaParaElPedidoYSeVeElEstadoDelPedido()
+        Dim bus = "B" & Nuevo()
+        Dim ot = CrearOT(bus)
+        Dim art = CrearArticulo("Retrovisor " & bus, precio:=45.5D)
+        Dim ped = CInt(Escalar("select isnull(max(ped_id),0)+1 from PedidosTaller"))
+        Ejecutar("exec sppedidostaller_insert @p0, @p1, @p2, 1, (select bus_id from T_Buses where bus_nro=@p3), 5, 1, 'Sistemas', 'admin', 'Compra', 'Espejos', 'PREPEDIDO'", ped, ot, Now, bus)
+        Ejecutar("exec spDtpedidos2_insert @p0, @p1, 45.5, 2, 0, ''", ped, art)
+        Ejecutar("insert into Compras (oc_ped_id, oc_fechasol, oc_prov_id, oc_monto, oc_estado) values (@p0, @p1, @p2, 91, 'OC')", ped, Now, CrearProveedor("Espejos " & bus))
+        Ejecutar(Sub() Principal.RegistroPedidosToolStripMenuItem.PerformClick())
+        Dim f = Forma(Of FrmRegPedidos)()
+        ' Double-click on the article code opens the search; double-click on a row brings it back.
+        Ejecutar(Sub()
+                     f.BtnSolicita.PerformClick()
+                     Elegir(f.DgvPedidos, "nrocompra", ped)
+                     f.BtnModifica.PerformClick()
+                     Evento(f.TxtCodigo, "OnDoubleClick", EventArgs.Empty)
+                 End Sub)
+        Dim b = Forma(Of FrmBuscaArticulos)()
+        Ejecutar(Sub()
+                     b.TxtBuscar.Text = "Retrovisor " & bus
+                     Evento(b.DataGridView1, "OnDoubleClick", EventArgs.Empty)
+                 End Sub)
+        Esperar(Function() Not b.Visible)
+        Assert.Equal({CStr(art), "Retrovisor " & bus, "45.5"}, Leer(Function() {f.TxtCodigo.Text, f.TxtArticulos.Text, f.TxtPrecio.Text}))
+
+        ' "Ver Pedidos..." shows the request with its OC and lines.
+        Ejecutar(Sub() f.BtnPedidos.PerformClick())
+        Dim v = Forma(Of FrmEstadoOrden)()
+        Ejecutar(Sub()
+                     v.TxtPedido.Text = CStr(ped)
+                     v.BtnVer.PerformClick()
+                 End Sub)
+        Assert.Equal(1, Leer(Function() Filas(v.DgvPedidos)))
+        Assert.Equal("PREPEDIDO", Leer(Function() CStr(v.DgvPedidos.Rows(0).Cells("Estado").Value)))
+        Assert.Equal(1, Leer(Function() Filas(v.DgvCompras)))
+        Assert.Equal(1, Leer(Function() Filas(v.DgvDetalle)))
+    End Sub
+End Class
