@@ -656,4 +656,41 @@ Public Class ComprasMaestrosTests
         Assert.Equal(1, Leer(Function() Filas(v.DgvCompras)))
         Assert.Equal(1, Leer(Function() Filas(v.DgvDetalle)))
     End Sub
+
+    <Fact>
+    Public Sub UnaCompraSinRucSeConfirmaConSuDocumento()
+        Dim bus = "Z" & Nuevo()
+        Dim ot = CrearOT(bus)
+        Dim art = CrearArticulo("Pintura " & bus)
+        Dim prov = CInt(Escalar("select isnull(max(prov_id),0)+1 from Proveedores"))
+        Ejecutar("insert into Proveedores (prov_id, prov_nombre, prov_doc) values (@p0, @p1, '10443')", prov, "Ferreteria " & bus)
+        Dim ped = CInt(Escalar("select isnull(max(ped_id),0)+1 from PedidosTaller"))
+        Ejecutar("exec sppedidostaller_insert @p0, @p1, @p2, 1, (select bus_id from T_Buses where bus_nro=@p3), 5, 1, 'Sistemas', 'admin', 'Compra', 'Pintura', 'AUTORIZADO'", ped, ot, Now, bus)
+        Ejecutar("insert into Compras (oc_ped_id, oc_Cc_id, oc_fechasol, oc_prov_id, oc_monto, oc_estado) values (@p0, 1, @p1, @p2, 60, 'AUTORIZADO')", ped, Now.AddDays(-1), prov)
+        Dim oc = CInt(Escalar("select max(oc_id) from Compras"))
+        Ejecutar("insert into DTPEDIDOSTALLER (dtp_ped_id, dtp_art_id, dtp_Precio, dtp_cantsol, dtp_cantcomp, dtp_estado, dtp_oc) values (@p0, @p1, 20, 3, 3, 'AUTORIZADO', @p2)", ped, art, oc)
+        Ejecutar(Sub()
+                     Principal.RegFacturasToolStripMenuItem.PerformClick()
+                     RaldeLin.My.MyProject.Forms.FrmIngAlmacen.BtnVer.PerformClick()
+                     Elegir(RaldeLin.My.MyProject.Forms.FrmIngAlmacen.DgvPedidos, "NroCom", oc)
+                     RaldeLin.My.MyProject.Forms.FrmIngAlmacen.BtnRendicion.PerformClick()
+                 End Sub)
+        Dim v = Forma(Of FrmValidacionPedido)()
+        Assert.Equal("Ferreteria " & bus, Leer(Function() v.LblProveedor.Text))
+        ' Both the document and (for goods not yet received) the warehouse are required.
+        Ejecutar(Sub() v.BtnConfirma.PerformClick())
+        Assert.Contains("FALTAN DATOS: TIPO Y NRO DE DOCUMENTO", Mensajes)
+        Respuestas.Enqueue(DialogResult.Yes)
+        Ejecutar(Sub()
+                     v.CboDocumento.Text = "Boleta"
+                     v.TxtDocumento.Text = "B-12"
+                     v.CboAlmacen.Text = "Almacen-Lima"
+                     v.BtnConfirma.PerformClick()
+                 End Sub)
+        Assert.Contains("Compra confirmada", Mensajes)
+        Assert.Equal("SUSTENTADO/B-12", Escalar("select oc_estado + '/' + OC_factura from Compras where oc_id=@p0", oc))
+        Assert.Equal(3D, CDec(Escalar("select inv_cantidad from Inventario where inv_doc_id=@p0 and inv_art_id=@p1 and inv_tipoInv_id=1", oc, art)))
+        Assert.Equal(3D, CDec(Escalar("select ArtAlm_stock from ArticuloAlmacen where ArtAlm_Art_id=@p0 and ArtAlm_Alm_id=8", art)))
+        Assert.Equal("REGISTRADO", Escalar("select dtp_estado from DTPEDIDOSTALLER where dtp_oc=@p0", oc))
+    End Sub
 End Class
