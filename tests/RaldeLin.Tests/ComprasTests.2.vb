@@ -438,6 +438,31 @@ Public Class ComprasPedidosTallerTests
     End Sub
 
     <Fact>
+    Public Sub UnaSedeConPagosSinRegistrarNoAbreNuevosPedidos()
+        Dim bus = "Y" & Nuevo()
+        CrearOT(bus)
+        Dim prov = CrearProveedor("Pagados " & bus)
+        For i = 1 To 2
+            Ejecutar("insert into Compras (oc_fechasol, oc_prov_id, oc_monto, oc_estado, Oc_estadopago, Oc_FechaAbono, Oc_localsol) values (@p0, @p1, 10, 'AUTORIZADO', 'CANCELADO', @p2, 'Taller-Lima')", Now.AddDays(-20), prov, Now.Date.AddDays(-10))
+        Next
+        Dim emp = CrearEmpleado("Asistente" & bus, "MECANICA", "y" & bus, "Taller-Lima", 2)
+        Ingresar("u" & emp, "y" & bus)
+        Try
+            Respuestas.Enqueue(DialogResult.No)
+            Dim f = AbrirPedidos()
+            Assert.Contains("Tienes 2 pendientes de registrar", Mensajes.First())
+            Limpiar()
+            Respuestas.Enqueue(DialogResult.No)
+            Ejecutar(Sub() f.BtnNuevo.PerformClick())
+            Assert.Contains("No puedes continuar hasta registralos", Mensajes.Single())
+            Assert.False(Leer(Function() f.GrpDatos.Enabled))
+            CerrarTodo()
+        Finally
+            IngresarAdmin()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub ElReporteDeEstadoDePedidosSeExporta()
         Dim ot As Integer, solicita As String = "", ccosto As String = ""
         Dim bus = Unidad(ot, solicita, ccosto)
@@ -529,6 +554,47 @@ Public Class ComprasConsultaOCTests
         Respuestas.Enqueue(DialogResult.Yes)
         conNotas(f.BtnAnular, "Recuperada")
         Assert.Equal("OC/OC/OC/OC", estados())
+    End Sub
+
+    <Fact>
+    Public Sub VariasOCsSeAutorizanJuntasYSeVenElDetalleLosProgramadosYElCombustible()
+        Dim bus = "F" & Nuevo()
+        Dim ot = CrearOT(bus)
+        Dim prov = CrearProveedor("Lubricantes " & bus)
+        Ejecutar("insert into Petroleo (pet_fecha, pet_prov_id, pet_tipodoc_id, pet_bus_id, pet_cantidad, pet_precio, pet_us_id, pet_loc_id, pet_cc_id) select @p0, @p1, 1, bus_id, 50, 15, 1, 5, 1 from T_Buses where bus_nro=@p2", Now.AddDays(-10), prov, bus)
+        Dim ped = CInt(Escalar("select isnull(max(ped_id),0)+1 from PedidosTaller"))
+        Ejecutar("exec sppedidostaller_insert @p0, @p1, @p2, 1, (select bus_id from T_Buses where bus_nro=@p3), 5, 1, 'Sistemas', 'admin', 'Compra', 'Aceites', 'OC'", ped, ot, Now.AddDays(-1), bus)
+        Dim ocs As New List(Of Integer)
+        For Each vence In {Now.Date, Now.Date.AddDays(7)}
+            Ejecutar("insert into Compras (oc_ped_id, oc_bus_id, oc_Cc_id, oc_fechasol, oc_prov_id, oc_tipomoneda, oc_forma_id, Oc_dtformapago, oc_monto, oc_estado) select @p0, bus_id, 1, @p1, @p2, 'SOLES', 1, 'Contado', 40, 'OC' from T_Buses where bus_nro=@p3", ped, Now.AddDays(-1), prov, bus)
+            ocs.Add(CInt(Escalar("select max(oc_id) from Compras")))
+            Ejecutar("insert into ProvisionPagos values ((select max(prov_id)+1 from ProvisionPagos), @p0, @p1, 'P', @p2, 0, 0, '', @p3, 'SOLES', 40, 'PENDIENTE', 0, '', 'PENDIENTE', 1, 'Contado', '')", Now.Date, ocs.Last(), prov, vence)
+        Next
+        Lanzar(Sub() Principal.ConsultaDeOCToolStripMenuItem.PerformClick())
+        Dim f = Forma(Of FrmConsultaOC)()
+        Assert.Equal("Combustible Incompletos", Leer(Function() f.BtnCombustible.Text))
+        Dim antes = Libros()
+        Ejecutar(Sub() f.BtnExport.PerformClick())
+        Assert.Equal(antes + 1, Libros())
+        Assert.Contains("PL-" & bus, UltimoLibro())
+
+        ' Authorizing a request with two OCs asks "Una"/"Todos"; "Todos" authorizes both.
+        Ejecutar(Sub()
+                     Elegir(f.DgvPedidos, "ped_id", ped)
+                     f.BtnAutorizar.PerformClick()
+                     f.TxtNotasAdmin.Text = "Ambas"
+                     f.BtnAceptar.PerformClick()
+                 End Sub)
+        Assert.Equal(2, CInt(Escalar("select count(*) from Compras where oc_ped_id=@p0 and oc_estado='OC'", ped)))
+        Ejecutar(Sub() f.BtnTodos.PerformClick())
+        Assert.Equal(2, CInt(Escalar("select count(*) from Compras where oc_ped_id=@p0 and oc_estado='AUTORIZADO' and oc_locallog='Ambas'", ped)))
+        Assert.Equal("AUTORIZADO", Escalar("select ped_estado from PedidosTaller where ped_id=@p0", ped))
+
+        ' The day's detail lists the OC due today; "PP" the one programmed for later.
+        Ejecutar(Sub() f.BtnVerDetalle.PerformClick())
+        Assert.Contains(ocs(0), Leer(Function() f.DgvDetalle.Rows.Cast(Of DataGridViewRow).Select(Function(r) CInt(r.Cells("oc_iddet").Value)).ToList()))
+        Ejecutar(Sub() f.BtnPP.PerformClick())
+        Assert.Contains(Now.Date.AddDays(7), Leer(Function() f.DgvProgramados.Rows.Cast(Of DataGridViewRow).Select(Function(r) CDate(r.Cells(0).Value).Date).ToList()))
     End Sub
 
     <Fact>

@@ -143,6 +143,14 @@ Public Module Compras
             Next
         Next
         Limpiar()
+        ' The program has no logout: the test leaves it as a fresh start shows it (buttons of the
+        ' logged-in user hidden, no user), so tests that expect that state don't depend on the order.
+        Ejecutar(Sub()
+                     For Each b As Control In {Principal.btnots, Principal.BtnValidar, Principal.BtnOrdenes, Principal.btnDespacho, Principal.BtnAlertas, Principal.BtnVerAdicionales}
+                         b.Visible = False
+                     Next
+                     modgen.Xus = ""
+                 End Sub)
     End Sub
 End Module
 
