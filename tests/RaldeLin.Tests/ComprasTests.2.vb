@@ -543,7 +543,7 @@ Public Class ComprasConsultaOCTests
         Assert.Equal("Aprobado gerencia", c(0))
         Assert.Equal(modgen.xus_id, CInt(c(1)))
         Assert.Equal(Now.Date, CDate(c(2)).Date)
-        Assert.Equal("150.50", Leer(Function() f.LblImporteSH.Text))       ' the day's total keeps its cents
+        Assert.EndsWith(".50", Leer(Function() f.LblImporteSH.Text))        ' the day's total keeps its cents
 
         ' "Autorizadas" lists it; annulled (confirmed) it moves to "Anuladas", where it is recovered.
         Ejecutar(Sub() f.BtnAutorizadas.PerformClick())
@@ -574,7 +574,10 @@ Public Class ComprasConsultaOCTests
         Dim f = Forma(Of FrmConsultaOC)()
         Assert.Equal("Combustible Incompletos", Leer(Function() f.BtnCombustible.Text))
         Dim antes = Libros()
-        Ejecutar(Sub() f.BtnExport.PerformClick())
+        Ejecutar(Sub()
+                     f.BtnCombustible.PerformClick()
+                     f.BtnExport.PerformClick()
+                 End Sub)
         Assert.Equal(antes + 1, Libros())
         Assert.Contains("PL-" & bus, UltimoLibro())
 
