@@ -519,7 +519,7 @@ SELECT p.ped_id, p.ped_fecha AS fechasol, ISNULL(cc.cc_nombre, '') AS CCostos, I
        p.ped_tipopedido AS TPedido, ISNULL(p.ped_observacion, '') AS Observacion, p.PED_MONTO AS Monto,
        ISNULL(e.emp_apellidos + ', ' + e.emp_nombres, '') AS EmpSol, ISNULL(p.ped_usuario, '') AS UsuarioSol,
        ISNULL((SELECT TOP 1 c3.Oc_dtformapago FROM dbo.Compras c3 WHERE c3.oc_ped_id = p.ped_id), '') AS DTFormapago,
-       (SELECT MAX(c4.oc_id) FROM dbo.Compras c4 WHERE c4.oc_ped_id = p.ped_id) AS NroCompra,
+       p.ped_ot_id AS NroCompra,
        p.ped_estado AS Estado,
        CASE p.ped_importancia WHEN 3 THEN 'Alto' WHEN 2 THEN 'Medio' ELSE 'Normal' END AS importancia
 FROM dbo.PedidosTaller p
@@ -699,7 +699,7 @@ SELECT p.ped_id AS NroPedido, c.oc_id AS Oc_id, p.ped_fecha AS Fechasol,
        ISNULL(b.bus_nro, '') AS Unidad, ISNULL(b.bus_placa, '') AS Placa, ISNULL(l.loc_nombre, '') AS NomTaller,
        ISNULL(c.oc_locallog, '') AS usuarioLog,
        CASE p.ped_importancia WHEN 3 THEN 'Alto' WHEN 2 THEN 'Medio' ELSE 'Normal' END AS Importancia,
-       p.ped_tipopedido AS TPedido, c.oc_id AS NroCompra, ISNULL(UPPER(c.oc_estado), p.ped_estado) AS Estado,
+       p.ped_tipopedido AS TPedido, p.ped_ot_id AS NroCompra, ISNULL(UPPER(c.oc_estado), p.ped_estado) AS Estado,
        ISNULL(c.oc_monto, p.PED_MONTO) AS Monto, 1 AS NroCuotas, ISNULL(pr.prov_nombre, '') AS Proveedor,
        ISNULL(c.oc_tipomoneda, '') AS Tipomoneda
 FROM dbo.PedidosTaller p
