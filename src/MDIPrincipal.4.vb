@@ -184,8 +184,16 @@ Partial Public Class MDIPrincipal
         FrmControlLlantas.Show()
     End Sub
 
+    Private Sub ProfundidadLlantasToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ProfundidadLlantasToolStripMenuItem.Click
+        FrmControlProfundidadLlantas.Show()
+    End Sub
+
     Private Sub ComprasToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ComprasToolStripMenuItem.Click
         FrmConsultaOCDetalles.Show()
+    End Sub
+
+    Private Sub RecepcionDeGuiasToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RecepcionDeGuiasToolStripMenuItem.Click
+        FrmVerRecepcionOC.Show()
     End Sub
 
     Private Sub GroupTaller2_Enter(sender As Object, e As EventArgs) Handles GroupTaller2.Enter

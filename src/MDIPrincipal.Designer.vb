@@ -54,6 +54,7 @@ Partial Class MDIPrincipal
         Me.ProvicionDePagosMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.OdometroToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ValidarAutorizarPedidosToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ConsultaDeOCToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.RecursosHumanosToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
         Me.RegistroDePersonalToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.AsistenciaToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -124,6 +125,7 @@ Partial Class MDIPrincipal
         Me.CostoMantenimientoXUnidadToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.AbastecimientoDeCombustibleToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ControlLlantasToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ProfundidadLlantasToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolsMenu = New System.Windows.Forms.ToolStripMenuItem()
         Me.OptionsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.CtrlAlertasToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -521,6 +523,13 @@ Partial Class MDIPrincipal
         Me.ValidarAutorizarPedidosToolStripMenuItem.Size = New System.Drawing.Size(261, 26)
         Me.ValidarAutorizarPedidosToolStripMenuItem.Text = "Validar/Autorizar Pedidos"
         '
+        'ConsultaDeOCToolStripMenuItem
+        '
+        Me.mnutesoreria.DropDownItems.Add(Me.ConsultaDeOCToolStripMenuItem)
+        Me.ConsultaDeOCToolStripMenuItem.Name = "ConsultaDeOCToolStripMenuItem"
+        Me.ConsultaDeOCToolStripMenuItem.Size = New System.Drawing.Size(261, 26)
+        Me.ConsultaDeOCToolStripMenuItem.Text = "Consulta de OC"
+        '
         'RecursosHumanosToolStripMenuItem1
         '
         Me.RecursosHumanosToolStripMenuItem1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.RegistroDePersonalToolStripMenuItem, Me.AsistenciaToolStripMenuItem})
@@ -912,7 +921,7 @@ Partial Class MDIPrincipal
         '
         'ReportesToolStripMenuItem
         '
-        Me.ReportesToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SalidaDeRepuestosToolStripMenuItem, Me.SalidaRepuestosGeneralToolStripMenuItem, Me.ReporteDeOTsToolStripMenuItem, Me.ProyeccionConsumoD2ToolStripMenuItem, Me.CostoMantenimientoXUnidadToolStripMenuItem, Me.AbastecimientoDeCombustibleToolStripMenuItem, Me.ControlLlantasToolStripMenuItem})
+        Me.ReportesToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SalidaDeRepuestosToolStripMenuItem, Me.SalidaRepuestosGeneralToolStripMenuItem, Me.ReporteDeOTsToolStripMenuItem, Me.ProyeccionConsumoD2ToolStripMenuItem, Me.CostoMantenimientoXUnidadToolStripMenuItem, Me.AbastecimientoDeCombustibleToolStripMenuItem, Me.ControlLlantasToolStripMenuItem, Me.ProfundidadLlantasToolStripMenuItem})
         Me.ReportesToolStripMenuItem.Name = "ReportesToolStripMenuItem"
         Me.ReportesToolStripMenuItem.Size = New System.Drawing.Size(82, 24)
         Me.ReportesToolStripMenuItem.Text = "Reportes"
@@ -958,6 +967,12 @@ Partial Class MDIPrincipal
         Me.ControlLlantasToolStripMenuItem.Name = "ControlLlantasToolStripMenuItem"
         Me.ControlLlantasToolStripMenuItem.Size = New System.Drawing.Size(303, 26)
         Me.ControlLlantasToolStripMenuItem.Text = "Control llantas"
+        '
+        'ProfundidadLlantasToolStripMenuItem
+        '
+        Me.ProfundidadLlantasToolStripMenuItem.Name = "ProfundidadLlantasToolStripMenuItem"
+        Me.ProfundidadLlantasToolStripMenuItem.Size = New System.Drawing.Size(303, 26)
+        Me.ProfundidadLlantasToolStripMenuItem.Text = "Profundidad de llantas"
         '
         'ToolsMenu
         '
