@@ -46,7 +46,7 @@ Public Class FrmRegPagos
                 & " and getdate() >= FechaVcto " _
                 & "order by FechaProvision desc,1 desc"
         cls.LLenarGridview(DgvProvision, cad)
-        DgvProvision.Columns("monto").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        DgvProvision.Columns("Monto").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         ' Users cannot add rows, so RowCount is the number of loaded records.
         LblRegistros.Text = DgvProvision.RowCount
         Call verselecion()
@@ -300,7 +300,7 @@ Public Class FrmRegPagos
                 & " and getdate() >= FechaVcto " _
                 & "order by FechaProvision desc,1 desc"
         cls.LLenarGridview(DgvProvision, cad)
-        DgvProvision.Columns("monto").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        DgvProvision.Columns("Monto").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         LblRegistros.Text = DgvProvision.RowCount
         Call verselecion()
     End Sub
@@ -317,7 +317,7 @@ Public Class FrmRegPagos
                & "WHERE estado='AUTORIZADO' AND FormaPago='Letras' " _
                & " order by FechaProvision desc,1 desc"
         cls.LLenarGridview(DgvProvision, cad)
-        DgvProvision.Columns("monto").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        DgvProvision.Columns("Monto").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         LblRegistros.Text = DgvProvision.RowCount
         Call verselecion()
     End Sub
@@ -334,7 +334,7 @@ Public Class FrmRegPagos
                  & "WHERE estado='AUTORIZADO' AND FormaPago='Credito' " _
                  & " order by FechaProvision desc,1 desc"
         cls.LLenarGridview(DgvProvision, cad)
-        DgvProvision.Columns("monto").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        DgvProvision.Columns("Monto").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         LblRegistros.Text = DgvProvision.RowCount
         Call verselecion()
     End Sub
@@ -351,7 +351,7 @@ Public Class FrmRegPagos
                       & "WHERE estado='AUTORIZADO' " _
                       & "order by FechaProvision desc,1 desc"
         cls.LLenarGridview(DgvProvision, cad)
-        DgvProvision.Columns("monto").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        DgvProvision.Columns("Monto").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         LblRegistros.Text = DgvProvision.RowCount
         Call verselecion()
     End Sub
@@ -367,7 +367,7 @@ Public Class FrmRegPagos
                 & " from V_ProvisionPagos where estpago='CANCELADO'" _
                 & " order by FechaProvision desc,1 desc"
         cls.LLenarGridview(DgvProvision, cad)
-        DgvProvision.Columns("monto").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        DgvProvision.Columns("Monto").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         LblRegistros.Text = DgvProvision.RowCount
         Call verselecion()
     End Sub
@@ -450,14 +450,15 @@ Public Class FrmRegPagos
     End Sub
 
     Private Sub DgvProvision_SelectionChanged(sender As Object, e As EventArgs) Handles DgvProvision.SelectionChanged
-        LblId.Text = DgvProvision("id", DgvProvision.CurrentCell.RowIndex).Value
+        If DgvProvision.CurrentCell Is Nothing Then Exit Sub
+        LblId.Text = DgvProvision("Id", DgvProvision.CurrentCell.RowIndex).Value
         DTProvision.Value = CDate(DgvProvision("FechaProvision", DgvProvision.CurrentCell.RowIndex).Value)
         CboCCosto.Text = "" & DgvProvision("Ccostos", DgvProvision.CurrentCell.RowIndex).Value
         ' Setting the class first refills cborubro for that class, so the type text is assigned
         ' afterwards.
         CboClase.Text = "" & DgvProvision("CEgreso", DgvProvision.CurrentCell.RowIndex).Value
         cborubro.Text = "" & DgvProvision("TEgreso", DgvProvision.CurrentCell.RowIndex).Value
-        Dim xod As Integer = "" & DgvProvision("OrigenId", DgvProvision.CurrentCell.RowIndex).Value
+        Dim xod As Integer = "" & DgvProvision("Origenid", DgvProvision.CurrentCell.RowIndex).Value
         TxtMotivoOc.Text = cls.buscarDatostr("spcadena_articulos " & xod)
         TxtMotivoPed.Text = "" & DgvProvision("MotivoPed", DgvProvision.CurrentCell.RowIndex).Value
         LblNroPed.Text = "" & DgvProvision("NroPed", DgvProvision.CurrentCell.RowIndex).Value
@@ -500,7 +501,7 @@ Public Class FrmRegPagos
         Dim xct As Integer = 0
         Dim xsu As Double = 0
         For jl = 0 To DgvProvision.RowCount - 1
-            xidp = DgvProvision.Rows(jl).Cells("ID").Value
+            xidp = DgvProvision.Rows(jl).Cells("Id").Value
             xticm = CBool(DgvProvision.Rows(jl).Cells("EstChk").Value)
             If xticm = True Then
                 xct = xct + 1

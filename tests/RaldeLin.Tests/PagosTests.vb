@@ -41,8 +41,8 @@ Public Class PagosTests
 
     ''' <summary>A request and its purchase order; returns the OC id.</summary>
     Private Shared Function NuevaCompra(ped As Integer, prov As Integer, estado As String, forma As Integer, monto As Decimal) As Integer
-        Ejecutar("insert into PedidosTaller (ped_id, ped_fecha, ped_emp_id, ped_local, ped_estado) values (@p0, @p1, 8101, 'Sistemas', 'AUTORIZADO')", ped, Now)
-        Ejecutar("insert into Compras (oc_ped_id, oc_Cc_id, oc_fechasol, oc_prov_id, oc_forma_id, oc_monto, oc_estado, oc_fechaautoriza, OC_empautoriza_id, Oc_locAlm_id) values (@p0, 8101, @p1, @p2, @p3, @p4, @p5, @p1, 8101, 1)", ped, Now, prov, forma, monto, estado)
+        Ejecutar("insert into PedidosTaller (ped_id, ped_fecha, ped_emp_id, ped_local, ped_estado) values (@p0, @p1, 8101, 'Sistemas', 'AUTORIZADO')", ped, Now.AddDays(-1))
+        Ejecutar("insert into Compras (oc_ped_id, oc_Cc_id, oc_fechasol, oc_prov_id, oc_forma_id, oc_monto, oc_estado, oc_fechaautoriza, OC_empautoriza_id, Oc_locAlm_id) values (@p0, 8101, @p1, @p2, @p3, @p4, @p5, @p1, 8101, 1)", ped, Now.AddDays(-1), prov, forma, monto, estado)
         Return CInt(Escalar("select max(oc_id) from Compras"))
     End Function
 
@@ -101,7 +101,7 @@ Public Class PagosTests
     End Function
 
     Private Shared Function Valores(dgv As DataGridView, columna As String) As List(Of String)
-        Return dgv.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr("" & r.Cells(columna).Value)).ToList()
+        Return dgv.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr("" & r.Cells(columna).Value)).ToList()
     End Function
 
     ''' <summary>Cells (A1 → text) of the sheet holding data in the newest workbook exported since the mark.</summary>
@@ -283,7 +283,8 @@ Public Class PagosTests
     <Fact>
     Public Sub SoloLosNiveles5y10AbrenLaProvisionDePagos()
         DatosBase()
-        Ejecutar("insert into T_Privempleado (emp_id, priv_usuario, priv_clave, priv_local, priv_nivel, priv_loc_id) values (8101, 'pagos3', 'clave-3', 'Sistemas', 3, 1)")
+        Ejecutar("insert into T_EMPLEADOS (emp_id, emp_apellidos, emp_nombres, emp_estado) values (8102, 'Consulta', 'Pagos', 'Activo')")
+        Ejecutar("insert into T_Privempleado (emp_id, priv_usuario, priv_clave, priv_local, priv_nivel, priv_loc_id) values (8102, 'pagos3', 'clave-3', 'Sistemas', 3, 1)")
         Try
             Ingresar("pagos3", "clave-3")
             Assert.Equal(3, modgen.xnivel)
@@ -407,7 +408,8 @@ Public Class PagosTests
     <Fact>
     Public Sub LaMultiConsultaBuscaYExportaLasCompras()
         DatosBase()
-        Dim oc = NuevaCompra(8161, 8101, "AUTORIZADO", 1, 118)
+        Ejecutar("insert into Proveedores (prov_id, prov_nombre, prov_doc, prov_estado) values (8103, 'PROVEEDOR CONSULTAS SAC', '20181000003', 'Activo')")
+        Dim oc = NuevaCompra(8161, 8103, "AUTORIZADO", 1, 118)
         Ejecutar("insert into Articulos (art_codigo, art_nombre, art_fam_id) values ('PG-8161', 'ACEITE PAGOS', 1)")
         Dim art = CInt(Escalar("select max(art_id) from Articulos"))
         Ejecutar("insert into DetalleCompra (dtc_oc_id, dtc_art_id, dtc_Precio, dtc_cantsol, dtc_cantcomp) values (@p0, @p1, 59, 2, 2)", oc, art)
@@ -416,10 +418,10 @@ Public Class PagosTests
             Ejecutar(Sub()
                          frm.DtpInicio.Value = Today.AddDays(-1)
                          frm.DtpFin.Value = Today
-                         frm.CboProveedor.SelectedItem = "PROVEEDOR PAGOS SAC"
+                         frm.CboProveedor.SelectedItem = "PROVEEDOR CONSULTAS SAC"
                          frm.BtnBuscar.PerformClick()
                      End Sub)
-            Assert.Equal(Ruc1, Leer(Function() frm.TxtRuc.Text))
+            Assert.Equal("20181000003", Leer(Function() frm.TxtRuc.Text))
             Assert.Equal({oc.ToString()}, Leer(Function() Valores(frm.DgvConsulta, "NroOrden")))
             Assert.Equal({"ACEITE PAGOS"}, Leer(Function() Valores(frm.DgvCredito, "Articulo")))
             Assert.Equal({"ACEITE PAGOS"}, Leer(Function() Valores(frm.DgvDetConsulta, "Articulo")))
