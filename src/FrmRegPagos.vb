@@ -225,6 +225,7 @@ Public Class FrmRegPagos
     End Sub
 
     Private Sub BtnModificar_Click(sender As Object, e As EventArgs) Handles BtnModificar.Click
+        xnew = False
         GrpFecha.Enabled = True
         GrpDatos.Enabled = True
         GrpCuenta.Enabled = True

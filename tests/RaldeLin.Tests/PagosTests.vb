@@ -78,15 +78,19 @@ Public Class PagosTests
                  End Sub)
     End Sub
 
-    ''' <summary>A left click of the mouse on the centre of a grid cell.</summary>
+    ''' <summary>A click on a grid cell: the cell becomes current, then CellClick and CellContentClick.</summary>
     Private Shared Sub Clic(dgv As DataGridView, columna As String, fila As Integer)
-        dgv.FirstDisplayedScrollingRowIndex = fila
-        Dim c As Integer = dgv.Columns(columna).Index
-        Dim r As Rectangle = dgv.GetCellDisplayRectangle(c, fila, False)
-        Dim m As New MouseEventArgs(MouseButtons.Left, 1, r.X + r.Width \ 2, r.Y + r.Height \ 2, 0)
-        For Each nombre In {"OnMouseDown", "OnMouseUp", "OnMouseClick"}
-            GetType(DataGridView).GetMethod(nombre, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(dgv, {m})
+        Dim args As New DataGridViewCellEventArgs(dgv.Columns(columna).Index, fila)
+        dgv.CurrentCell = dgv(columna, fila)
+        For Each nombre In {"OnCellClick", "OnCellContentClick"}
+            GetType(DataGridView).GetMethod(nombre, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(dgv, {args})
         Next
+    End Sub
+
+    ''' <summary>Picks an item of a combo from its list.</summary>
+    Private Shared Sub Elegir(cbo As ComboBox, texto As String)
+        cbo.SelectedIndex = -1
+        cbo.SelectedItem = texto
     End Sub
 
     Private Shared Sub Teclear(caja As Control, tecla As Char)
@@ -139,18 +143,19 @@ Public Class PagosTests
         Try
             Ejecutar(Sub()
                          frm.BtnNuevo.PerformClick()
-                         frm.CboClase.SelectedItem = "Gastos Pagos"
-                         frm.cborubro.SelectedItem = "Servicios Pagos"
-                         frm.CboCCosto.SelectedItem = "CC PAGOS"
-                         frm.CboProvedor.SelectedItem = "PROVEEDOR PAGOS SAC"
+                         Elegir(frm.CboClase, "Gastos Pagos")
+                         Elegir(frm.cborubro, "Servicios Pagos")
+                         Elegir(frm.CboCCosto, "CC PAGOS")
+                         Elegir(frm.CboProvedor, "PROVEEDOR PAGOS SAC")
                          frm.RdbUsd.Checked = True
                          frm.TxtImporte.Text = "250.5"
-                         frm.CboEstado.SelectedItem = "AUTORIZADO"
-                         frm.CboTDocumento.SelectedItem = "Factura"
+                         Elegir(frm.CboEstado, "AUTORIZADO")
+                         Elegir(frm.CboTDocumento, "Factura")
                          frm.TxtNroDoc.Text = "F001-900"
                          frm.TxtMotivoOc.Text = "Alquiler de grua"
                      End Sub)
             Assert.Equal(Ruc1, Leer(Function() frm.TxtRuc.Text))
+            Assert.Equal("AUTORIZADO", Leer(Function() frm.CboEstado.Text))
             Assert.Equal("BANCO PAGOS", Leer(Function() frm.CboBanco.Text))
             Ejecutar(Sub() frm.BtnGuardar.PerformClick())
             Dim id As Integer = CInt(Escalar("select max(prov_id) from ProvisionPagos"))
@@ -169,8 +174,7 @@ Public Class PagosTests
 
             ' Correcting: dates, concept and document are written; the amount is not.
             Ejecutar(Sub()
-                         frm.DgvProvision.CurrentCell = frm.DgvProvision("Proveedor", r)
-                         frm.BtnModificar.Enabled = True
+                         Clic(frm.DgvProvision, "Proveedor", r)
                          frm.BtnModificar.PerformClick()
                          frm.TxtNroDoc.Text = "F001-901"
                          frm.TxtMotivoOc.Text = "Alquiler de grua corregido"
