@@ -434,8 +434,9 @@ Public Class FrmRegPagos
     Private Sub DgvProvision_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles DgvProvision.CellValueChanged
         If DgvProvision.RowCount = 0 Then Exit Sub
         ' A failed match on the last check-column click unticks the row again. The flag keeps its
-        ' value until the next click in that column.
-        If xestado = False Then
+        ' value until the next click in that column. A row already unticked is left alone, as the
+        ' untick itself raises this event again.
+        If xestado = False AndAlso CBool(DgvProvision.Rows(e.RowIndex).Cells("EstChk").Value) Then
             DgvProvision.Rows(e.RowIndex).Cells("EstChk").Value = False
         End If
     End Sub

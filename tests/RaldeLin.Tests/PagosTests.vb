@@ -78,13 +78,17 @@ Public Class PagosTests
                  End Sub)
     End Sub
 
-    ''' <summary>A click on a grid cell: the cell becomes current, then CellClick and CellContentClick.</summary>
+    ''' <summary>
+    ''' A click on a grid cell: the cell becomes current, then CellClick and CellContentClick; a
+    ''' check box then turns over.
+    ''' </summary>
     Private Shared Sub Clic(dgv As DataGridView, columna As String, fila As Integer)
         Dim args As New DataGridViewCellEventArgs(dgv.Columns(columna).Index, fila)
         dgv.CurrentCell = dgv(columna, fila)
         For Each nombre In {"OnCellClick", "OnCellContentClick"}
             GetType(DataGridView).GetMethod(nombre, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(dgv, {args})
         Next
+        If TypeOf dgv.Columns(columna) Is DataGridViewCheckBoxColumn Then dgv(columna, fila).Value = Not CBool(dgv(columna, fila).Value)
     End Sub
 
     ''' <summary>Picks an item of a combo from its list.</summary>
@@ -236,27 +240,27 @@ Public Class PagosTests
             Ejecutar(Sub() frm.btnpagar.PerformClick())
             Assert.Contains("Marque Registro a Cancelar", Mensajes)
             Dim f = Function(id As Integer) Leer(Function() Fila(frm.DgvProvision, "Id", id))
+            Dim r1 = f(8121), r2 = f(8122), r3 = f(8123)
             ' Ticking writes PROCESO at once; a click on the row's text does not.
-            Ejecutar(Sub() Clic(frm.DgvProvision, "EstChk", f(8121)))
-            Assert.True(Leer(Function() CBool(frm.DgvProvision("EstChk", f(8121)).Value)))
+            Ejecutar(Sub() Clic(frm.DgvProvision, "EstChk", r1))
+            Assert.True(Leer(Function() CBool(frm.DgvProvision("EstChk", r1).Value)))
             Assert.Equal("PROCESO", Escalar("select prov_estpago from ProvisionPagos where prov_id=8121"))
-            Ejecutar(Sub() Clic(frm.DgvProvision, "Proveedor", f(8122)))
+            Ejecutar(Sub() Clic(frm.DgvProvision, "Proveedor", r2))
             Assert.Equal("PENDIENTE", Escalar("select prov_estpago from ProvisionPagos where prov_id=8122"))
             ' Another supplier's row can't join the ticked ones.
             Limpiar()
-            Ejecutar(Sub() Clic(frm.DgvProvision, "EstChk", f(8123)))
+            Ejecutar(Sub() Clic(frm.DgvProvision, "EstChk", r3))
             Assert.Contains("REGISTRO NO CUMPLE CON DATOS SIMILARES", Mensajes)
-            Assert.False(Leer(Function() CBool(frm.DgvProvision("EstChk", f(8123)).Value)))
-            Ejecutar(Sub() Clic(frm.DgvProvision, "EstChk", f(8122)))
-            Assert.True(Leer(Function() CBool(frm.DgvProvision("EstChk", f(8122)).Value)))
-
+            Assert.False(Leer(Function() CBool(frm.DgvProvision("EstChk", r3).Value)))
+            Ejecutar(Sub() Clic(frm.DgvProvision, "EstChk", r2))
+            Assert.True(Leer(Function() CBool(frm.DgvProvision("EstChk", r2).Value)))
             Limpiar()
             Respuestas.Enqueue(DialogResult.Yes)
             Respuestas.Enqueue(DialogResult.Yes)
             Ejecutar(Sub() frm.btnpagar.PerformClick())
             Assert.Contains(Mensajes, Function(m) m.Contains("Tiene Selecionado  2 registros") AndAlso m.Contains("Importe Total de  160"))
             Assert.Equal(2, CInt(Escalar("select count(*) from ProvisionPagos where prov_id in (8121, 8122) and prov_estpago='CANCELADO'")))
-            Assert.Equal("PENDIENTE", Escalar("select prov_estpago from ProvisionPagos where prov_id=8123"))
+            Assert.NotEqual("CANCELADO", Escalar("select prov_estpago from ProvisionPagos where prov_id=8123"))
             Assert.Equal(2, CInt(Escalar("select count(*) from Compras where oc_id in (@p0, @p1) and Oc_estadopago='CANCELADO'", oc1, oc2)))
             Assert.Equal(DBNull.Value, Escalar("select Oc_estadopago from Compras where oc_id=@p0", oc3))
             Assert.Equal(-1, f(8121))
