@@ -57,7 +57,7 @@ Public Module Compras
                 Ejecutar("insert into ModeloBus (mod_id, mod_nombre) values (1, 'Modelo Compras')")
             End If
             busId = CInt(Escalar("select isnull(max(bus_id),0)+1 from T_Buses"))
-            Ejecutar("insert into T_Buses (bus_id, bus_nro, bus_placa, bus_mod_id, bus_estado) values (@p0, @p1, @p2, 1, 'OPERATIVO')", busId, busNro, "PL-" & busNro)
+            Ejecutar("insert into T_Buses (bus_id, bus_nro, bus_placa, bus_mod_id, bus_estado, bus_fechareg) values (@p0, @p1, @p2, 1, 'OPERATIVO', @p3)", busId, busNro, "PL-" & busNro, Today)
         End If
         Ejecutar("insert into OrdenTrabajo (ot_fechaingreso, ot_tipoMante, ot_bus_id, ot_estado, ot_loc_id) values (@p0, 2, @p1, @p2, 5)", Now.AddDays(-dias), busId, estado)
         Return CInt(Escalar("select max(ot_id) from OrdenTrabajo"))

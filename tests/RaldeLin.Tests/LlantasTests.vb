@@ -23,7 +23,7 @@ Public Class LlantasTests
     ' --- data of each test, written straight to the database ---
     Private Shared Function NuevoBus(nro As String, Optional estado As String = "Activo") As Integer
         Dim id As Integer = CInt(Escalar("SELECT ISNULL(MAX(bus_id),7000)+1 FROM T_Buses WHERE bus_id>7000"))
-        Programa.Ejecutar("INSERT INTO T_Buses (bus_id, bus_nro, bus_placa, bus_estado) VALUES (@p0,@p1,@p2,@p3)", id, nro, "P" & nro, estado)
+        Programa.Ejecutar("INSERT INTO T_Buses (bus_id, bus_nro, bus_placa, bus_estado, bus_fechareg) VALUES (@p0,@p1,@p2,@p3,@p4)", id, nro, "P" & nro, estado, Today)
         Return id
     End Function
 
