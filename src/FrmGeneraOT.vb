@@ -6,6 +6,7 @@ Public Class FrmGeneraOT
     Dim xnew As Boolean
     Public ot_id As Long
     Dim Taller As String
+    Dim estado_ant As String
     ''' <summary>
     ''' The id given here is the order BtnBusca_Click loads when the form opens.
     ''' </summary>
@@ -32,6 +33,7 @@ Public Class FrmGeneraOT
         'se buscan los MECANICOS
         cad = "select Emp_Datos From v_empleados  WHERE emp_estado='Activo' and (cargo like 'MECANICO%' or cargo like 'PLANNER%')  order by 1 "
         cls.LlenarCBO(CboMecanico, cad)
+        cls.LlenarCBO(CboMecanico2, cad)
         '----------------------  DATOS DE TALLERES  ------------------------------------
         'buscan los talleres activos
         cad = "spTalleres"
@@ -45,7 +47,8 @@ Public Class FrmGeneraOT
         '----------------------  CIERRE  ------------------------------------
         DtPCierre.Value = CDate("1900/01/01 00:00:00")
         '----------------------  Buscamos datos  ------------------------------------
-        BtnBusca_Click(sender, e)
+        ' Id 0 is a new order: there is nothing to search.
+        If ot_id > 0 Then BtnBusca_Click(sender, e)
         ' This is set after the search, so the box shows the requested id even when no order was
         ' found.
         TxtIDOT.Text = ot_id
@@ -311,9 +314,10 @@ Public Class FrmGeneraOT
     End Sub
 
     ''' <summary>
-    ''' Loads the order named by the ot_id field, not by the text typed in TxtIDOT.
+    ''' Loads the order named by the ot_id field; the Buscar button first takes the number typed in TxtIDOT.
     ''' </summary>
     Public Sub BtnBusca_Click(sender As Object, e As EventArgs) Handles BtnBusca.Click
+        If sender Is BtnBusca Then ot_id = Val(TxtIDOT.Text)
         cad = "Select id,NroBus, FApertura, TManten, Conductor, Mecanico, Taller, Km, Comenta, FCierre, Estado From V_OrdenTrabajo WHERE ID=" & ot_id
         Dim dt As New System.Data.DataTable
         dt = cls.LlenarDT(cad)
@@ -339,6 +343,7 @@ Public Class FrmGeneraOT
             TxtKm.Text = dt.Rows(0)(7)
             TxtObserv.Text = dt.Rows(0)(8)
             DtPCierre.Value = dt.Rows(0)(9)
+            estado_ant = dt.Rows(0)(10)
             CboEstado.Text = dt.Rows(0)(10)
             BtnModificar.Enabled = True
         End If
@@ -350,9 +355,11 @@ Public Class FrmGeneraOT
     ''' </summary>
     Private Sub BtnModificar_Click(sender As Object, e As EventArgs) Handles BtnModificar.Click
         xnew = False
+        Dim cur As String = CboEstado.Text
+        estado_ant = cur
         cad = "Select proc_Nombre from ProcesosOT "
         cls.LlenarCBO(CboEstado, cad)
-        CboEstado.Text = cls.buscarDatostr(cad)
+        CboEstado.Text = cur
         BtnBusca.Visible = False
         GrpDatOT.Enabled = True
         BtnGuardar.Enabled = True
@@ -427,10 +434,11 @@ Public Class FrmGeneraOT
         Dim ot_id As Integer
         Dim estado_temp As String
         ' For an unsaved order the text is "(Automatico)", Val returns 0, and the activity check
-        ' is skipped.
+        ' is skipped. Only a change to 'OT Concluida' is checked; a refused one goes back to the
+        ' state the order had.
         ot_id = Val(TxtIDOT.Text)
-        estado_temp = CboEstado.Text
-        If ot_id > 0 Then
+        estado_temp = estado_ant
+        If ot_id > 0 And CboEstado.Text = "OT Concluida" And CboEstado.Text <> estado_ant Then
             Dim cantEstados As Integer
             cad = "Select Count(Distinct Act_Estado)   From OTActividades where Act_ot_id=" & ot_id
             cantEstados = cls.buscarDato(cad)

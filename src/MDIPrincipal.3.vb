@@ -115,7 +115,7 @@ Partial Public Class MDIPrincipal
     Private Sub EmpleadosToolStripMenuItem_Click(sender As Object, e As EventArgs)
         frmEmpleados.Show()
     End Sub
-    Private Sub RegistrarOTsMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub RegistrarOTsMenuItem_Click(sender As Object, e As EventArgs) Handles RegistrarOTsMenuItem.Click
 
         ' Id 0 goes both to the constructor and to ot_id. btnEditarOT treats 0 as no order
         ' selected.
@@ -223,6 +223,7 @@ Partial Public Class MDIPrincipal
             FrmOTRepuestos.LblOT.Text = mot
             FrmOTRepuestos.LblUnidad.Text = bus
             FrmOTRepuestos.unidadid = unidadid
+            FrmOTRepuestos.lblModelo.Text = "" & DgvOts.CurrentRow.Cells("Modelo").Value
             FrmOTRepuestos.ShowDialog()
             FrmOTRepuestos.Dispose()
         Catch ex As Exception
@@ -324,8 +325,8 @@ Partial Public Class MDIPrincipal
     Private Sub BtnVer_Click(sender As Object, e As EventArgs) Handles BtnVer.Click
         Dim placa As String, cad As String
         placa = TxtPlaca.Text
-        ' Only orders in state 'OT Aperturada' are listed. TxtPlaca does not filter this query.
-        cad = "Select  NroOt,FechaIng,TipoMan,bus_id,Bus,Placa,Comentario,Diagnostico,Modelo,Km,taller,estado From V_Ot Where Estado='OT Aperturada' Or  Estado='OT Aperturada' ORDER BY NroOt"
+        ' Orders in state 'OT Aperturada' or 'OT En Proceso' are listed. TxtPlaca does not filter this query.
+        cad = "Select  NroOt,FechaIng,TipoMan,bus_id,Bus,Placa,Comentario,Diagnostico,Modelo,Km,taller,estado From V_Ot Where Estado='OT Aperturada' Or  Estado='OT En Proceso' ORDER BY NroOt"
         VEROTS(cad)
     End Sub
     Private Sub BtnActualizar_Click(sender As Object, e As EventArgs) Handles BtnActualizar.Click
@@ -556,7 +557,7 @@ Partial Public Class MDIPrincipal
                 Exit Sub
             End If
             cad = "Select  NroOt,FechaIng,TipoMan,bus_id,Bus,Placa,Comentario,Diagnostico,Modelo,Km,taller,estado From V_Ot Where estado='OT En Proceso'  ORDER BY NroOt"
-            GroupTaller2.Text = "OT Programada"
+            GroupTaller2.Text = "OT En Proceso"
         End If
         Call VEROTS(cad)
     End Sub
