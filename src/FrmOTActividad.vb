@@ -7,6 +7,7 @@ Public Class FrmOTActividad
     Private Sub btnagregar_Click(sender As Object, e As EventArgs) Handles btnagregar.Click
         FrmBuscarActividad.modelo = lblmodelo.Text
         FrmBuscarActividad.otid = lblot.Text
+        FrmBuscarActividad.lblbusid.Text = lblbusid.Text
         FrmBuscarActividad.Show()
     End Sub
 
@@ -133,6 +134,8 @@ Public Class FrmOTActividad
     End Sub
 
     Private Sub DgvDatos_SelectionChanged(sender As Object, e As EventArgs) Handles DgvDatos.SelectionChanged
+        ' Refilling the grid raises SelectionChanged with no current cell.
+        If DgvDatos.CurrentCell Is Nothing Then Exit Sub
         LblActId.Text = DgvDatos.Item("Act_id", DgvDatos.CurrentCell.RowIndex).Value
     End Sub
 

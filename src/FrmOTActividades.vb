@@ -9,16 +9,17 @@ Public Class FrmOTActividades
         Dim Nombre As String = Replace(txtNomActividad.Text, "'", "''")
         Dim TipoMantn As String = cboMant.Text
 
+        cad = "select  OT, FechaOT, Unidad, Actividad,TipoPlan,Estado,EstadoTiempo from V_OTActividades Where FechaOT>='" & FechaI & "' And FechaOT<='" & FechaF & "23:59:59'"
         If txtUnidad.Text <> "" Then
-            cad = "select  OT, FechaOT, Unidad, Actividad,TipoPlan,Estado,EstadoTiempo from V_OTActividades Where FechaOT>='" & FechaI & "' And FechaOT<='" & FechaF & "23:59:59' and unidad like  '" & Unidad & "%'"
+            cad = cad & " and unidad like  '" & Unidad & "%'"
         End If
 
         If txtNomActividad.Text <> "" Then
-            cad = "select  OT, FechaOT, Unidad, Actividad,TipoPlan,Estado,EstadoTiempo from V_OTActividades Where FechaOT>='" & FechaI & "' And FechaOT<='" & FechaF & "23:59:59' and Actividad like  '" & Nombre & "%'"
+            cad = cad & " and Actividad like  '" & Nombre & "%'"
         End If
 
         If cboMant.Text <> "" Then
-            cad = "select  OT, FechaOT, Unidad, Actividad,TipoPlan,Estado,EstadoTiempo from V_OTActividades Where FechaOT>='" & FechaI & "' And FechaOT<='" & FechaF & "23:59:59'"
+            cad = cad & " and TipoPlan like  '" & Replace(TipoMantn, "'", "''") & "'"
         End If
 
         cls.LLenarGridview(Me.DataGridView1, cad)

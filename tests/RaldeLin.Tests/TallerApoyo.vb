@@ -47,7 +47,7 @@ Public Module TallerApoyo
     Public Function NuevaOT(u As Unidad, estado As String, Optional tipo As Integer = 1, Optional comentario As String = "", Optional dias As Integer = 0, Optional km As Integer = 50000) As Integer
         Personal()
         Ejecutar("INSERT INTO OrdenTrabajo (ot_fechaingreso, ot_tipoMante, ot_bus_id, ot_emp_id, ot_emp_id2, ot_Comentario, ot_diagnostico, ot_usuario, ot_estado, ot_km, ot_loc_id, ot_inversion) " &
-                 "VALUES (@p0, @p1, @p2, 901, 902, @p3, '', 'admin', @p4, @p5, 5, 0)", Now.Date.AddDays(-dias).AddHours(8), tipo, u.Id, comentario, estado, km)
+                 "VALUES (@p0, @p1, @p2, 901, 902, @p3, '', 'admin', @p4, @p5, 5, 0)", Now.AddDays(-dias).AddHours(-1), tipo, u.Id, comentario, estado, km)
         Return CInt(Escalar("SELECT MAX(ot_id) FROM OrdenTrabajo"))
     End Function
 
@@ -108,6 +108,15 @@ Public Module TallerApoyo
                                                 End Sub))
         Return Function() hecho
     End Function
+
+    ''' <summary>Closes the open forms of these types (a dialog left open would keep the run from ending).</summary>
+    Public Sub Cerrar(ParamArray tipos As Type())
+        Ejecutar(Sub()
+                     For Each f In Abiertos().Where(Function(x) tipos.Contains(x.GetType()))
+                         f.Close()
+                     Next
+                 End Sub)
+    End Sub
 
     ''' <summary>Raises a control's event as Windows raises it (OnKeyDown, OnDoubleClick...).</summary>
     Public Sub Evento(control As Control, metodo As String, args As EventArgs)

@@ -227,9 +227,12 @@ Public Class TableroTests
         Limpiar()
         Dim listo = SinEsperar(Sub() Principal.btnEditarOT.PerformClick())
         Dim f = Esperado(Of FrmGeneraOT)()
-        Ejecutar(Sub() pasos(f))
-        Ejecutar(Sub() f.BtnCerrar.PerformClick())
-        Esperar(listo)
+        Try
+            Ejecutar(Sub() pasos(f))
+        Finally
+            Cerrar(GetType(FrmGeneraOT))
+            Esperar(listo)
+        End Try
     End Sub
 
     <Fact>
@@ -313,5 +316,231 @@ Public Class TableroTests
         Assert.Contains(u.Modelo, Leer(Function() f.lblModelo.Text))
         Ejecutar(Sub() f.Close())
         Esperar(listo)
+    End Sub
+End Class
+
+''' <summary>An OT's activities: FrmOTActividad and the forms it opens.</summary>
+<Collection("Programa")>
+Public Class ActividadesTests
+
+    ''' <summary>Opens "Actividades" (modal) for the OT from the board, runs the steps and closes it.</summary>
+    Private Sub ConActividades(ot As Integer, pasos As Action(Of FrmOTActividad))
+        Tablero()
+        Ejecutar(Sub()
+                     Principal.BtnVer.PerformClick()
+                     Elegir(Principal.DgvOts, "NroOT", ot)
+                 End Sub)
+        Limpiar()
+        Dim listo = SinEsperar(Sub() Principal.btnactividad.PerformClick())
+        Dim f = Esperado(Of FrmOTActividad)()
+        Try
+            pasos(f)
+        Finally
+            Cerrar(GetType(FrmCronometroActividad), GetType(FrmOTdetalleAct), GetType(FrmBuscarActividad), GetType(FrmOTActividad))
+            Esperar(listo)
+        End Try
+    End Sub
+
+    Private Function Actividades(f As FrmOTActividad) As List(Of String)
+        Return Leer(Function() Columna(f.DgvDatos, "Actividad"))
+    End Function
+
+    <Fact>
+    Public Sub ActividadesMuestraLasDeLaOTPorEstado()
+        Dim u = NuevaUnidad()
+        Dim ot = NuevaOT(u, "OT En Proceso")
+        NuevaActividad(ot, NuevoConcepto("Engrase " & u.Nro), "PROGRAMADO")
+        NuevaActividad(ot, NuevoConcepto("Frenos " & u.Nro), "PROCESO")
+        NuevaActividad(ot, NuevoConcepto("Luces " & u.Nro), "FINALIZADO")
+        ConActividades(ot, Sub(f)
+            Assert.Equal(CStr(ot), Leer(Function() f.lblot.Text))
+            Assert.Equal(u.Nro, Leer(Function() f.lblunidad.Text))
+            Assert.Equal(u.Placa, Leer(Function() f.Lblplaca.Text))
+            Assert.Equal(3, Actividades(f).Count)
+            Ejecutar(Sub() f.RdbPendiente.Checked = True)
+            Assert.Equal({"Engrase " & u.Nro}, Actividades(f).ToArray())
+            Ejecutar(Sub() f.RdbProceso.Checked = True)
+            Assert.Equal({"Frenos " & u.Nro}, Actividades(f).ToArray())
+            Ejecutar(Sub() f.RdbFinalizado.Checked = True)
+            Assert.Equal({"Luces " & u.Nro}, Actividades(f).ToArray())
+            Ejecutar(Sub() f.RdbTodos.Checked = True)
+            Assert.Equal(3, Actividades(f).Count)
+                       End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AgregarPonePlanPreventivoYCorrectivoALaOT()
+        Dim u = NuevaUnidad()
+        Dim aceite = NuevoConcepto("Aceite motor " & u.Nro)
+        Dim filtro = NuevoConcepto("Filtro petroleo " & u.Nro)
+        NuevoPlan(u, aceite, 1, 30000, 25000)
+        NuevoPlan(u, filtro, 1, 30000, 25000)
+        Dim correctiva = NuevoConcepto("Soldar chasis " & u.Nro, tipoman:="MC")
+        Dim ot = NuevaOT(u, "OT Aperturada", km:=61000)
+        Ejecutar("INSERT INTO Alertas (alert_otid, alert_bus_id, alert_tipoman_id) VALUES (@p0, @p1, 1)", ot, u.Id)
+        Ejecutar("INSERT INTO MonitorMante (mmant_bus_id, mmant_pm_id, mmant_sem_id, mmant_km) VALUES (@p0, 1, 1, 0)", u.Id)
+        ConActividades(ot, Sub(f)
+            For vez As Integer = 1 To 2
+                Ejecutar(Sub() f.btnagregar.PerformClick())
+                Dim b = Esperado(Of FrmBuscarActividad)()
+                If vez = 2 Then
+                    Assert.Contains("M", Leer(Function() b.CboPlan.Items.Cast(Of String).ToList()))
+                    Ejecutar(Sub()
+                                 b.CboPlan.Text = "M"
+                                 b.BtnLlenarActividad.PerformClick()
+                                 Assert.Equal(2, b.DgvActividades.Rows.Count)
+                                 b.BtnAgregar.PerformClick()
+                             End Sub)
+                Else
+                    Ejecutar(Sub()
+                                 b.CboPlan.Text = "MCP"
+                                 b.BtnLlenarActividad.PerformClick()
+                                 b.TxtBusca.Text = "Soldar chasis " & u.Nro
+                                 Elegir(b.DgvActividades, "concepto_id", correctiva)
+                                 b.BtnAgregar.PerformClick()
+                             End Sub)
+                End If
+                Esperar(Function() Not Abiertos().OfType(Of FrmBuscarActividad).Any(Function(x) x.Visible))
+            Next
+            Assert.Equal(3, Actividades(f).Count)
+            Assert.Contains("Soldar chasis " & u.Nro, Actividades(f))
+            Dim filas = Consultar("SELECT act_pm_id, act_estado, act_estadotiempo, act_tiempoEjec FROM OTActividades WHERE act_ot_id=@p0 ORDER BY act_id", ot)
+            Assert.Equal(3, filas.Rows.Count)
+            Assert.All(filas.Rows.Cast(Of DataRow), Sub(r)
+                                                       Assert.Equal("PROGRAMADO", r(1))
+                                                       Assert.Equal("SinInicio", r(2))
+                                                   End Sub)
+            Assert.Equal(4, CInt(filas.Rows(0)(0)))
+            ' The preventive plan marks the unit's monitor (sem 4, km of the OT), for the bus of this OT.
+            Assert.Equal("4 61000", CStr(Escalar("SELECT CAST(mmant_sem_id AS varchar(5)) + ' ' + CAST(mmant_km AS varchar(10)) FROM MonitorMante WHERE mmant_bus_id=@p0 AND mmant_pm_id=1", u.Id)))
+            Assert.Equal(2, CInt(Escalar("SELECT COUNT(*) FROM DetAlerta d INNER JOIN Alertas a ON a.alert_id=d.detal_alert_id WHERE a.alert_otid=@p0", ot)))
+                       End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub EliminarBorraLasActividadesMarcadasSoloAlConfirmar()
+        Dim u = NuevaUnidad()
+        Dim ot = NuevaOT(u, "OT En Proceso")
+        Dim a1 = NuevaActividad(ot, NuevoConcepto("Pintura " & u.Nro), "PROGRAMADO")
+        Dim a2 = NuevaActividad(ot, NuevoConcepto("Tapiz " & u.Nro), "PROGRAMADO")
+        ConActividades(ot, Sub(f)
+            Respuestas.Enqueue(DialogResult.No)
+            Ejecutar(Sub()
+                         Elegir(f.DgvDatos, "Act_id", a1)
+                         f.BtnEliminar.PerformClick()
+                     End Sub)
+            Assert.Equal(2, CInt(Escalar("SELECT COUNT(*) FROM OTActividades WHERE act_ot_id=@p0", ot)))
+            Respuestas.Enqueue(DialogResult.Yes)
+            Ejecutar(Sub()
+                         Elegir(f.DgvDatos, "Act_id", a1)
+                         f.BtnEliminar.PerformClick()
+                     End Sub)
+            Assert.Contains("Actividades eliminadas", Mensajes)
+            Assert.Equal({a2}, Consultar("SELECT act_id FROM OTActividades WHERE act_ot_id=@p0", ot).Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))).ToArray())
+            Assert.Equal({"Tapiz " & u.Nro}, Actividades(f).ToArray())
+                       End Sub)
+    End Sub
+
+    ''' <summary>Clicks the "Cronómetro" cell of the activity and presses a button of the timer.</summary>
+    Private Sub Cronometro(f As FrmOTActividad, act As Integer, boton As Func(Of FrmCronometroActividad, Button), Optional habilitados As String = Nothing)
+        Dim listo As Func(Of Boolean) = Nothing
+        Ejecutar(Sub()
+                     Elegir(f.DgvDatos, "Act_id", act)
+                     Dim fila As Integer = f.DgvDatos.CurrentCell.RowIndex
+                     listo = SinEsperar(Sub() Evento(f.DgvDatos, "OnCellContentClick", New DataGridViewCellEventArgs(f.DgvDatos.Columns("EstadoT").Index, fila)))
+                 End Sub)
+        Dim c = Esperado(Of FrmCronometroActividad)()
+        If habilitados IsNot Nothing Then
+            Assert.Equal(habilitados, Leer(Function() String.Join(",", c.btnIniciar.Enabled, c.BtnPause.Enabled, c.BtnStop.Enabled)))
+        End If
+        Ejecutar(Sub() boton(c).PerformClick())
+        Esperar(listo)
+    End Sub
+
+    <Fact>
+    Public Sub ElCronometroIniciaPausaYTermina()
+        Dim u = NuevaUnidad()
+        Dim ot = NuevaOT(u, "OT En Proceso")
+        Dim act = NuevaActividad(ot, NuevoConcepto("Alineamiento " & u.Nro), "PROCESO")
+        ConActividades(ot, Sub(f)
+            Cronometro(f, act, Function(c) c.btnIniciar, "True,False,False")
+            Assert.Equal("En Proceso", Escalar("SELECT act_estadotiempo FROM OTActividades WHERE act_id=@p0", act))
+            Assert.Equal({"En Proceso"}, Leer(Function() Columna(f.DgvDatos, "EstadoT")).ToArray())
+            ' 25 minutes worked: pause adds them.
+            Ejecutar("UPDATE OTActividades SET act_fechaCrono=@p0 WHERE act_id=@p1", Now.AddMinutes(-25), act)
+            Cronometro(f, act, Function(c) c.BtnPause, "False,True,True")
+            Assert.Equal("Pausado 25", Escalar("SELECT act_estadotiempo + ' ' + CAST(act_tiempoEjec AS varchar(10)) FROM OTActividades WHERE act_id=@p0", act))
+            Cronometro(f, act, Function(c) c.BtnStop, "True,False,True")
+            Assert.Equal("Terminado 25", Escalar("SELECT act_estadotiempo + ' ' + CAST(act_tiempoEjec AS varchar(10)) FROM OTActividades WHERE act_id=@p0", act))
+            Cronometro(f, act, Function(c) c.BtnCancelar, "False,False,False")
+                       End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ElDetalleGuardaLaActividadYLaFinaliza()
+        Dim u = NuevaUnidad()
+        Dim ot = NuevaOT(u, "OT En Proceso")
+        Dim act = NuevaActividad(ot, NuevoConcepto("Embrague " & u.Nro, minutos:=90), "PROGRAMADO")
+        ConActividades(ot, Sub(f)
+            Ejecutar(Sub()
+                         Elegir(f.DgvDatos, "Act_id", act)
+                         Evento(f.DgvDatos, "OnDoubleClick", EventArgs.Empty)
+                     End Sub)
+            Dim d = Esperado(Of FrmOTdetalleAct)()
+            Assert.Equal(CStr(act), Leer(Function() d.lblactividad.Text))
+            Assert.Equal("Embrague " & u.Nro, Leer(Function() d.txtactividad.Text))
+            Assert.Equal("90", Leer(Function() d.TxtProg.Text))
+            Assert.Equal("PROGRAMADO", Leer(Function() d.CboEstado.Text))
+            Ejecutar(Sub()
+                         d.TxtHoras.Text = "una hora"
+                         d.BtnGuardar.PerformClick()
+                     End Sub)
+            Assert.Contains("El tiempo ejecutado debe ser numerico", Mensajes)
+            Assert.Equal("PROGRAMADO", Escalar("SELECT act_estado FROM OTActividades WHERE act_id=@p0", act))
+            Ejecutar(Sub()
+                         d.CboEstado.Text = "FINALIZADO"
+                         d.TxtHoras.Text = "85"
+                         d.TxtObserva.Text = "Cambio de disco"
+                         d.dtfechafin.Value = Now.Date
+                         d.BtnGuardar.PerformClick()
+                     End Sub)
+            Assert.Equal("FINALIZADO 85 Cambio de disco", Escalar("SELECT act_estado + ' ' + CAST(act_tiempoEjec AS varchar(10)) + ' ' + act_observacion FROM OTActividades WHERE act_id=@p0", act))
+            Assert.Equal({"FINALIZADO"}, Leer(Function() Columna(f.DgvDatos, "Estado")).ToArray())
+                       End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ConsultaDeActividadesFiltraPorUnidadNombreYPlan()
+        Dim u = NuevaUnidad()
+        Dim ot = NuevaOT(u, "OT En Proceso")
+        NuevaActividad(ot, NuevoConcepto("Bomba agua " & u.Nro), "PROGRAMADO", pm:=1)
+        NuevaActividad(ot, NuevoConcepto("Radiador " & u.Nro), "PROGRAMADO", pm:=2)
+        Tablero()
+        Ejecutar(Sub() Principal.ConsultaDeActividadesXUnidadToolStripMenuItem.PerformClick())
+        Dim f = Esperado(Of FrmOTActividades)()
+        Dim filas = Function() Leer(Function() f.DataGridView1.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("Nombre_Actividad").Value)).ToList())
+        Ejecutar(Sub()
+                     f.DtFechaInicio.Value = Now.Date.AddDays(-1)
+                     f.DtFechaFinal.Value = Now.Date
+                     f.Button1.PerformClick()
+                 End Sub)
+        Assert.Contains("Radiador " & u.Nro, filas())
+        Ejecutar(Sub()
+                     f.txtUnidad.Text = u.Nro
+                     f.Button1.PerformClick()
+                 End Sub)
+        Assert.Equal(2, filas().Count)
+        Ejecutar(Sub()
+                     f.cboMant.Text = "C1"
+                     f.Button1.PerformClick()
+                 End Sub)
+        Assert.Equal({"Radiador " & u.Nro}, filas().ToArray())
+        Ejecutar(Sub()
+                     f.cboMant.Text = ""
+                     f.txtNomActividad.Text = "Bomba"
+                     f.Button1.PerformClick()
+                 End Sub)
+        Assert.Equal({"Bomba agua " & u.Nro}, filas().ToArray())
+        Ejecutar(Sub() f.Close())
     End Sub
 End Class
