@@ -150,7 +150,7 @@ Public Class FrmConsultaVencimiento
     End Sub
 
     Private Sub dgvDatos_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgvDatos.CellDoubleClick
-        Me.cboSistema.Text = "" & dgvDatos.Item("TipoPlan", dgvDatos.CurrentCell.RowIndex).Value
+        Me.cbotipoManprev.Text = "" & dgvDatos.Item("TipoPlan", dgvDatos.CurrentCell.RowIndex).Value
 
     End Sub
 

@@ -34,18 +34,17 @@ Public Class FrmParametros
         ElseIf Rubro = "Prima" Then
             campo = "afpcomi_Prima"
         End If
-        cad = "UPDATE AfpComisiones Set " & campo & "=" & Importe & "WHERE afpcomi_id=" & id
+        cad = "UPDATE AfpComisiones Set " & campo & "=" & Importe & " WHERE afpcomi_id=" & id
         cls.actualizaDato(cad)
     End Sub
 
 
-    Private Sub DgvMixta_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles DgvMixta.CellValueChanged
-        If DgvMixta.Rows.Count = 0 Then Exit Sub
-        posicion = DgvMixta.CurrentRow.Index
-        Dim IdAfpcomi As Integer = DgvMixta(0, DgvMixta.CurrentCell.RowIndex).Value
-        Dim Importe As Integer = DgvMixta.CurrentCell.Value
-        DgvMixta.Rows(posicion).Selected = True
-        DgvMixta.CurrentCell = DgvMixta.Rows(posicion).Cells(0)
+    Private Sub DgvMixta_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles DgvMixta.CellValueChanged, DgvFlujo.CellValueChanged
+        Dim Dgv As DataGridView = sender
+        If Dgv.Rows.Count = 0 Or e.RowIndex < 0 Then Exit Sub
+        Dim IdAfpcomi As Integer = Dgv(0, e.RowIndex).Value
+        Dim Importe As Double = Dgv(e.ColumnIndex, e.RowIndex).Value
+        GuardarImporte(IdAfpcomi, Dgv.Columns(e.ColumnIndex).DataPropertyName, Importe)
     End Sub
 
 

@@ -200,9 +200,9 @@ Public Class FrmPlanMante
     Private Sub btnActividad_Click(sender As Object, e As EventArgs) Handles btnActividad.Click
 
         Dim xcmd As String
-        ' Show returns at once, so the reload below reads the activity list as it is when the form
-        ' opens.
-        My.Forms.frmConceptos.Show()
+        ' ShowDialog returns when the form closes, so the reload below brings in the activities
+        ' added there.
+        My.Forms.frmConceptos.ShowDialog()
         'Actualzando los datos de actividades
         xcmd = "Select concepto_nombre From Conceptos Order by 1 "
         ctrl.LlenarCBO(cboConceptos, xcmd)

@@ -372,7 +372,7 @@ Partial Public Class MDIPrincipal
     Private Sub ModelosDeUnidadToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ModelosDeUnidadToolStripMenuItem.Click
         FrmModelo.Show()
     End Sub
-    Private Sub ParámetrosToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub ParámetrosToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ParámetrosToolStripMenuItem.Click
         FrmParametros.Show()
     End Sub
     Private Sub ProgramarMantenimientoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ProgramarMantenimientoToolStripMenuItem.Click
@@ -384,12 +384,15 @@ Partial Public Class MDIPrincipal
         FrmControlPlan.Show()
     End Sub
     Private Sub HistoricoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HistoricoToolStripMenuItem.Click
-        Dim frm As New FrmHistorico
+        Dim frm As New frmHistoricoBus
         frm.MdiParent = Me
         frm.Show()
     End Sub
     Private Sub CrearInventarioToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CrearInventarioToolStripMenuItem.Click
         inventario2020.Show()
+    End Sub
+    Private Sub AlmacenesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AlmacenesToolStripMenuItem.Click
+        PARAMETROS_IC.Show()
     End Sub
     Private Sub ResumenAdicionalesToolStripMenuItem_Click(sender As Object, e As EventArgs)
         If xnivel2 = 3 Then
@@ -398,7 +401,7 @@ Partial Public Class MDIPrincipal
             frm.Show()
         End If
     End Sub
-    Private Sub BtnVerAdicionales_Click(sender As Object, e As EventArgs) Handles BtnVerAdicionales.Click
+    Private Sub BtnVerAdicionales_Click(sender As Object, e As EventArgs) Handles BtnVerAdicionales.Click, CtrlAlertasToolStripMenuItem.Click
         FrmFrecuenciaMantenimiento.Show()
     End Sub
     Private Sub ImportarKMsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ImportarKMsToolStripMenuItem.Click

@@ -27,11 +27,13 @@ Partial Class MDIPrincipal
     Friend WithEvents HistoricoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AlmacenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CrearInventarioToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AlmacenesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents BtnVerAdicionales As System.Windows.Forms.Button
     Friend WithEvents ImportarKMsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents BtnAlertaPrev As System.Windows.Forms.Button
     Friend WithEvents RegistroDePersonalToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents AsistenciaToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ParámetrosToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents ActividadesPendientesToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents UtilesToolStripMenuItem1 As ToolStripMenuItem
     Friend WithEvents ControlDeHerramientasToolStripMenuItem As ToolStripMenuItem

@@ -130,6 +130,8 @@ Partial Class MDIPrincipal
         Me.AuxToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.AlmacenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.CrearInventarioToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.AlmacenesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ParámetrosToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.MantemientoToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.CajasToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.CajasToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
@@ -522,7 +524,7 @@ Partial Class MDIPrincipal
         '
         'RecursosHumanosToolStripMenuItem1
         '
-        Me.RecursosHumanosToolStripMenuItem1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.RegistroDePersonalToolStripMenuItem, Me.AsistenciaToolStripMenuItem})
+        Me.RecursosHumanosToolStripMenuItem1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.RegistroDePersonalToolStripMenuItem, Me.AsistenciaToolStripMenuItem, Me.ParámetrosToolStripMenuItem})
         Me.RecursosHumanosToolStripMenuItem1.Name = "RecursosHumanosToolStripMenuItem1"
         Me.RecursosHumanosToolStripMenuItem1.Size = New System.Drawing.Size(217, 26)
         Me.RecursosHumanosToolStripMenuItem1.Text = "Recursos Humanos"
@@ -539,6 +541,12 @@ Partial Class MDIPrincipal
         Me.AsistenciaToolStripMenuItem.Name = "AsistenciaToolStripMenuItem"
         Me.AsistenciaToolStripMenuItem.Size = New System.Drawing.Size(227, 26)
         Me.AsistenciaToolStripMenuItem.Text = "Asistencia"
+        '
+        'ParámetrosToolStripMenuItem
+        '
+        Me.ParámetrosToolStripMenuItem.Name = "ParámetrosToolStripMenuItem"
+        Me.ParámetrosToolStripMenuItem.Size = New System.Drawing.Size(227, 26)
+        Me.ParámetrosToolStripMenuItem.Text = "Parámetros"
         '
         'PasteToolStripMenuItem
         '
@@ -985,7 +993,7 @@ Partial Class MDIPrincipal
         '
         'AlmacenToolStripMenuItem
         '
-        Me.AlmacenToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CrearInventarioToolStripMenuItem})
+        Me.AlmacenToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CrearInventarioToolStripMenuItem, Me.AlmacenesToolStripMenuItem})
         Me.AlmacenToolStripMenuItem.Name = "AlmacenToolStripMenuItem"
         Me.AlmacenToolStripMenuItem.Size = New System.Drawing.Size(165, 26)
         Me.AlmacenToolStripMenuItem.Text = "Almacen"
@@ -995,6 +1003,12 @@ Partial Class MDIPrincipal
         Me.CrearInventarioToolStripMenuItem.Name = "CrearInventarioToolStripMenuItem"
         Me.CrearInventarioToolStripMenuItem.Size = New System.Drawing.Size(197, 26)
         Me.CrearInventarioToolStripMenuItem.Text = "Crear Inventario"
+        '
+        'AlmacenesToolStripMenuItem
+        '
+        Me.AlmacenesToolStripMenuItem.Name = "AlmacenesToolStripMenuItem"
+        Me.AlmacenesToolStripMenuItem.Size = New System.Drawing.Size(197, 26)
+        Me.AlmacenesToolStripMenuItem.Text = "Almacenes"
         '
         'MantemientoToolStripMenuItem
         '

@@ -6,6 +6,7 @@ Public Class PARAMETROS_IC
         ' Fill appends, so clear first or reloads duplicate rows.
         VpAlmacenesDataSet.clear()
         adaptador.Fill(VpAlmacenesDataSet)
+        DgwAlmacenes.DataSource = VpAlmacenesDataSet.Tables(0)
         ' Display only: no edits and no blank new row.
         DgwAlmacenes.ReadOnly = True
         DgwAlmacenes.AllowUserToAddRows = False
