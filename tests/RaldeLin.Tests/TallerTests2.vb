@@ -5,7 +5,7 @@ Imports RaldeLin
 Public Class ConsultasTallerTests
 
     Private Function Valores(grilla As DataGridView, col As String) As List(Of String)
-        Return grilla.Rows.Cast(Of DataGridViewRow).Select(Function(r) Convert.ToString(r.Cells(col).Value)).ToList()
+        Return grilla.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) Convert.ToString(r.Cells(col).Value)).ToList()
     End Function
 
     <Fact>
@@ -82,6 +82,7 @@ Public Class ConsultasTallerTests
         Ejecutar(Sub() Principal.ProgramacionPlanMantenimientoToolStripMenuItem.PerformClick())
         Dim f = Esperado(Of FrmPlanMante)()
         Ejecutar(Sub()
+                     f.cboBuscarMod.Text = u.Modelo
                      f.cmdNuevo.PerformClick()
                      f.cboModelo.Text = u.Modelo
                      f.cboConceptos.Text = "Regular valvulas " & u.Nro
@@ -95,7 +96,6 @@ Public Class ConsultasTallerTests
         Assert.Equal("2 60000 55000 180", Escalar("SELECT CAST(pmm_pm_id AS varchar(5)) + ' ' + CAST(pmm_km_maximo AS varchar(10)) + ' ' + CAST(pmm_km_alarma AS varchar(10)) + ' ' + CAST(pmm_alerta_dias AS varchar(10)) FROM PlanManteModelo WHERE pmm_id=@p0", id))
         Assert.Equal({"Regular valvulas " & u.Nro}, Leer(Function() Valores(f.DgvPlanMante, "Actividad")).ToArray())
         Ejecutar(Sub()
-                     f.cboBuscarMod.Text = u.Modelo
                      f.btnModificar.PerformClick()
                      f.txtkmsmaximo.Text = "65000"
                      f.btnGuardar.PerformClick()
@@ -238,7 +238,7 @@ End Class
 Public Class MantenimientoTests
 
     Private Function Valores(grilla As DataGridView, col As String) As List(Of String)
-        Return grilla.Rows.Cast(Of DataGridViewRow).Select(Function(r) Convert.ToString(r.Cells(col).Value)).ToList()
+        Return grilla.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) Convert.ToString(r.Cells(col).Value)).ToList()
     End Function
 
     Private Function AbrirHub() As FrmFrecuenciaMantenimiento
