@@ -706,7 +706,8 @@ Public Module TallerApoyo
         Return sb.ToString()
     End Function
 
+    ''' <summary>The time before an export (a second back: file times may be cut to the second).</summary>
     Public Function Marca() As Date
-        Return Now
+        Return Now.AddSeconds(-1)
     End Function
 End Module
