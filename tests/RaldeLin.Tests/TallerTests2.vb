@@ -405,12 +405,16 @@ Public Class MantenimientoTests
     End Sub
 
     <Fact>
-    Public Sub ConsultasHistoricoYCtrlAlertasAbrenSusFormularios()
+    Public Sub HistoricoListadoDeActividadesYCtrlAlertasAbrenSusFormularios()
         Tablero()
         Ejecutar(Sub() Principal.HistoricoToolStripMenuItem.PerformClick())
         Dim h = Esperado(Of frmHistoricoBus)()
         Assert.True(Leer(Function() h.MdiParent Is Principal))
         Ejecutar(Sub() h.Close())
+        Ejecutar(Sub() Principal.ListadoActividadesSRLToolStripMenuItem.PerformClick())
+        Dim cat = Esperado(Of frmConceptos)()
+        Assert.True(Leer(Function() cat.DataGridView1.Rows.Count > 0))
+        Ejecutar(Sub() cat.Close())
         Ejecutar(Sub() Principal.CtrlAlertasToolStripMenuItem.PerformClick())
         Dim hub = Esperado(Of FrmFrecuenciaMantenimiento)()
         Ejecutar(Sub() hub.BtnCerrar.PerformClick())
