@@ -115,7 +115,7 @@ Partial Public Class MDIPrincipal
     Private Sub EmpleadosToolStripMenuItem_Click(sender As Object, e As EventArgs)
         frmEmpleados.Show()
     End Sub
-    Private Sub RegistrarOTsMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub RegistrarOTsMenuItem_Click(sender As Object, e As EventArgs) Handles RegistrarOTsMenuItem.Click
 
         ' Id 0 goes both to the constructor and to ot_id. btnEditarOT treats 0 as no order
         ' selected.
@@ -224,6 +224,7 @@ Partial Public Class MDIPrincipal
             FrmOTRepuestos.LblOT.Text = mot
             FrmOTRepuestos.LblUnidad.Text = bus
             FrmOTRepuestos.unidadid = unidadid
+            FrmOTRepuestos.lblModelo.Text = "" & DgvOts.CurrentRow.Cells("Modelo").Value
             FrmOTRepuestos.ShowDialog()
             FrmOTRepuestos.Dispose()
         Catch ex As Exception
@@ -335,8 +336,8 @@ Partial Public Class MDIPrincipal
     Private Sub BtnVer_Click(sender As Object, e As EventArgs) Handles BtnVer.Click
         Dim placa As String, cad As String
         placa = TxtPlaca.Text
-        ' Only orders in state 'OT Aperturada' are listed. TxtPlaca does not filter this query.
-        cad = "Select  NroOt,FechaIng,TipoMan,bus_id,Bus,Placa,Comentario,Diagnostico,Modelo,Km,taller,estado From V_Ot Where Estado='OT Aperturada' Or  Estado='OT Aperturada' ORDER BY NroOt"
+        ' Orders in state 'OT Aperturada' or 'OT En Proceso' are listed. TxtPlaca does not filter this query.
+        cad = "Select  NroOt,FechaIng,TipoMan,bus_id,Bus,Placa,Comentario,Diagnostico,Modelo,Km,taller,estado From V_Ot Where Estado='OT Aperturada' Or  Estado='OT En Proceso' ORDER BY NroOt"
         VEROTS(cad)
     End Sub
     Private Sub BtnActualizar_Click(sender As Object, e As EventArgs) Handles BtnActualizar.Click
@@ -382,7 +383,7 @@ Partial Public Class MDIPrincipal
     Private Sub ModelosDeUnidadToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ModelosDeUnidadToolStripMenuItem.Click
         FrmModelo.Show()
     End Sub
-    Private Sub ParámetrosToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub ParámetrosToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ParámetrosToolStripMenuItem.Click
         FrmParametros.Show()
     End Sub
     Private Sub ProgramarMantenimientoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ProgramarMantenimientoToolStripMenuItem.Click
@@ -394,12 +395,15 @@ Partial Public Class MDIPrincipal
         FrmControlPlan.Show()
     End Sub
     Private Sub HistoricoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HistoricoToolStripMenuItem.Click
-        Dim frm As New FrmHistorico
+        Dim frm As New frmHistoricoBus
         frm.MdiParent = Me
         frm.Show()
     End Sub
     Private Sub CrearInventarioToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CrearInventarioToolStripMenuItem.Click
         inventario2020.Show()
+    End Sub
+    Private Sub AlmacenesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AlmacenesToolStripMenuItem.Click
+        PARAMETROS_IC.Show()
     End Sub
     Private Sub ResumenAdicionalesToolStripMenuItem_Click(sender As Object, e As EventArgs)
         If xnivel2 = 3 Then
@@ -408,7 +412,7 @@ Partial Public Class MDIPrincipal
             frm.Show()
         End If
     End Sub
-    Private Sub BtnVerAdicionales_Click(sender As Object, e As EventArgs) Handles BtnVerAdicionales.Click
+    Private Sub BtnVerAdicionales_Click(sender As Object, e As EventArgs) Handles BtnVerAdicionales.Click, CtrlAlertasToolStripMenuItem.Click
         FrmFrecuenciaMantenimiento.Show()
     End Sub
     Private Sub ImportarKMsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ImportarKMsToolStripMenuItem.Click
@@ -567,7 +571,7 @@ Partial Public Class MDIPrincipal
                 Exit Sub
             End If
             cad = "Select  NroOt,FechaIng,TipoMan,bus_id,Bus,Placa,Comentario,Diagnostico,Modelo,Km,taller,estado From V_Ot Where estado='OT En Proceso'  ORDER BY NroOt"
-            GroupTaller2.Text = "OT Programada"
+            GroupTaller2.Text = "OT En Proceso"
         End If
         Call VEROTS(cad)
     End Sub
