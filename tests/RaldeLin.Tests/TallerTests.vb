@@ -4,6 +4,7 @@ Imports System.Reflection
 Imports RaldeLin
 
 ''' <summary>The OT board of MDIPrincipal and the work order form (FrmGeneraOT).</summary>
+Namespace Taller
 <Collection("Programa")>
 Public Class TableroTests
 
@@ -711,3 +712,4 @@ Public Module TallerApoyo
         Return Now.AddSeconds(-1)
     End Function
 End Module
+End Namespace

@@ -1,6 +1,7 @@
 Imports RaldeLin
 
 ''' <summary>Workshop queries and reports: OT queries, activity catalogue, plan, unit history.</summary>
+Namespace Taller
 <Collection("Programa")>
 Public Class ConsultasTallerTests
 
@@ -464,3 +465,4 @@ Public Class MantenimientoTests
         Ejecutar(Sub() f.Close())
     End Sub
 End Class
+End Namespace
