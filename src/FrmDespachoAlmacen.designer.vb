@@ -70,6 +70,7 @@ Partial Class FrmDespachoAlmacen
         Me.pendiente = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
         Me.btnEntrega = New System.Windows.Forms.Button()
         Me.btnImprimir = New System.Windows.Forms.Button()
+        Me.btnInsumos = New System.Windows.Forms.Button()
         Me.lbl_art_id = New System.Windows.Forms.Label()
         Me.btnVerotoscerradas = New System.Windows.Forms.Button()
         Me.cboResponsableEntrega = New System.Windows.Forms.ComboBox()
@@ -552,6 +553,19 @@ Partial Class FrmDespachoAlmacen
         Me.btnImprimir.Text = "Repuestos Entregados"
         Me.btnImprimir.UseVisualStyleBackColor = False
         '
+        'btnInsumos
+        '
+        Me.btnInsumos.BackColor = System.Drawing.Color.Green
+        Me.btnInsumos.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnInsumos.ForeColor = System.Drawing.Color.Yellow
+        Me.btnInsumos.Location = New System.Drawing.Point(597, 3)
+        Me.btnInsumos.Margin = New System.Windows.Forms.Padding(4)
+        Me.btnInsumos.Name = "btnInsumos"
+        Me.btnInsumos.Size = New System.Drawing.Size(134, 57)
+        Me.btnInsumos.TabIndex = 29
+        Me.btnInsumos.Text = "Despacho a Unidad"
+        Me.btnInsumos.UseVisualStyleBackColor = False
+        '
         'lbl_art_id
         '
         Me.lbl_art_id.AutoSize = True
@@ -717,6 +731,7 @@ Partial Class FrmDespachoAlmacen
         Me.Controls.Add(Me.Label4)
         Me.Controls.Add(Me.btncerrarform)
         Me.Controls.Add(Me.btnImprimir)
+        Me.Controls.Add(Me.btnInsumos)
         Me.Controls.Add(Me.GroupBox3)
         Me.Controls.Add(Me.btnVerotoscerradas)
         Me.Controls.Add(Me.lbl_art_id)
@@ -774,6 +789,7 @@ Partial Class FrmDespachoAlmacen
     Friend WithEvents ColumnHeader11 As ColumnHeader
     Friend WithEvents ColumnHeader12 As ColumnHeader
     Friend WithEvents btnImprimir As Button
+    Friend WithEvents btnInsumos As Button
     Friend WithEvents lbl_art_id As Label
     Friend WithEvents rbRD As RadioButton
     Friend WithEvents rbRR As RadioButton

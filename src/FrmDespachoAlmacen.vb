@@ -29,11 +29,12 @@ Public Class FrmDespachoAlmacen
         CboTaller.DisplayMember = "Taller"
         CboTaller.ValueMember = "loc_id"
 
-        If UCase(xlocal) = "SISTEMAS" Or xlocal = "LOGISTICA" Or xlocal = "ADMINISTRACION" Or xlocal = "OPERACIONES" Then
+        If UCase(xlocal) = "SISTEMAS" Or UCase(xlocal) = "LOGISTICA" Or UCase(xlocal) = "ADMINISTRACION" Or UCase(xlocal) = "OPERACIONES" Then
             CboTaller.Enabled = True
             cboAlmacen.Enabled = True
 
         Else
+            CboTaller.SelectedIndex = CboTaller.FindStringExact(xlocal)
             CboTaller.Enabled = False
             cboAlmacen.SelectedIndex = cboAlmacen.FindStringExact(xcopera)
             cboAlmacen.Enabled = False
@@ -107,7 +108,7 @@ Public Class FrmDespachoAlmacen
         End Try
     End Sub
     Private Sub DataGridView1_SelectionChanged(sender As Object, e As EventArgs) Handles DataGridView1.SelectionChanged
-
+        If DataGridView1.CurrentCell Is Nothing OrElse circulo = "" Then Exit Sub
         cargarRsolicitado()
 
     End Sub
@@ -126,7 +127,7 @@ Public Class FrmDespachoAlmacen
     Private Sub rbElectricidad_CheckedChanged(sender As Object, e As EventArgs) Handles rbElectricidad.CheckedChanged
         If rbElectricidad.Checked = True Then
             circulo = "Electricidad"
-            cad = "select area_id from Areastaller where area_nombre='" & circulo & "'"
+            cad = "select area_id from Areastaller where area_nombre='Electrica'"
             id_area_global = cls.buscarCodigo(cad)
 
             cargarRsolicitado()
@@ -279,7 +280,7 @@ Public Class FrmDespachoAlmacen
         Dim autorizante As String = xus_id
         Dim estadoEnt As String = "ENTREGADO"
         Dim Area_id As Long
-        Area_id = cls.buscarDato("select distinct area_id from V_OTSOLRPTOS where EstadoOT = 'OT Aperturada' and EstadoSol = 'ENTREGADO' and OT = " & OT & "")
+        Area_id = id_area_global
         iddoc = cls.buscarCodigo("select max(otart_id)+1 from OTArticulos")
 
         cad = "insert into OTArticulos(otart_id,otart_fecha,otart_motivo_id,otart_tipodoc_id,otart_numdoc,otart_ot_id,otart_cc_id,otart_almO_id,otart_almD_id,otart_resp_id,otart_monto,otart_us_id,otart_estado,otart_area_id) values(" & iddoc & ",'" & fechst & "', " & motSal & "," & tipo_Doc & "," & iddoc & ", " & OT & ", " & CentroC & ", " & almO & "," & almD & "," & rec & "," & costoT & "," & autorizante & ",'" & estadoEnt & "'," & Area_id & ")"
@@ -384,7 +385,7 @@ Public Class FrmDespachoAlmacen
             Dim estSol As String
             CantSoli = Me.ListArt1.SelectedItems(0).SubItems(2).Text
             cant = Me.ListArt1.SelectedItems(0).SubItems(4).Text
-            estSol = Me.ListArt1.SelectedItems(0).SubItems(6).Text
+            estSol = Me.ListArt1.SelectedItems(0).SubItems(7).Text
 
             grupo1.Visible = True
             LblcantSol.Text = CantSoli
@@ -406,18 +407,7 @@ Public Class FrmDespachoAlmacen
     End Sub
 
     Private Sub ListView1_DoubleClick(sender As Object, e As EventArgs) Handles ListView1.DoubleClick
-        Dim cod As Long = Me.ListView1.SelectedItems(0).Text
-        Dim art As String = Me.ListView1.SelectedItems(0).SubItems(1).Text
-        Dim cant As Long = Me.ListView1.SelectedItems(0).SubItems(2).Text
-        Dim idrepuesto As Long = Me.ListView1.SelectedItems(0).SubItems(3).Text
-        Dim idDestino As Integer = Me.ListView1.SelectedItems(0).SubItems(5).Text
-        Dim estadoArt As String = Me.ListView1.SelectedItems(0).SubItems(4).Text
-        Dim LI As ListViewItem
-        LI = ListArt1.Items.Add(cod)
-        LI.SubItems.Add(art)
-        LI.SubItems.Add(cant)
-        LI.SubItems.Add(idDestino)
-        LI.SubItems.Add(estadoArt)
+        ' The request never left "Repuestos Solicitados", so taking the line back only drops it here.
         ListArt1.Focus()
         Me.ListView1.SelectedItems(0).Remove()
     End Sub
@@ -454,7 +444,7 @@ Public Class FrmDespachoAlmacen
         Me.Close()
     End Sub
 
-    Private Sub btnInsumos_Click(sender As Object, e As EventArgs)
+    Private Sub btnInsumos_Click(sender As Object, e As EventArgs) Handles btnInsumos.Click
         Frmdespacho.ShowDialog()
         Frmdespacho.Dispose()
     End Sub

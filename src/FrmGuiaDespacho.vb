@@ -14,18 +14,17 @@ Public Class FrmGuiaDespacho
     Public almacen As String    'vioene de F_OTRepuesto
 
     Private Sub FrmGuiaDespacho_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        ' This upper-cases the shared xlocal itself, so every later reader sees the upper-case
-        ' value, including the Usuario assignment on save.
-        xlocal = UCase(xlocal)
+        Dim xlocalM As String = UCase(xlocal)
 
         ' Only these three roles can pick among active warehouses. Everyone else is fixed to
         ' xcopera with the combo locked.
-        If xlocal = "SISTEMAS" Or xlocal = "OPERACIONES" Or xlocal = "LOGISTICA" Then
+        If xlocalM = "SISTEMAS" Or xlocalM = "OPERACIONES" Or xlocalM = "LOGISTICA" Then
             cad = "Select  Loc_Nombre from Locales Where loc_TipoArea Like 'Almacen%' and loc_estado='Activo' order by 1"
             cls.LlenarCBO(cboAlmacen, cad)
         Else
             cboAlmacen.Text = xcopera
             cboAlmacen.Enabled = False
+            almacen = xcopera
         End If
         optMecanica.Checked = True
         ' The caller must set ot and unidad before the form loads, because they are copied into
@@ -88,6 +87,7 @@ Public Class FrmGuiaDespacho
         centrocosto = cls.buscarid("select loc_id from Locales where loc_tipoArea='Almacen' And loc_nombre='" & Replace(cboAlmacen.Text, "'", "''") & "'")
         Emp_Id = centrocosto
         almacen = cboAlmacen.Text
+        CargarArticulos()
         Ord_TotImporte = 0
         ordpc_doc = ""
         Usuario = xlocal

@@ -23,8 +23,8 @@ Public Class FrmIngGuia
         Try
             ' Reads the row selected on FrmIngAlmacen; if it has no current cell, the error is
             ' swallowed, the grid stays empty and the labels keep their design-time text.
-            nroped = FrmIngAlmacen.DgvPedidos.Item(1, FrmIngAlmacen.DgvPedidos.CurrentCell.RowIndex).Value
-            nrocom = FrmIngAlmacen.DgvPedidos.Item(0, FrmIngAlmacen.DgvPedidos.CurrentCell.RowIndex).Value
+            nroped = FrmIngAlmacen.DgvPedidos.Item("nroped", FrmIngAlmacen.DgvPedidos.CurrentCell.RowIndex).Value
+            nrocom = FrmIngAlmacen.DgvPedidos.Item("NroCom", FrmIngAlmacen.DgvPedidos.CurrentCell.RowIndex).Value
             nomprov = FrmIngAlmacen.DgvPedidos.Item("Proveedor", FrmIngAlmacen.DgvPedidos.CurrentCell.RowIndex).Value
             cad = "Select dtp_id,cantcomp,Articulo,art_id,Precio from v_Dtpedidos where estadodetalle<>'REGISTRADO' AND  NroOc=" & nrocom
             cls.LLenarGridview(DgvDetPedidos, cad)
@@ -67,7 +67,7 @@ Public Class FrmIngGuia
         Dim lote As String
         tipoMov = 1
         inv_tipoDoc = 1
-        centcosto = cls.buscarDato("Select oc_Cc_id from Compras where oc_id=" & LblPedido.Text)
+        centcosto = cls.buscarDato("Select oc_Cc_id from Compras where oc_id=" & nro_comp)
         For i = 0 To DgvDetPedidos.RowCount - 1
             ' An unticked check cell may hold Nothing, which converts to False.
             Dim estado As Boolean = DgvDetPedidos.Rows(i).Cells("check").Value
@@ -76,7 +76,7 @@ Public Class FrmIngGuia
             cod1 = cls.generarCodigo("Select isnull(max(inv_id),0) from Inventario")
             art_id = DgvDetPedidos.Rows(i).Cells("art_id").Value
             inv_cantidad = DgvDetPedidos.Rows(i).Cells("cantcomp").Value
-            med_codigo = DgvDetPedidos.Rows(i).Cells(1).Value
+            med_codigo = DgvDetPedidos.Rows(i).Cells("dtpid").Value
             inv_preciou = DgvDetPedidos.Rows(i).Cells("Precio").Value
             If estado = True Then
                 ' VALUES is positional, so this order must match the inventario column order.

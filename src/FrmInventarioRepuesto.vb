@@ -2,10 +2,10 @@ Public Class FrmInventarioRepuesto
     Dim cls As New clsBd()
     Dim cad As String
     Private Sub FrmInventarioRepuesto_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        xlocal = UCase(xlocal)
+        Dim xlocalM As String = UCase(xlocal)
         ' Central areas can choose any active warehouse. Every other user is locked to the
         ' warehouse in xcopera.
-        If xlocal = "SISTEMAS" Or xlocal = "OPERACIONES" Or xlocal = "LOGISTICA" Or xlocal = "Administracion" Then
+        If xlocalM = "SISTEMAS" Or xlocalM = "OPERACIONES" Or xlocalM = "LOGISTICA" Or xlocalM = "ADMINISTRACION" Then
             cad = "Select  Loc_Nombre from Locales Where loc_TipoArea Like 'Almacen%' and loc_estado='Activo' order by 1"
             cls.LlenarCBO(CboAlmacen, cad)
         Else

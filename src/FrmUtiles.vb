@@ -19,8 +19,9 @@ Public Class FrmUtiles
 
     End Sub
     Private Sub DgvOCs_SelectionChanged(sender As Object, e As EventArgs) Handles DgvOCs.SelectionChanged
-        ' Needs a current cell. This runs on every selection change, including when the grid is
-        ' reloaded.
+        ' Runs on every selection change, including when the grid is reloaded; a request with no
+        ' order leaves no current cell.
+        If DgvOCs.CurrentCell Is Nothing Then Exit Sub
         Dim cod As Long = DgvOCs.Item("Oc_id", DgvOCs.CurrentCell.RowIndex).Value
         cad = "Select dtp_id,Cantcomp,Articulo,Precio,Importe from V_DTPedidos where NroOc=" & cod
         cls.LLenarGridview(DgvDtOC, cad)
@@ -277,7 +278,6 @@ Public Class FrmUtiles
     ''' </summary>
     Private Sub DgvDtOC_SelectionChanged(sender As Object, e As EventArgs) Handles DgvDtOC.SelectionChanged
         Dim tot As Single
-        Dim col As Integer = DgvDtOC.CurrentCell.ColumnIndex
         For Each c As DataGridViewRow In DgvDtOC.Rows
             tot += Val(c.Cells(4).Value)
         Next
@@ -304,6 +304,7 @@ Public Class FrmUtiles
     ''' </summary>
     Private Sub DataGridView1_SelectionChanged(sender As Object, e As EventArgs) Handles DataGridView1.SelectionChanged
         Dim pedido As Integer
+        If DataGridView1.CurrentCell Is Nothing Then Exit Sub
         pedido = DataGridView1.Item(0, DataGridView1.CurrentCell.RowIndex).Value
         lbltot.Text = CType(cls.buscarDato("SELECT COUNT(DTP_ESTADO) FROM DTPedidostaller WHERE   dtp_ped_id =" & pedido), String)
         lblpen.Text = CType(cls.buscarDato("SELECT COUNT(DTP_ESTADO) FROM DTPedidostaller WHERE  DTP_ESTADO='Pedido' AND dtp_ped_id =" & pedido), String)

@@ -33,7 +33,7 @@ Public Class Frmdespacho
         Dim numero As Long
         ' An 8-digit date with no separators does not depend on the regional date format.
         fecha = Format(dtfecha.Value, "yyyyMMdd")
-        TipoInv = CTRL.buscarCodigo("Select TipoInv_id  from TipoInventario Where TipoInv_Nombre='Salida'")
+        TipoInv = CTRL.buscarCodigo("Select TipoInv_id  from TipoInventario Where TipoInv_Nombre='Consumo'")
         ' This needs a current cell in dgvBuses. bus_id is read from the narrow column that is
         ' kept in the grid.
         numero = dgvBuses.Item("bus_id", dgvBuses.CurrentCell.RowIndex).Value
@@ -72,7 +72,7 @@ Public Class Frmdespacho
             'guardar
             Tipomov = 0
             fecha = Format(dtfecha.Value, "yyyyMMdd")
-            ' verDetalles looks up the 'Salida' id by name. New rows only show in the list if that
+            ' verDetalles looks up the 'Consumo' id by name. New rows only show in the list if that
             ' id is 2.
             TipoInv = 2 ' Salidas 
             grupoSolicitante = grupo_id
@@ -217,6 +217,6 @@ Public Class Frmdespacho
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         FrmConsultaDespacho.ShowDialog()
-        frmconsultaUnidad.Dispose()
+        FrmConsultaDespacho.Dispose()
     End Sub
 End Class

@@ -223,6 +223,7 @@ Partial Public Class MDIPrincipal
             FrmOTRepuestos.LblOT.Text = mot
             FrmOTRepuestos.LblUnidad.Text = bus
             FrmOTRepuestos.unidadid = unidadid
+            FrmOTRepuestos.lblModelo.Text = "" & DgvOts.CurrentRow.Cells("Modelo").Value
             FrmOTRepuestos.ShowDialog()
             FrmOTRepuestos.Dispose()
         Catch ex As Exception
@@ -389,6 +390,16 @@ Partial Public Class MDIPrincipal
     End Sub
     Private Sub CrearInventarioToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CrearInventarioToolStripMenuItem.Click
         inventario2020.Show()
+    End Sub
+    Private Sub InventarioDeRepuestosToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles InventarioDeRepuestosToolStripMenuItem.Click
+        FrmInventarioRepuesto.Show()
+    End Sub
+    Private Sub ConsultaDeArticulosToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ConsultaDeArticulosToolStripMenuItem.Click
+        FrmConsultaArticulos.Show()
+    End Sub
+    Private Sub FamiliaDeArticuloToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FamiliaDeArticuloToolStripMenuItem.Click
+        FrmFamArt.ShowDialog()
+        FrmFamArt.Dispose()
     End Sub
     Private Sub ResumenAdicionalesToolStripMenuItem_Click(sender As Object, e As EventArgs)
         If xnivel2 = 3 Then

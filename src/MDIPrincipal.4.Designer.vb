@@ -27,6 +27,8 @@ Partial Class MDIPrincipal
     Friend WithEvents HistoricoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AlmacenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CrearInventarioToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InventarioDeRepuestosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ConsultaDeArticulosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents BtnVerAdicionales As System.Windows.Forms.Button
     Friend WithEvents ImportarKMsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents BtnAlertaPrev As System.Windows.Forms.Button

@@ -130,6 +130,8 @@ Partial Class MDIPrincipal
         Me.AuxToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.AlmacenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.CrearInventarioToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.InventarioDeRepuestosToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ConsultaDeArticulosToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.MantemientoToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.CajasToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.CajasToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
@@ -985,7 +987,7 @@ Partial Class MDIPrincipal
         '
         'AlmacenToolStripMenuItem
         '
-        Me.AlmacenToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CrearInventarioToolStripMenuItem})
+        Me.AlmacenToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CrearInventarioToolStripMenuItem, Me.InventarioDeRepuestosToolStripMenuItem, Me.ConsultaDeArticulosToolStripMenuItem})
         Me.AlmacenToolStripMenuItem.Name = "AlmacenToolStripMenuItem"
         Me.AlmacenToolStripMenuItem.Size = New System.Drawing.Size(165, 26)
         Me.AlmacenToolStripMenuItem.Text = "Almacen"
@@ -995,6 +997,18 @@ Partial Class MDIPrincipal
         Me.CrearInventarioToolStripMenuItem.Name = "CrearInventarioToolStripMenuItem"
         Me.CrearInventarioToolStripMenuItem.Size = New System.Drawing.Size(197, 26)
         Me.CrearInventarioToolStripMenuItem.Text = "Crear Inventario"
+        '
+        'InventarioDeRepuestosToolStripMenuItem
+        '
+        Me.InventarioDeRepuestosToolStripMenuItem.Name = "InventarioDeRepuestosToolStripMenuItem"
+        Me.InventarioDeRepuestosToolStripMenuItem.Size = New System.Drawing.Size(197, 26)
+        Me.InventarioDeRepuestosToolStripMenuItem.Text = "Inventario de Repuestos"
+        '
+        'ConsultaDeArticulosToolStripMenuItem
+        '
+        Me.ConsultaDeArticulosToolStripMenuItem.Name = "ConsultaDeArticulosToolStripMenuItem"
+        Me.ConsultaDeArticulosToolStripMenuItem.Size = New System.Drawing.Size(197, 26)
+        Me.ConsultaDeArticulosToolStripMenuItem.Text = "Consulta de Articulos"
         '
         'MantemientoToolStripMenuItem
         '

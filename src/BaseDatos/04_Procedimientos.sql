@@ -312,7 +312,7 @@ CREATE PROCEDURE spDtPDtC_update
 AS
 BEGIN
     SET NOCOUNT ON
-    UPDATE DTPEDIDOSTALLER SET dtp_estado = @estado WHERE dtp_id = @dtp_id OR dtp_oc = @oc_id
+    UPDATE DTPEDIDOSTALLER SET dtp_estado = @estado WHERE dtp_id = @dtp_id AND dtp_oc = @oc_id
 END
 GO
 
