@@ -9,12 +9,12 @@ Public Class FrmFamArt
     End Sub
 
     Private Sub BtnNuevo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNuevo.Click
+        txtdato.Text = ""
         TxtId.Text = ""
         TxtNomFamilia.Text = ""
         CboClasArticulo.Text = ""
         cboestado.Text = "Activo"
 
-        txtdato.Text = ""
         xnew = True
         TxtNomFamilia.Focus()
         BtnGuardar.Enabled = True

@@ -243,7 +243,7 @@ Partial Class FrmModeloArticulo
         Me.LblIdArt.Name = "LblIdArt"
         Me.LblIdArt.Size = New System.Drawing.Size(9, 9)
         Me.LblIdArt.TabIndex = 13
-        Me.LblIdArt.Text = "2"
+        Me.LblIdArt.Text = ""
         '
         'LblModelo
         '
@@ -263,7 +263,7 @@ Partial Class FrmModeloArticulo
         Me.LblIdMod.Name = "LblIdMod"
         Me.LblIdMod.Size = New System.Drawing.Size(9, 9)
         Me.LblIdMod.TabIndex = 15
-        Me.LblIdMod.Text = "3"
+        Me.LblIdMod.Text = ""
         '
         'LblPLan
         '
@@ -283,7 +283,7 @@ Partial Class FrmModeloArticulo
         Me.LblIdPlan.Name = "LblIdPlan"
         Me.LblIdPlan.Size = New System.Drawing.Size(9, 9)
         Me.LblIdPlan.TabIndex = 17
-        Me.LblIdPlan.Text = "4"
+        Me.LblIdPlan.Text = ""
         '
         'LblId
         '
@@ -293,7 +293,7 @@ Partial Class FrmModeloArticulo
         Me.LblId.Name = "LblId"
         Me.LblId.Size = New System.Drawing.Size(9, 9)
         Me.LblId.TabIndex = 18
-        Me.LblId.Text = "1"
+        Me.LblId.Text = ""
         '
         'FrmModeloArticulo
         '

@@ -82,6 +82,7 @@ Public Class FrmModeloArticulo
     Private Sub DgvArticulos_SelectionChanged(sender As Object, e As EventArgs) Handles DgvArticulos.SelectionChanged
         Dim idart As Integer
         Dim art As String
+        If DgvArticulos.CurrentCell Is Nothing Then Exit Sub
         idart = "" & DgvArticulos.Item("artid", DgvArticulos.CurrentCell.RowIndex).Value
         art = "" & DgvArticulos.Item("Articulo", DgvArticulos.CurrentCell.RowIndex).Value
         LblIdArt.Text = idart
@@ -91,6 +92,7 @@ Public Class FrmModeloArticulo
     Private Sub DgvModeloArticulo_SelectionChanged(sender As Object, e As EventArgs) Handles DgvModeloArticulo.SelectionChanged
         Dim id As Integer
         Dim art As String
+        If DgvModeloArticulo.CurrentCell Is Nothing Then Exit Sub
         id = "" & DgvModeloArticulo.Item("id", DgvModeloArticulo.CurrentCell.RowIndex).Value
         art = "" & DgvModeloArticulo.Item("articulo1", DgvModeloArticulo.CurrentCell.RowIndex).Value
         LblId.Text = id
@@ -118,7 +120,7 @@ Public Class FrmModeloArticulo
         Me.Close()
     End Sub
 
-    Private Sub DgvModeloArticulo_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DgvModeloArticulo.CellContentClick
+    Private Sub DgvModeloArticulo_CellContentClick(sender As Object, e As DataGridViewCellEventArgs)
         Try
             Dim fila As Integer 'fila seleccionada
             Dim col As Integer 'columna seleccionada

@@ -137,7 +137,7 @@ Public Class FrmMovHerramientas
             DtpFecEnt.Value = CDate(DgvHerramientas("fechaEntr", DgvHerramientas.CurrentCell.RowIndex).Value)
             CboResponsable.Text = CStr(DgvHerramientas("empAsig", DgvHerramientas.CurrentCell.RowIndex).Value)
             TxtCantDev.Text = CStr(DgvHerramientas("CantDev", DgvHerramientas.CurrentCell.RowIndex).Value)
-            DtpFecDev.Value = CDate(DgvHerramientas("fechaDev", DgvHerramientas.CurrentCell.RowIndex).Value)
+            DtpFecDev.Value = CDate(DgvHerramientas("FechaDev", DgvHerramientas.CurrentCell.RowIndex).Value)
             TxtObserva.Text = CStr(DgvHerramientas("Observacion", DgvHerramientas.CurrentCell.RowIndex).Value)
         Catch ex As Exception
         End Try

@@ -35,9 +35,9 @@ Public Class FrmOTRepuestos
         Dim observa As String
         Try
             item = Val("" & DgvGuias.Item(0, DgvGuias.CurrentCell.RowIndex).Value)
-            Dim fechaDoc As String = DgvGuias.Item("fecha", DgvGuias.CurrentCell.RowIndex).Value
+            Dim fechaDoc As String = DgvGuias.Item("Fecha", DgvGuias.CurrentCell.RowIndex).Value
             Dim almacenArea As String = DgvGuias.Item("origen", DgvGuias.CurrentCell.RowIndex).Value
-            Dim numeroDoc As String = DgvGuias.Item("Numdoc", DgvGuias.CurrentCell.RowIndex).Value
+            Dim numeroDoc As String = DgvGuias.Item("NumDoc", DgvGuias.CurrentCell.RowIndex).Value
             Dim sector As String = DgvGuias.Item("Area", DgvGuias.CurrentCell.RowIndex).Value
             Dim Responsable As String = DgvGuias.Item("Responsable", DgvGuias.CurrentCell.RowIndex).Value
             observa = "" & DgvGuias.Item("observa", DgvGuias.CurrentCell.RowIndex).Value

@@ -167,7 +167,7 @@ Public Class FrmRegistraArticulos
         Try
             txtid.Text = DataGridView1.Item("art_id", DataGridView1.CurrentCell.RowIndex).Value
 
-            txtcodigo.Text = "" & DataGridView1.Item("codigo", DataGridView1.CurrentCell.RowIndex).Value
+            txtcodigo.Text = "" & DataGridView1.Item("Codigo", DataGridView1.CurrentCell.RowIndex).Value
             txtnombre.Text = "" & DataGridView1.Item("Articulo", DataGridView1.CurrentCell.RowIndex).Value
             cbofamilia.Text = "" & DataGridView1.Item("Familia", DataGridView1.CurrentCell.RowIndex).Value
             CboDetraccion.Text = "" & DataGridView1.Item("Servicio", DataGridView1.CurrentCell.RowIndex).Value
@@ -179,7 +179,7 @@ Public Class FrmRegistraArticulos
 
             cbounidadmed.Text = "" & DataGridView1.Item("Umedida", DataGridView1.CurrentCell.RowIndex).Value
             cbopresentacion.Text = "" & DataGridView1.Item("Presentacion", DataGridView1.CurrentCell.RowIndex).Value
-            cboclase.Text = "" & DataGridView1.Item("Clase", DataGridView1.CurrentCell.RowIndex).Value
+            cboclase.Text = "" & DataGridView1.Item("clase", DataGridView1.CurrentCell.RowIndex).Value
 
             txtFecVcto.Text = "" & DataGridView1.Item("FecVcto", DataGridView1.CurrentCell.RowIndex).Value
             txtkmvcto.Text = "" & DataGridView1.Item("KmVcto", DataGridView1.CurrentCell.RowIndex).Value

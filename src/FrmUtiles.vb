@@ -231,7 +231,7 @@ Public Class FrmUtiles
     End Sub
 
     Private Sub DgvDtOC_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles DgvDtOC.CellValueChanged
-        ' Guards the reload below, which can raise this event again on an empty grid.
+        ' Guards against an empty grid.
         If DgvDtOC.RowCount = 0 Then Exit Sub
         Dim _coddetasiento As Integer
         Dim _Cantcomp As Double
@@ -246,7 +246,10 @@ Public Class FrmUtiles
 
         Dim cod As Long = DgvOCs.Item("Oc_id", DgvOCs.CurrentCell.RowIndex).Value
         cad = "Select dtp_id,Cantcomp,Articulo,Precio,Importe from V_DTPedidos where NroOc=" & cod
+        ' The reload itself must not count as an edit, or it saves and reloads again without end.
+        RemoveHandler DgvDtOC.CellValueChanged, AddressOf DgvDtOC_CellValueChanged
         cls.LLenarGridview(DgvDtOC, cad)
+        AddHandler DgvDtOC.CellValueChanged, AddressOf DgvDtOC_CellValueChanged
 
     End Sub
     Private Sub BtnRecalcular_Click(sender As Object, e As EventArgs) Handles BtnRecalcular.Click

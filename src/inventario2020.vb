@@ -39,7 +39,15 @@ Public Class inventario2020
             fila("Precio") = 0
         Next
         TxtBuscar.Text = ""
-        DgvArticulos.DataSource = dt.DefaultView
+        mostrar("")
+    End Sub
+
+    ''' <summary>
+    ''' Binds a new view of the list for each filter: edits typed into a view whose filter changed
+    ''' after binding could land on other rows.
+    ''' </summary>
+    Private Sub mostrar(filtro As String)
+        DgvArticulos.DataSource = New DataView(dt, filtro, "", DataViewRowState.CurrentRows)
         For Each col As DataGridViewColumn In DgvArticulos.Columns
             col.ReadOnly = Not (col.Name = "Cantidad" Or col.Name = "Precio")
         Next
@@ -47,7 +55,7 @@ Public Class inventario2020
 
     Private Sub TxtBuscar_TextChanged(sender As Object, e As EventArgs) Handles TxtBuscar.TextChanged
         If dt Is Nothing Then Exit Sub
-        dt.DefaultView.RowFilter = "Articulo like '%" & TxtBuscar.Text.Replace("'", "''").Replace("[", "").Replace("]", "").Replace("%", "").Replace("*", "") & "%'"
+        mostrar("Articulo like '%" & TxtBuscar.Text.Replace("'", "''").Replace("[", "").Replace("]", "").Replace("%", "").Replace("*", "") & "%'")
     End Sub
 
     Private Sub BtnGuardar_Click(sender As Object, e As EventArgs) Handles BtnGuardar.Click

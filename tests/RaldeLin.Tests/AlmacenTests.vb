@@ -51,13 +51,16 @@ Friend Module Almacen
     ''' <summary>Starts an action that opens a modal form, and waits until the condition holds.</summary>
     Public Sub Abrir(accion As Action, hasta As Func(Of Boolean))
         Programa.Iniciar()
+        Dim fallo As Exception = Nothing
         Principal.BeginInvoke(New MethodInvoker(Sub()
                                                     Try
                                                         accion()
                                                     Catch ex As Exception
+                                                        fallo = ex
                                                     End Try
                                                 End Sub))
-        Esperar(hasta)
+        Esperar(Function() fallo IsNot Nothing OrElse hasta())
+        If fallo IsNot Nothing Then Throw New TargetInvocationException(fallo)
     End Sub
 
     Public Function Visible(Of T As Form)() As T
@@ -108,6 +111,14 @@ Friend Module Almacen
                           id, If(usuario = "", "u" & id, usuario), local, Escalar("SELECT loc_id FROM Locales WHERE loc_nombre=@p0", local), area)
         Return ape & ", Juan"
     End Function
+
+    ''' <summary>A cell typed in by the user.</summary>
+    Public Sub Teclear(dgv As DataGridView, fila As Integer, columna As String, texto As String)
+        dgv.CurrentCell = dgv.Rows(fila).Cells(columna)
+        dgv.BeginEdit(True)
+        dgv.EditingControl.Text = texto
+        dgv.EndEdit()
+    End Sub
 
     Public Sub Salir(c As Control)
         GetType(Control).GetMethod("OnLeave", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
