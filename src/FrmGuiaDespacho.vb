@@ -32,9 +32,12 @@ Public Class FrmGuiaDespacho
         lblot_id.Text = ot
         lblUnidad.Text = unidad
 
-        txtobserva.Text = "Reg Salida de Repuestos"
+        ' A reopened slip keeps the date and observation handed over by FrmOTRepuestos.
+        If Val(lblid.Text) = 0 Then
+            txtobserva.Text = "Reg Salida de Repuestos"
+            DtpFecDespacho.Value = Now.Date
+        End If
         dtfechaitem.Value = Now.Date
-        DtpFecDespacho.Value = Now.Date
 
         'carga coleccion articulos
         Call CargarArticulos()

@@ -7,6 +7,10 @@ Imports RaldeLin
 <Collection("Programa")>
 Public Class AlmacenArticulosTests
 
+    Public Sub New()
+        CerrarTodo()
+    End Sub
+
     Private Function Articulos() As FrmRegistraArticulos
         Abrir(Sub() Principal.ArticulosToolStripMenuItem.PerformClick(), Function() Visible(Of FrmRegistraArticulos)() IsNot Nothing)
         Return Leer(Function() Visible(Of FrmRegistraArticulos)())

@@ -95,6 +95,20 @@ Friend Module Almacen
         Throw New InvalidOperationException("No se ofrece " & nombre)
     End Function
 
+    ''' <summary>Closes what an earlier test left open, the last opened first, so each test starts from the main window.</summary>
+    Public Sub CerrarTodo()
+        Programa.Iniciar()
+        For vez As Integer = 1 To 5
+            Dim quedan As Boolean = Leer(Function() Abiertos().Any(Function(f) Not TypeOf f Is MDIPrincipal AndAlso f.Visible))
+            If Not quedan Then Exit For
+            Ejecutar(Sub()
+                         Dim f = Abiertos().Where(Function(x) Not TypeOf x Is MDIPrincipal AndAlso x.Visible).LastOrDefault()
+                         If f IsNot Nothing Then f.Close()
+                     End Sub)
+        Next
+        Limpiar()
+    End Sub
+
     Public Sub Cerrar(Of T As Form)()
         Ejecutar(Sub()
                      For Each f In Abiertos().OfType(Of T)().ToList()
@@ -127,6 +141,10 @@ End Module
 
 <Collection("Programa")>
 Public Class AlmacenTests
+
+    Public Sub New()
+        CerrarTodo()
+    End Sub
 
     ' --- Goods receipt: FrmIngAlmacen → FrmIngGuia ---
     Private Function OrdenAutorizada(ruc As String, ParamArray lineas() As Object) As (ped As Integer, oc As Integer)
@@ -303,6 +321,54 @@ Public Class AlmacenTests
         Assert.Equal(0, CInt(Escalar("SELECT COUNT(*) FROM OTArticulos WHERE otart_id=@p0", vacia)))
         Assert.Equal(1, CInt(Escalar("SELECT COUNT(*) FROM OTArticulos WHERE otart_id=@p0", llena)))
         Assert.Equal(1, Leer(Function() Visible(Of FrmOTRepuestos).DgvGuias.RowCount))
+        Cerrar(Of FrmOTRepuestos)()
+    End Sub
+
+    <Fact>
+    Public Sub UnaGuiaSeReabreYDespachaLosPedidosAutorizadosDeLaOT()
+        IngresarAdmin()
+        Dim b As Integer = Bus()
+        Dim o As Integer = OT(b)
+        Dim nom As String = Nombre("ALM ZAPATA")
+        Dim a As Integer = Articulo(nom)
+        Saldo(a, 8, 10D, 6D)
+        Dim sol As Integer = Solicitud(o, a, 3, 2D)
+        Dim slip As Integer = CInt(Escalar("spOtArticulospeed_insert 0, @p0, @p1, 8, 1, 1, 'reabierta'", Now.Date, o))
+        AbrirRepuestos(o)
+        Abrir(Sub()
+                  Dim f = Visible(Of FrmOTRepuestos)()
+                  Elegir(f.DgvGuias, "OtArtId", slip)
+                  DobleClic(f.DgvGuias)
+              End Sub, Function() Visible(Of FrmGuiaDespacho)() IsNot Nothing)
+        Ejecutar(Sub()
+                     Dim g = Visible(Of FrmGuiaDespacho)()
+                     Assert.Equal(CStr(slip), g.lblid.Text)
+                     Assert.Equal("reabierta", g.txtobserva.Text)
+                     Assert.Equal("Almacen-Lima", g.almacen)
+                     g.cboAlmacen.Text = "Almacen-Lima"
+                     g.BtnGuardar.PerformClick()
+                     Assert.Equal(CStr(slip), g.lblid.Text)
+                 End Sub)
+        Abrir(Sub() Visible(Of FrmGuiaDespacho).BtnMostrarPedidos.PerformClick(), Function() Visible(Of FrmSalidaxPedido)() IsNot Nothing)
+        Ejecutar(Sub()
+                     Dim p = Visible(Of FrmSalidaxPedido)()
+                     Assert.Equal(1, p.DgvPedidos.RowCount)
+                     Assert.Equal("2", p.TxtCantidad.Text)
+                     p.BtnEntregar.PerformClick()
+                     Assert.Equal(0, p.DgvPedidos.RowCount)
+                     p.Close()
+                 End Sub)
+        Dim inv = Consultar("SELECT inv_cantidad, inv_precio, inv_cc_id FROM Inventario WHERE inv_tipoInv_id=2 AND inv_doc_id=@p0 AND inv_art_id=@p1", slip, a).Rows(0)
+        Assert.Equal(2D, CDec(inv("inv_cantidad")))
+        Assert.Equal(6D, CDec(inv("inv_precio")))
+        Assert.Equal(b, CInt(inv("inv_cc_id")))
+        Assert.Equal(8D, Stock(a, 8))
+        Dim s = Consultar("SELECT sol_estado, sol_cantidad_entregada, sol_docEntrega_id FROM OTSOLRPTOS WHERE sol_id=@p0", sol).Rows(0)
+        Assert.Equal("ENTREGADO", s("sol_estado"))
+        Assert.Equal(2D, CDec(s("sol_cantidad_entregada")))
+        Assert.Equal(slip, CInt(s("sol_docEntrega_id")))
+        Assert.Equal(1, Leer(Function() Visible(Of FrmGuiaDespacho).DgvArticulos.RowCount))
+        Cerrar(Of FrmGuiaDespacho)()
         Cerrar(Of FrmOTRepuestos)()
     End Sub
 
