@@ -338,6 +338,9 @@ Public Class AlmacenArticulosTests
 
         Dim antes As Date = Now
         Ejecutar(Sub()
+                     f.ChkVerTodos.Checked = True
+                     f.Button1.PerformClick()
+                     Assert.True(f.DgvHerramientas.Rows.Cast(Of DataGridViewRow).Any(Function(r) CStr(r.Cells("Herramienta").Value) = nom))
                      Elegir(f.DgvHerramientas, "id", id)
                      GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.DgvHerramientas, {EventArgs.Empty})
                      f.BtnDevolver.PerformClick()

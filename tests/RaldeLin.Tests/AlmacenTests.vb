@@ -236,6 +236,32 @@ Public Class AlmacenTests
         Cerrar(Of FrmIngAlmacen)()
     End Sub
 
+    <Fact>
+    Public Sub UnTallerSoloVeLasOrdenesDeSuSede()
+        IngresarAdmin()
+        Dim a1 As Integer = Articulo(Nombre("ALM SEDE"))
+        Dim lima = OrdenAutorizada("20123456789", a1, 2D, 1D)
+        Dim lurin = OrdenAutorizada("20123456789", a1, 2D, 1D)
+        Programa.Ejecutar("UPDATE PedidosTaller SET ped_loc_id=13 WHERE ped_id=@p0", lurin.ped)
+        Dim usuario As String = "sede" & lurin.ped
+        Empleado("Mecanica", "Taller-Lurin", usuario)
+        Ingresar(usuario, "clave1")
+        Try
+            Dim pedidos As List(Of String) = Nothing
+            Ejecutar(Sub()
+                         Principal.RecepcionComprasToolStripMenuItem.PerformClick()
+                         Dim f = RaldeLin.My.MyProject.Forms.FrmIngAlmacen
+                         f.BtnVer.PerformClick()
+                         pedidos = f.DgvPedidos.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("nroped").Value)).ToList()
+                         f.Close()
+                     End Sub)
+            Assert.Contains(CStr(lurin.ped), pedidos)
+            Assert.DoesNotContain(CStr(lima.ped), pedidos)
+        Finally
+            Ingresar("admin", "Raldelin2026")
+        End Try
+    End Sub
+
     ' --- Parts issue slips of an OT: OT board → FrmOTRepuestos → FrmGuiaDespacho ---
     Private Sub AbrirRepuestos(ot As Integer)
         Ejecutar(Sub()
