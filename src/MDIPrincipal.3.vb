@@ -395,6 +395,16 @@ Partial Public Class MDIPrincipal
     Private Sub AlmacenesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AlmacenesToolStripMenuItem.Click
         PARAMETROS_IC.Show()
     End Sub
+    Private Sub InventarioDeRepuestosToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles InventarioDeRepuestosToolStripMenuItem.Click
+        FrmInventarioRepuesto.Show()
+    End Sub
+    Private Sub ConsultaDeArticulosToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ConsultaDeArticulosToolStripMenuItem.Click
+        FrmConsultaArticulos.Show()
+    End Sub
+    Private Sub FamiliaDeArticuloToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FamiliaDeArticuloToolStripMenuItem.Click
+        FrmFamArt.ShowDialog()
+        FrmFamArt.Dispose()
+    End Sub
     Private Sub ResumenAdicionalesToolStripMenuItem_Click(sender As Object, e As EventArgs)
         If xnivel2 = 3 Then
             Dim frm As New FrmResAdicionales

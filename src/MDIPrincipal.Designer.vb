@@ -134,6 +134,8 @@ Partial Class MDIPrincipal
         Me.CrearInventarioToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.AlmacenesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ParámetrosToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.InventarioDeRepuestosToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ConsultaDeArticulosToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.MantemientoToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.CajasToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.CajasToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
@@ -1008,7 +1010,7 @@ Partial Class MDIPrincipal
         '
         'AlmacenToolStripMenuItem
         '
-        Me.AlmacenToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CrearInventarioToolStripMenuItem, Me.AlmacenesToolStripMenuItem})
+        Me.AlmacenToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CrearInventarioToolStripMenuItem, Me.AlmacenesToolStripMenuItem, Me.InventarioDeRepuestosToolStripMenuItem, Me.ConsultaDeArticulosToolStripMenuItem})
         Me.AlmacenToolStripMenuItem.Name = "AlmacenToolStripMenuItem"
         Me.AlmacenToolStripMenuItem.Size = New System.Drawing.Size(165, 26)
         Me.AlmacenToolStripMenuItem.Text = "Almacen"
@@ -1024,6 +1026,17 @@ Partial Class MDIPrincipal
         Me.AlmacenesToolStripMenuItem.Name = "AlmacenesToolStripMenuItem"
         Me.AlmacenesToolStripMenuItem.Size = New System.Drawing.Size(197, 26)
         Me.AlmacenesToolStripMenuItem.Text = "Almacenes"
+        'InventarioDeRepuestosToolStripMenuItem
+        '
+        Me.InventarioDeRepuestosToolStripMenuItem.Name = "InventarioDeRepuestosToolStripMenuItem"
+        Me.InventarioDeRepuestosToolStripMenuItem.Size = New System.Drawing.Size(197, 26)
+        Me.InventarioDeRepuestosToolStripMenuItem.Text = "Inventario de Repuestos"
+        '
+        'ConsultaDeArticulosToolStripMenuItem
+        '
+        Me.ConsultaDeArticulosToolStripMenuItem.Name = "ConsultaDeArticulosToolStripMenuItem"
+        Me.ConsultaDeArticulosToolStripMenuItem.Size = New System.Drawing.Size(197, 26)
+        Me.ConsultaDeArticulosToolStripMenuItem.Text = "Consulta de Articulos"
         '
         'MantemientoToolStripMenuItem
         '

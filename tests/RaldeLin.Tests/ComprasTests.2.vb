@@ -1,5 +1,6 @@
 Imports RaldeLin
 
+Namespace AreaCompras
 ''' <summary>Receptions of authorized OCs, their processing into stock, the supplier invoice and the OC detail query.</summary>
 <Collection("Programa")>
 Public Class ComprasRecepcionTests
@@ -763,3 +764,4 @@ Public Class ComprasMaestrosTests
         Assert.Equal("REGISTRADO", Escalar("select dtp_estado from DTPEDIDOSTALLER where dtp_oc=@p0", oc))
     End Sub
 End Class
+End Namespace

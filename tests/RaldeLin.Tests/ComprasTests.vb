@@ -1,6 +1,7 @@
 Imports System.Reflection
 Imports RaldeLin
 
+Namespace AreaCompras
 ''' <summary>Data and form helpers shared by the purchasing tests.</summary>
 Public Module Compras
     Private siguiente As Integer = 0
@@ -665,3 +666,4 @@ Public Class ComprasOrdenesTests
         End Try
     End Sub
 End Class
+End Namespace
