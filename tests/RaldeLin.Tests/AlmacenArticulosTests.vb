@@ -428,7 +428,7 @@ Public Class AlmacenArticulosTests
                  End Sub)
         Assert.Equal(3D, Stock(a, 8))
         Assert.Equal(2D, Stock(a, 30))
-        Dim doc As Integer = CInt(Escalar("SELECT MAX(inv_doc_id) FROM Inventario WHERE inv_art_id=@p0 AND inv_alm_id=30 AND inv_tipoInv_id=1", a))
+        Dim doc As Integer = CInt(Escalar("SELECT MAX(inv_doc_id) FROM Inventario WHERE inv_art_id=@p0 AND inv_alm_id=8 AND inv_tipoInv_id=2", a))
         Assert.Contains("Registro Guardado Numero " & doc, Mensajes)
         Assert.Equal(1, CInt(Escalar("SELECT COUNT(*) FROM OTArticulos WHERE otart_id=@p0 AND otart_almO_id=8 AND otart_almD_id=30", doc)))
     End Sub

@@ -35,7 +35,7 @@ Friend Module Almacen
             modId = CInt(Escalar("SELECT ISNULL(MAX(mod_id), 0) + 1 FROM ModeloBus"))
             Programa.Ejecutar("INSERT INTO ModeloBus (mod_id, mod_nombre, mod_estado) VALUES (@p0, @p1, 'Activo')", modId, modelo)
         End If
-        Programa.Ejecutar("INSERT INTO T_Buses (bus_id, bus_nro, bus_placa, bus_mod_id, bus_estado) VALUES (@p0, @p1, @p2, @p3, 'OPERATIVO')", id, "A" & id, "AL-" & id, modId)
+        Programa.Ejecutar("INSERT INTO T_Buses (bus_id, bus_nro, bus_placa, bus_mod_id, bus_estado, bus_fechareg) VALUES (@p0, @p1, @p2, @p3, 'OPERATIVO', @p4)", id, "A" & id, "AL-" & id, modId, Today)
         Return id
     End Function
 

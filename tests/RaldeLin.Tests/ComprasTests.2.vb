@@ -326,7 +326,11 @@ Public Class ComprasPedidosTallerTests
         Dim id = CrearPedido(bus, "PREPEDIDO", ot)
         Dim art = CrearArticulo("Zapata " & bus)
         Dim kit = CrearArticulo("Filtro kit " & bus)
-        Ejecutar("insert into ModeloArticulo (modart_mod_id, modart_art_id, modart_pm_id, modart_cantidad) values (1, @p0, 1, 3)", kit)
+        ' A model of its own, so kits other tests give model 1 stay out.
+        Dim modelo = CInt(Escalar("select isnull(max(mod_id),0)+1 from ModeloBus"))
+        Ejecutar("insert into ModeloBus (mod_id, mod_nombre) values (@p0, @p1)", modelo, "Modelo " & bus)
+        Ejecutar("update T_Buses set bus_mod_id=@p0 where bus_nro=@p1", modelo, bus)
+        Ejecutar("insert into ModeloArticulo (modart_mod_id, modart_art_id, modart_pm_id, modart_cantidad) values (@p0, @p1, 1, 3)", modelo, kit)
         Dim f = AbrirPedidos()
         Ejecutar(Sub()
                      f.BtnSolicita.PerformClick()

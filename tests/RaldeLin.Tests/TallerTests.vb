@@ -571,7 +571,7 @@ Public Module TallerApoyo
         Dim n As Integer = Siguiente()
         Dim u As New Unidad With {.Id = n, .Nro = "U" & n, .Placa = "P-" & n, .Modelo = "MOD" & n, .ModId = n}
         Ejecutar("INSERT INTO ModeloBus (mod_id, mod_nombre) VALUES (@p0, @p1)", u.ModId, u.Modelo)
-        Ejecutar("INSERT INTO T_Buses (bus_id, bus_nro, bus_placa, bus_mod_id, bus_estado) VALUES (@p0, @p1, @p2, @p3, 'OPERATIVO')", u.Id, u.Nro, u.Placa, u.ModId)
+        Ejecutar("INSERT INTO T_Buses (bus_id, bus_nro, bus_placa, bus_mod_id, bus_estado, bus_fechareg) VALUES (@p0, @p1, @p2, @p3, 'OPERATIVO', @p4)", u.Id, u.Nro, u.Placa, u.ModId, Today)
         Return u
     End Function
 
