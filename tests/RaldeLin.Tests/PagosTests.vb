@@ -486,6 +486,8 @@ Public Class PagosTests
     Public Sub LosTiposDeDetraccionSeCreanYModificanDesdeArticulos()
         DatosBase()
         Ejecutar("insert into FamiliaArt (fam_id, fam_nombre, fam_tiposerv, fam_monto, fam_porcentaje) values (8181, 'SERVICIO', 'Mantenimiento Pagos', 700, 12)")
+        ' One spelling for the service family, whatever spelling other tests gave it (text compares without case).
+        Ejecutar("update FamiliaArt set fam_nombre='SERVICIO' where fam_nombre='SERVICIO'")
         Lanzar(Sub() Principal.ArticulosToolStripMenuItem.PerformClick())
         Dim art = Visible(Of FrmRegistraArticulos)()
         Try
@@ -515,7 +517,7 @@ Public Class PagosTests
                          det.BtnGuardar.PerformClick()
                      End Sub)
             Assert.Equal(10D, CDec(Escalar("select fam_porcentaje from FamiliaArt where fam_id=8181")))
-            Assert.Equal(2, CInt(Escalar("select count(*) from FamiliaArt where fam_nombre='SERVICIO' and fam_id>=8181")))
+            Assert.Equal(2, CInt(Escalar("select count(*) from FamiliaArt where fam_nombre='SERVICIO' and fam_tiposerv in ('Mantenimiento Pagos', 'Transporte Pagos')")))
             Ejecutar(Sub() det.BtnCerrar.PerformClick())
         Finally
             Cerrar(Of FrmDetraccion)()
