@@ -128,7 +128,8 @@ Public Class FlotaTests
                                                     hecho = True
                                                 End Sub))
         Esperar(Function() Abiertos().Any(Function(f) f.GetType().Name = "DialogForm" AndAlso f.Visible))
-        Principal.Invoke(New MethodInvoker(Sub()
+        ' Answered without waiting, so a message box the dialog shows is answered by Esperar instead of blocking the run.
+        Principal.BeginInvoke(New MethodInvoker(Sub()
                                                Dim f As Form = Abiertos().First(Function(x) x.GetType().Name = "DialogForm")
                                                Dim dlg As Object = GetType(CommonDialog).GetNestedType("DialogForm", BindingFlags.NonPublic).GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
                                                Dim tipo As Type = GetType(FileDialog)
@@ -145,7 +146,9 @@ Public Class FlotaTests
 
     ''' <summary>Writes a one-sheet workbook (row 1 = headers), every cell as text.</summary>
     Private Shared Function Libro(hoja As String, ParamArray filas As String()()) As String
-        Dim ruta As String = Path.Combine(Path.GetTempPath(), "flota-" & Guid.NewGuid().ToString("N") & ".xlsx")
+        ' A folder of their own: the file dialog lists the folder of the name typed into it.
+        Dim carpeta As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "raldelin-libros")).FullName
+        Dim ruta As String = Path.Combine(carpeta, "flota-" & Guid.NewGuid().ToString("N") & ".xlsx")
         Dim main As String = "http://schemas.openxmlformats.org/spreadsheetml/2006/main"
         Dim rel As String = "http://schemas.openxmlformats.org/package/2006/relationships"
         Dim datos As New Text.StringBuilder

@@ -128,7 +128,7 @@ Public Class PersonalTests
     End Sub
 
     Private Shared Function ImagenPng(ancho As Integer, alto As Integer) As String
-        Dim ruta As String = Path.Combine(Path.GetTempPath(), "foto-" & Guid.NewGuid().ToString("N") & ".png")
+        Dim ruta As String = Path.Combine(Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "raldelin-fotos")).FullName, "foto-" & Guid.NewGuid().ToString("N") & ".png")
         Using bmp As New Bitmap(ancho, alto), g As Graphics = Graphics.FromImage(bmp)
             g.Clear(Color.SteelBlue)
             bmp.Save(ruta, Imaging.ImageFormat.Png)
@@ -231,7 +231,7 @@ Public Class PersonalTests
     <Fact>
     Public Sub UnaFotoDeMasDe200KBNoSeCarga()
         AbrirPersonal()
-        Dim grande As String = Path.Combine(Path.GetTempPath(), "grande-" & Guid.NewGuid().ToString("N") & ".jpg")
+        Dim grande As String = Path.Combine(Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "raldelin-fotos")).FullName, "grande-" & Guid.NewGuid().ToString("N") & ".jpg")
         File.WriteAllBytes(grande, New Byte(200 * 1024) {})
         Ejecutar(Sub() Emp.btnnuevo.PerformClick())
         Dim antes As Image = Leer(Function() Emp.picFoto.Image)
