@@ -462,7 +462,7 @@ Partial Public Class Motor
                 For i As Integer = 0 To rd.FieldCount - 1
                     ' An expression without alias has no name in SQL Server (SQLite names it after its text).
                     Dim nombre As String = rd.GetName(i)
-                    If nombre.Contains("(") OrElse nombre.Contains("||") OrElse nombre.Length > 128 Then nombre = ""
+                    If nombre.Contains("(") OrElse nombre.Contains("||") Then nombre = ""
                     res.Columnas.Add(New ColumnaResultado With {.Nombre = nombre})
                     declarados.Add(Declarado(rd, i))
                 Next

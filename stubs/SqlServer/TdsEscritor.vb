@@ -54,8 +54,8 @@ Public Class TdsEscritor
         datos.Write(b, 0, b.Length)
     End Sub
 
-    ' B_VARCHAR: length in characters (one byte), then UCS-2. A name (e.g. of an unaliased expression
-    ' column) is cut to the 128 characters of an identifier, so the length fits its byte.
+    ' B_VARCHAR: length in characters (one byte), then UCS-2. A longer text is cut to the 128
+    ' characters of an identifier, so the length fits its byte.
     Public Sub TextoCorto(s As String)
         If s Is Nothing Then s = ""
         If s.Length > 128 Then s = s.Substring(0, 128)
