@@ -145,9 +145,9 @@ GO
 -- Lecturas de odometro con la sede y el cliente de la unidad a la fecha de la lectura.
 CREATE VIEW dbo.V_ControlKM AS
 SELECT k.ckm_id,
-       ISNULL((SELECT TOP 1 v.Loc_Terminal FROM dbo.CCBUS x INNER JOIN dbo.v_CcostoCliCorp v ON v.ccclicorp_id = x.ccbus_cc_id
+       (SELECT TOP 1 v.Loc_Terminal FROM dbo.CCBUS x INNER JOIN dbo.v_CcostoCliCorp v ON v.ccclicorp_id = x.ccbus_cc_id
                WHERE x.ccbus_bus_id = k.ckm_bus_id AND x.ccbus_FechaIng <= k.ckm_fecha
-               ORDER BY x.ccbus_FechaIng DESC, x.ccbus_id DESC), '') AS Sede,
+               ORDER BY x.ccbus_FechaIng DESC, x.ccbus_id DESC) AS Sede,
        ISNULL((SELECT TOP 1 v.clicorp_nombre FROM dbo.CCBUS x INNER JOIN dbo.v_CcostoCliCorp v ON v.ccclicorp_id = x.ccbus_cc_id
                WHERE x.ccbus_bus_id = k.ckm_bus_id AND x.ccbus_FechaIng <= k.ckm_fecha
                ORDER BY x.ccbus_FechaIng DESC, x.ccbus_id DESC), '') AS CCosto,

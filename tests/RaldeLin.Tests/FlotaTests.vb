@@ -452,6 +452,26 @@ Public Class FlotaTests
     End Sub
 
     <Fact>
+    Public Sub ElegirUnaPlacaTrasBuscarPorSedeListaSusLecturas()
+        Dim placa As String = BusConLecturas()
+        BusConLecturas()
+        Dim bus As Integer = CInt(Escalar("SELECT bus_id FROM T_Buses WHERE bus_placa=@p0", placa))
+        Ejecutar("INSERT INTO CCBUS (ccbus_cc_id, ccbus_bus_id, ccbus_FechaIng) VALUES (@p0, @p1, @p2)", NuevoCentro("Cliente " & placa), bus, Date.Today.AddDays(-5))
+        Ejecutar(Sub() Principal.Button1.PerformClick())
+        Dim f As FrmControlKM = Abierto(Of FrmControlKM)()
+        Ejecutar(Sub()
+                     Disparar(f.CboSede, "OnDropDown", EventArgs.Empty)
+                     f.CboSede.SelectedIndex = f.CboSede.Items.IndexOf("Lima")
+                     f.BtnBuscar.PerformClick()
+                     Disparar(f.CboPlaca, "OnDropDown", EventArgs.Empty)
+                     f.CboPlaca.SelectedIndex = f.CboPlaca.Items.IndexOf(placa)
+                     f.BtnBuscar.PerformClick()
+                 End Sub)
+        Assert.Equal({placa, placa}, Leer(Function() Columna(f.DgvKilometrajes, "Placa")))
+        Cerrar(f)
+    End Sub
+
+    <Fact>
     Public Sub DobleClicEnUnaLecturaLaEliminaTrasConfirmar()
         Dim placa As String = BusConLecturas()
         Dim f As FrmControlKM = AbrirControlKM(placa)
