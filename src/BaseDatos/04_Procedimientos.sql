@@ -1094,7 +1094,7 @@ BEGIN
 END
 GO
 
--- @fecha llega como 'dd/MM/yyyy hh:mm:ss' mas el designador AM/PM de la cultura del cliente.
+-- @fecha llega como 'd/MM/yyyy hh:mm:ss' mas el designador AM/PM de la cultura del cliente.
 CREATE PROCEDURE sp_KmInsert
     @bus_id int,
     @fecha varchar(40),
@@ -1106,12 +1106,12 @@ BEGIN
     DECLARE @dia datetime
     DECLARE @hora varchar(8)
     DECLARE @h int
-    SET @dia = CONVERT(datetime, LEFT(@fecha, 10), 103)
-    SET @hora = SUBSTRING(@fecha, 12, 8)
+    SET @dia = CONVERT(datetime, LEFT(@fecha, CHARINDEX(' ', @fecha) - 1), 103)
+    SET @hora = SUBSTRING(@fecha, CHARINDEX(' ', @fecha) + 1, 8)
     SET @h = CAST(LEFT(@hora, 2) AS int)
     IF @h = 12
         SET @h = 0
-    IF UPPER(SUBSTRING(@fecha, 20, 20)) LIKE '%P%'
+    IF UPPER(SUBSTRING(@fecha, CHARINDEX(' ', @fecha) + 9, 20)) LIKE '%P%'
         SET @h = @h + 12
     SET @dia = DATEADD(second, @h * 3600 + CAST(SUBSTRING(@hora, 4, 2) AS int) * 60 + CAST(SUBSTRING(@hora, 7, 2) AS int), @dia)
     INSERT INTO CONTROLKM (ckm_bus_id, ckm_fecha, ckm_km, ckm_us_id) VALUES (@bus_id, @dia, @km, @us_id)

@@ -524,6 +524,23 @@ Public Class FlotaTests
     End Sub
 
     <Fact>
+    Public Sub UnaLecturaDeUnDiaDeUnDigitoGuardaLaHoraEnviada()
+        Dim placa As String = Codigo("PH")
+        Dim bus As Integer = NuevoBus(Codigo("FH"), placa)
+        Dim dia As New Date(Date.Today.Year, Date.Today.Month, 1)
+        Dim f As FrmRegistroKM = AbrirRegistroKM()
+        Dim antes As Date = Now.AddSeconds(-1)
+        Ejecutar(Sub()
+                     f.DptFecReg.Value = dia
+                     Teclear(f.DgvRegKM, 0, 0, placa)
+                     Teclear(f.DgvRegKM, 0, 1, "100")
+                 End Sub)
+        Dim fecha As Date = CDate(Escalar("SELECT ckm_fecha FROM CONTROLKM WHERE ckm_bus_id=@p0", bus))
+        Assert.InRange(fecha, dia + antes.TimeOfDay, dia + Now.TimeOfDay)
+        Cerrar(f)
+    End Sub
+
+    <Fact>
     Public Sub UnKmQueNoSuperaAlAnteriorSeRechaza()
         Dim placa As String = BusConLecturas()
         Dim f As FrmRegistroKM = AbrirRegistroKM()
