@@ -306,7 +306,7 @@ Public Class FrmRegCombustible
         CboProveedor.Text = "" & DgvConsumos.Item("Proveedor", DgvConsumos.CurrentCell.RowIndex).Value
         ' The grid value is converted to a Date through its text, so this depends on the current
         ' culture's date format.
-        DtpFecha.Value = "" & DgvConsumos.Item("Fecha", DgvConsumos.CurrentCell.RowIndex).Value
+        DtpFecha.Value = "" & DgvConsumos.Item("Fecha", DgvConsumos.CurrentCell.RowIndex).Value & " " & DgvConsumos.Item("Hora", DgvConsumos.CurrentCell.RowIndex).Value
         TxtUnidad.Text = "" & DgvConsumos.Item("Unidad", DgvConsumos.CurrentCell.RowIndex).Value
         TxtPlaca.Text = "" & DgvConsumos.Item("Placa", DgvConsumos.CurrentCell.RowIndex).Value
         CboTipoDoc.Text = "" & DgvConsumos.Item("TDoc", DgvConsumos.CurrentCell.RowIndex).Value
@@ -414,7 +414,7 @@ Public Class FrmRegCombustible
         ' current row.
         TxtCorrelativo.Text = "" & DgvConsumos.Item("Id", DgvConsumos.CurrentCell.RowIndex).Value
         CboProveedor.Text = "" & DgvConsumos.Item("Proveedor", DgvConsumos.CurrentCell.RowIndex).Value
-        DtpFecha.Value = "" & DgvConsumos.Item("Fecha", DgvConsumos.CurrentCell.RowIndex).Value
+        DtpFecha.Value = "" & DgvConsumos.Item("Fecha", DgvConsumos.CurrentCell.RowIndex).Value & " " & DgvConsumos.Item("Hora", DgvConsumos.CurrentCell.RowIndex).Value
         TxtUnidad.Text = "" & DgvConsumos.Item("Unidad", DgvConsumos.CurrentCell.RowIndex).Value
         TxtPlaca.Text = "" & DgvConsumos.Item("Placa", DgvConsumos.CurrentCell.RowIndex).Value
         CboTipoDoc.Text = "" & DgvConsumos.Item("TDoc", DgvConsumos.CurrentCell.RowIndex).Value
@@ -429,7 +429,7 @@ Public Class FrmRegCombustible
         ' Same copy as KeyDown, so the fields match the row the key moved to.
         TxtCorrelativo.Text = "" & DgvConsumos.Item("Id", DgvConsumos.CurrentCell.RowIndex).Value
         CboProveedor.Text = "" & DgvConsumos.Item("Proveedor", DgvConsumos.CurrentCell.RowIndex).Value
-        DtpFecha.Value = "" & DgvConsumos.Item("Fecha", DgvConsumos.CurrentCell.RowIndex).Value
+        DtpFecha.Value = "" & DgvConsumos.Item("Fecha", DgvConsumos.CurrentCell.RowIndex).Value & " " & DgvConsumos.Item("Hora", DgvConsumos.CurrentCell.RowIndex).Value
         TxtUnidad.Text = "" & DgvConsumos.Item("Unidad", DgvConsumos.CurrentCell.RowIndex).Value
         TxtPlaca.Text = "" & DgvConsumos.Item("Placa", DgvConsumos.CurrentCell.RowIndex).Value
         CboTipoDoc.Text = "" & DgvConsumos.Item("TDoc", DgvConsumos.CurrentCell.RowIndex).Value

@@ -719,7 +719,7 @@ Public Class FlotaTests
         Dim unidad As String = Codigo("FG"), placa As String = Codigo("PG")
         Dim bus As Integer = NuevoBus(unidad, placa)
         Dim prov As Integer = NuevoProveedor("Grifo " & unidad, "20" & unidad)
-        NuevaCarga(bus, prov, Date.Today.AddHours(6), 30D, 14D)
+        NuevaCarga(bus, prov, Date.Today.AddHours(6.5), 30D, 14D)
         Dim f As FrmRegCombustible = AbrirCombustible()
         Ejecutar(Sub()
                      f.DgvConsumos.CurrentCell = f.DgvConsumos("Placa", FilaDe(f.DgvConsumos, "Placa", placa))
@@ -731,6 +731,7 @@ Public Class FlotaTests
         Assert.Empty(Mensajes)
         Assert.Equal({32.75D}, Consultar("SELECT pet_cantidad FROM Petroleo WHERE pet_bus_id=@p0", bus).Rows.Cast(Of DataRow).Select(Function(r) CDec(r(0))).ToArray())
         Assert.Equal(prov, CInt(Escalar("SELECT pet_prov_id FROM Petroleo WHERE pet_bus_id=@p0", bus)))
+        Assert.Equal(Date.Today.AddHours(6.5), CDate(Escalar("SELECT pet_hora FROM Petroleo WHERE pet_bus_id=@p0", bus)))
         Cerrar(f)
     End Sub
 
