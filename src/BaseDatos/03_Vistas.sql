@@ -163,7 +163,7 @@ INNER JOIN dbo.T_Buses b ON b.bus_placa = r.rk_placa
 GO
 
 CREATE VIEW dbo.v_d2tramobus AS
-SELECT d.d2_id, t.tram_nombre AS Tramo, b.bus_nro AS Bus, d.d2_cantidad AS Cantidad, d.d2_estado AS Estado
+SELECT t.tram_nombre AS Tramo, d.d2_id, b.bus_nro AS Bus, d.d2_cantidad AS Cantidad, d.d2_estado AS Estado
 FROM dbo.D2TramoBus d
 INNER JOIN dbo.TRAMOS t ON t.tram_id = d.d2_tram_id
 INNER JOIN dbo.T_Buses b ON b.bus_id = d.d2_bus_id

@@ -1031,6 +1031,15 @@ Public Class FlotaTests
     End Sub
 
     <Fact>
+    Public Sub LaListaDeTramosAbreConSusNombres()
+        Dim t = TramoConAsignaciones()
+        Ejecutar(Sub() Principal.RegistrarConsumoD2XUnidadToolStripMenuItem.PerformClick())
+        Dim f As frmControlD2xUnidad = Abierto(Of frmControlD2xUnidad)()
+        Assert.Contains(t.Item1, Leer(Function() f.cboDatos.Items.Cast(Of String).ToList()))
+        Cerrar(f)
+    End Sub
+
+    <Fact>
     Public Sub AgregarYEditarUnaAsignacionD2()
         Dim t = TramoConAsignaciones()
         Ejecutar(Sub() Principal.RegistrarConsumoD2XUnidadToolStripMenuItem.PerformClick())
