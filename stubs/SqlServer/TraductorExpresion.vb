@@ -348,7 +348,7 @@ Partial Public Class Traductor
         Next
     End Sub
 
-    ' literal meeting a date or bit column: the storage form
+    ' literal meeting a date, bit or number column: the storage form ('' is 0 in a number, as in SQL Server)
     Private Shared Sub Normalizar(x As Pieza, tipo As Char)
         If tipo = "D"c Then
             If x.Clase = "L"c Then
@@ -360,6 +360,8 @@ Partial Public Class Traductor
         ElseIf tipo = "B"c AndAlso x.Clase = "L"c Then
             If x.Crudo.Equals("True", StringComparison.OrdinalIgnoreCase) Then x.Texto = "1"
             If x.Crudo.Equals("False", StringComparison.OrdinalIgnoreCase) Then x.Texto = "0"
+        ElseIf tipo = "N"c AndAlso x.Clase = "L"c AndAlso x.Crudo.Trim() = "" Then
+            x.Texto = "0" : x.Tipo = "N"c
         ElseIf tipo = "?"c AndAlso x.Clase = "L"c AndAlso FechaClara(x.Crudo) Then
             Dim f = FechaTexto(x.Crudo)
             If f IsNot Nothing Then x.Texto = Literal(f) : x.Tipo = "D"c

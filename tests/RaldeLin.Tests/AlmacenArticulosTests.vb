@@ -408,6 +408,24 @@ Public Class AlmacenArticulosTests
     End Sub
 
     <Fact>
+    Public Sub UnaOCDevueltaAPedidoDejaSusLineasSinOC()
+        IngresarAdmin()
+        Dim o = OrdenConLinea(Articulo(Nombre("ALM UTIL")))
+        Dim f As FrmUtiles = Nothing
+        Ejecutar(Sub()
+                     Principal.UtilesToolStripMenuItem.PerformClick()
+                     f = RaldeLin.My.MyProject.Forms.FrmUtiles
+                     f.TxtPedido.Text = CStr(o.ped)
+                     f.BtnBuscar.PerformClick()
+                 End Sub)
+        Ejecutar(Sub() f.BtnPedido.PerformClick())
+        Ejecutar(Sub() f.BtnBuscar.PerformClick())
+        Assert.Equal(1, Leer(Function() f.DgvDtPFaltantes.RowCount))
+        Assert.Equal(0, CInt(Escalar("SELECT dtp_oc FROM DTPEDIDOSTALLER WHERE dtp_ped_id=@p0", o.ped)))
+        Cerrar(Of FrmUtiles)()
+    End Sub
+
+    <Fact>
     Public Sub UnTrasladoMueveElStockEntreAlmacenes()
         IngresarAdmin()
         Dim nom As String = Nombre("ALM TRASLADO")
