@@ -482,7 +482,8 @@ Partial Public Class Motor
                 If c.Tipo = TipoColumna.Entero AndAlso res.Filas.Any(Function(f) TypeOf f(indice) Is Long AndAlso (CLng(f(indice)) > Integer.MaxValue OrElse CLng(f(indice)) < Integer.MinValue)) Then c.Tipo = TipoColumna.EnteroLargo
             Else
                 c.Tipo = Inferir(res.Filas.Select(Function(f) f(indice)), If(declarados(i) = "integer", TipoColumna.Entero, TipoColumna.Texto))
-                If c.Tipo = TipoColumna.Doble AndAlso declarados(i) = "integer" Then c.Tipo = TipoColumna.Texto
+                If c.Tipo = TipoColumna.Decimal AndAlso declarados(i) = "integer" Then c.Tipo = TipoColumna.Texto
+                If c.Tipo = TipoColumna.Decimal Then c.Escala = res.Filas.Max(Function(f) If(TypeOf f(indice) Is Double, (Decimal.GetBits(CDec(f(indice)))(3) >> 16) And &HFF, 0))
             End If
             For Each f In res.Filas
                 f(i) = ValorNet(f(i), c)

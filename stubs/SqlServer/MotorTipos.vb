@@ -308,7 +308,8 @@ Public Module MotorTipos
         Next
         If Not hay Then Return porDefecto
         If enteros Then Return If(largo, TipoColumna.EnteroLargo, TipoColumna.Entero)
-        If numeros Then Return TipoColumna.Doble
+        ' fractions come from decimal columns and literals (no float in the schema): decimal, as SQL Server types them
+        If numeros Then Return TipoColumna.Decimal
         If fechas Then Return TipoColumna.FechaHora
         If binarios Then Return TipoColumna.Binario
         Return TipoColumna.Texto

@@ -456,6 +456,19 @@ Public Class MantenimientoTests
     End Sub
 
     <Fact>
+    Public Sub ParametrosMuestraElTotalDeLaAfpComoLaSumaGuardada()
+        If CInt(Escalar("SELECT COUNT(*) FROM Afps WHERE afp_id=903")) = 0 Then
+            Ejecutar("INSERT INTO Afps (afp_id, afp_nombre, afp_sistema) VALUES (903, 'AFP Suma', 'SPP')")
+            Ejecutar("INSERT INTO AfpComisiones (afpcomi_id, afpcomi_afp_id, afpcomi_nombre, afpcomi_Fondo, afpcomi_Comision, afpcomi_Prima) VALUES (903, 903, 'Mixta', 10, 1.6, 1.7)")
+        End If
+        Tablero()
+        Ejecutar(Sub() Principal.ParámetrosToolStripMenuItem.PerformClick())
+        Dim f = Esperado(Of FrmParametros)()
+        Assert.Equal(Of Object)(13.3D, Leer(Function() f.DgvMixta.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells(0).Value) = 903).Cells("Total").Value))
+        Ejecutar(Sub() f.Close())
+    End Sub
+
+    <Fact>
     Public Sub AlmacenesListaLosAlmacenes()
         Tablero()
         Ejecutar(Sub() Principal.AlmacenesToolStripMenuItem.PerformClick())
