@@ -38,10 +38,11 @@ Public Class FrmautorizarPedido
             Exit Sub
         End If
 
+        ' While VerUnidades reloads the grid there is no current cell yet.
+        If DataGridView1.CurrentCell Is Nothing Then Exit Sub
         Try
             Dim con As String
             Dim numOT As Long
-            ' If there is no current cell, the lookup throws and the exception text is shown.
             numOT = DataGridView1.Item("NroOT", DataGridView1.CurrentCell.RowIndex).Value
             If Opcion = "VALIDAR" Then
                 con = "Select sol_id,FechaSol,CantSol,Repuesto,Empleado,EstadoSol,EstadoCompra from V_otsolRptos where (EstadoSol='NUEVO') And ot=" & numOT

@@ -376,6 +376,20 @@ Public Class ComprasSolicitudesTests
     End Sub
 
     <Fact>
+    Public Sub ValidacionPulsadaOtraVezRecargaSinError()
+        Dim ot = CrearOT("T001")
+        Dim sol = CrearSolicitud(ot, CrearArticulo("Faro " & ot), "NUEVO")
+        Dim f = AbrirValidacion()
+        Ejecutar(Sub()
+                     f.btnValidar.PerformClick()
+                     Elegir(f.DataGridView1, "NroOT", ot)
+                 End Sub)
+        Assert.DoesNotContain(Mensajes, Function(m) m.Contains("NullReferenceException"))
+        Assert.Equal(CStr(sol), Leer(Function() CStr(f.DgvDatos.Item("sol_id", 0).Value)))
+        Cerrar(f)
+    End Sub
+
+    <Fact>
     Public Sub ElHistoricoCambiaElEstadoDeUnPedidoEnPrepedido()
         Dim ot = CrearOT("T002")
         Dim art = CrearArticulo("Bateria " & ot)
