@@ -510,9 +510,10 @@ LEFT JOIN dbo.CCostos c ON c.cc_id = p.pet_cc_id
 LEFT JOIN dbo.Locales l ON l.loc_id = p.pet_loc_id
 GO
 
--- Pedidos del taller (flujo antiguo).
+-- Pedidos del taller (flujo antiguo). Ped_cc_id es de CCostos para la unidad bus_id 1 y de v_CcostoCliCorp
+-- para las demas, como lo guarda FrmRegPedidos.
 CREATE VIEW dbo.V_Pedidos AS
-SELECT p.ped_id, p.ped_fecha AS fechasol, ISNULL(cc.cc_nombre, '') AS CCostos, ISNULL(b.bus_nro, '') AS Unidad,
+SELECT p.ped_id, p.ped_fecha AS fechasol, ISNULL(CASE WHEN p.ped_bus_id = 1 THEN cc.cc_nombre ELSE v.clicorp_nombre END, '') AS CCostos, ISNULL(b.bus_nro, '') AS Unidad,
        ISNULL(b.bus_placa, '') AS Placa, ISNULL(l.loc_nombre, '') AS TallerAlmacen, ISNULL(l.loc_nombre, '') AS NomTaller,
        ISNULL((SELECT TOP 1 ar.area_nombre FROM dbo.Compras c2 INNER JOIN dbo.AreasTaller ar ON ar.area_id = c2.oc_area_id
                WHERE c2.oc_ped_id = p.ped_id), '') AS areaTaller,
@@ -524,6 +525,7 @@ SELECT p.ped_id, p.ped_fecha AS fechasol, ISNULL(cc.cc_nombre, '') AS CCostos, I
        CASE p.ped_importancia WHEN 3 THEN 'Alto' WHEN 2 THEN 'Medio' ELSE 'Normal' END AS importancia
 FROM dbo.PedidosTaller p
 LEFT JOIN dbo.CCostos cc ON cc.cc_id = p.Ped_cc_id
+LEFT JOIN dbo.v_CcostoCliCorp v ON v.ccclicorp_id = p.Ped_cc_id
 LEFT JOIN dbo.T_Buses b ON b.bus_id = p.ped_bus_id
 LEFT JOIN dbo.Locales l ON l.loc_id = p.ped_loc_id
 LEFT JOIN dbo.T_EMPLEADOS e ON e.emp_id = p.ped_emp_id
@@ -695,7 +697,7 @@ GO
 CREATE VIEW dbo.V_PedidosAutoriza AS
 SELECT p.ped_id AS NroPedido, c.oc_id AS Oc_id, p.ped_fecha AS Fechasol,
        ISNULL(p.PED_fechaautoriza, CAST('19000101' AS datetime)) AS FechaAutoriza,
-       ISNULL(l.Loc_Terminal, '') AS Sede, ISNULL(cc.cc_nombre, '') AS CCostos,
+       ISNULL(l.Loc_Terminal, '') AS Sede, ISNULL(CASE WHEN p.ped_bus_id = 1 THEN cc.cc_nombre ELSE v.clicorp_nombre END, '') AS CCostos,
        ISNULL(b.bus_nro, '') AS Unidad, ISNULL(b.bus_placa, '') AS Placa, ISNULL(l.loc_nombre, '') AS NomTaller,
        ISNULL(c.oc_locallog, '') AS usuarioLog,
        CASE p.ped_importancia WHEN 3 THEN 'Alto' WHEN 2 THEN 'Medio' ELSE 'Normal' END AS Importancia,
@@ -706,13 +708,14 @@ FROM dbo.PedidosTaller p
 LEFT JOIN dbo.Compras c ON c.oc_ped_id = p.ped_id
 LEFT JOIN dbo.Proveedores pr ON pr.prov_id = c.oc_prov_id
 LEFT JOIN dbo.CCostos cc ON cc.cc_id = p.Ped_cc_id
+LEFT JOIN dbo.v_CcostoCliCorp v ON v.ccclicorp_id = p.Ped_cc_id
 LEFT JOIN dbo.T_Buses b ON b.bus_id = p.ped_bus_id
 LEFT JOIN dbo.Locales l ON l.loc_id = p.ped_loc_id
 GO
 
 CREATE VIEW dbo.V_RepEstPedido AS
 SELECT p.ped_id AS NroPedido, p.ped_fecha AS Fechasol, c.oc_fechasol AS FechaOrden, c.oc_fechaautoriza AS FechaAutoriza,
-       p.ped_estado AS Estado, d.dtp_estado AS Est_Articulo, ISNULL(cc.cc_nombre, '') AS CCostos,
+       p.ped_estado AS Estado, d.dtp_estado AS Est_Articulo, ISNULL(CASE WHEN p.ped_bus_id = 1 THEN cc.cc_nombre ELSE v.clicorp_nombre END, '') AS CCostos,
        ISNULL(pr.prov_nombre, '') AS Cliente, ISNULL(b.bus_nro, '') AS Unidad, ISNULL(b.bus_placa, '') AS Placa,
        ISNULL(l.loc_nombre, '') AS NomTaller, a.art_codigo AS Codigo, d.dtp_cantsol AS Cantidad, a.art_nombre AS Articulo,
        ISNULL(e.emp_apellidos + ', ' + e.emp_nombres, '') AS Empsol
@@ -722,6 +725,7 @@ INNER JOIN dbo.Articulos a ON a.art_id = d.dtp_art_id
 LEFT JOIN dbo.Compras c ON c.oc_id = d.dtp_oc
 LEFT JOIN dbo.Proveedores pr ON pr.prov_id = c.oc_prov_id
 LEFT JOIN dbo.CCostos cc ON cc.cc_id = p.Ped_cc_id
+LEFT JOIN dbo.v_CcostoCliCorp v ON v.ccclicorp_id = p.Ped_cc_id
 LEFT JOIN dbo.T_Buses b ON b.bus_id = p.ped_bus_id
 LEFT JOIN dbo.Locales l ON l.loc_id = p.ped_loc_id
 LEFT JOIN dbo.T_EMPLEADOS e ON e.emp_id = p.ped_emp_id

@@ -254,9 +254,7 @@ Public Class ComprasPedidosTallerTests
         Dim bus = "W" & n
         ot = CrearOT(bus)
         ccosto = "Cliente " & n
-        Ejecutar("insert into ClienteCorporativo (clicorp_id, clicorp_nombre) values (@p0, @p1)", n, ccosto)
-        Ejecutar("insert into CcostoCliCorp (ccclicorp_id, ccclicorp_clicorp_id, ccclicorp_loc_id) values (@p0, @p0, 5)", n)
-        Ejecutar("insert into CCBUS (ccbus_cc_id, ccbus_bus_id, ccbus_FechaIng) select @p0, bus_id, @p1 from T_Buses where bus_nro=@p2", n, Now.Date, bus)
+        Ejecutar("insert into CCBUS (ccbus_cc_id, ccbus_bus_id, ccbus_FechaIng) select @p0, bus_id, @p1 from T_Buses where bus_nro=@p2", CrearCentroCliente(ccosto), Now.Date, bus)
         If CInt(Escalar("select count(*) from T_CARGOS where carg_id=1")) = 0 Then Ejecutar("insert into T_CARGOS (carg_id, carg_nombre) values (1, 'MECANICO')")
         Ejecutar("insert into T_EMPLEADOS (emp_id, emp_apellidos, emp_nombres, emp_estado, emp_local_id, emp_carg_id) values (@p0, @p1, 'Taller', 'ACTIVO', 5, 1)", n, "Mecanico" & n)
         solicita = "Mecanico" & n & ", Taller"
@@ -496,6 +494,27 @@ Public Class ComprasPedidosTallerTests
         Assert.Contains("No se encuentran coincidencias", Mensajes)
         Assert.Equal(antes + 1, Libros())
     End Sub
+
+    <Fact>
+    Public Sub ElPedidoDeUnaUnidadDeClienteMuestraSuCentroDeCostoYSeModifica()
+        Dim ot As Integer, solicita As String = "", ccosto As String = ""
+        Dim bus = Unidad(ot, solicita, ccosto)
+        Dim id = CrearPedido(bus, "PREPEDIDO", ot)
+        Ejecutar("update PedidosTaller set Ped_cc_id=(select ccclicorp_id from v_CcostoCliCorp where clicorp_nombre=@p0) where ped_id=@p1", ccosto, id)
+        Dim f = AbrirPedidos()
+        Ejecutar(Sub()
+                     f.BtnSolicita.PerformClick()
+                     Elegir(f.DgvPedidos, "nrocompra", id)
+                 End Sub)
+        Assert.Equal(ccosto, Leer(Function() CStr(f.DgvPedidos.CurrentRow.Cells("CCostos").Value)))
+        Ejecutar(Sub()
+                     f.BtnModifica.PerformClick()
+                     f.TxtObservacion.Text = "Cambio de zapatas"
+                     f.BtnGuarda.PerformClick()
+                 End Sub)
+        Assert.DoesNotContain("Datos Incompletos", Mensajes)
+        Assert.Equal("Cambio de zapatas", Escalar("select ped_observacion from PedidosTaller where ped_id=@p0", id))
+    End Sub
 End Class
 
 ''' <summary>Old flow: the OC console that authorizes, annuls and recovers the OCs of workshop requests.</summary>
@@ -519,7 +538,7 @@ Public Class ComprasConsultaOCTests
         Dim art = CrearArticulo("Compresor " & bus)
         Dim prov = CrearProveedor("Aire Bus " & bus)
         Dim ped = CInt(Escalar("select isnull(max(ped_id),0)+1 from PedidosTaller"))
-        Ejecutar("exec sppedidostaller_insert @p0, @p1, @p2, 1, (select bus_id from T_Buses where bus_nro=@p3), 5, 1, 'Sistemas', 'admin', 'Compra', 'Compresor', 'OC'", ped, ot, Now.AddDays(-1), bus)
+        Ejecutar("exec sppedidostaller_insert @p0, @p1, @p2, @p4, (select bus_id from T_Buses where bus_nro=@p3), 5, 1, 'Sistemas', 'admin', 'Compra', 'Compresor', 'OC'", ped, ot, Now.AddDays(-1), bus, CrearCentroCliente("Cliente " & bus))
         Ejecutar("insert into Compras (oc_ped_id, oc_bus_id, oc_Cc_id, oc_fechasol, oc_prov_id, oc_tipomoneda, oc_forma_id, Oc_dtformapago, oc_monto, oc_estado) select @p0, bus_id, 1, @p1, @p2, 'SOLES', 1, 'Contado', 150.5, 'OC' from T_Buses where bus_nro=@p3", ped, Now.AddDays(-1), prov, bus)
         Dim oc = CInt(Escalar("select max(oc_id) from Compras"))
         Ejecutar("insert into DTPEDIDOSTALLER (dtp_ped_id, dtp_art_id, dtp_Precio, dtp_cantsol, dtp_cantcomp, dtp_estado, dtp_oc) values (@p0, @p1, 150.5, 1, 1, 'OC', @p2)", ped, art, oc)
@@ -568,7 +587,7 @@ Public Class ComprasConsultaOCTests
         Dim prov = CrearProveedor("Lubricantes " & bus)
         Ejecutar("insert into Petroleo (pet_fecha, pet_prov_id, pet_tipodoc_id, pet_bus_id, pet_cantidad, pet_precio, pet_us_id, pet_loc_id, pet_cc_id) select @p0, @p1, 1, bus_id, 50, 15, 1, 5, 1 from T_Buses where bus_nro=@p2", Now.AddDays(-10), prov, bus)
         Dim ped = CInt(Escalar("select isnull(max(ped_id),0)+1 from PedidosTaller"))
-        Ejecutar("exec sppedidostaller_insert @p0, @p1, @p2, 1, (select bus_id from T_Buses where bus_nro=@p3), 5, 1, 'Sistemas', 'admin', 'Compra', 'Aceites', 'OC'", ped, ot, Now.AddDays(-1), bus)
+        Ejecutar("exec sppedidostaller_insert @p0, @p1, @p2, @p4, (select bus_id from T_Buses where bus_nro=@p3), 5, 1, 'Sistemas', 'admin', 'Compra', 'Aceites', 'OC'", ped, ot, Now.AddDays(-1), bus, CrearCentroCliente("Cliente " & bus))
         Dim ocs As New List(Of Integer)
         For Each vence In {Now.Date, Now.Date.AddDays(7)}
             Ejecutar("insert into Compras (oc_ped_id, oc_bus_id, oc_Cc_id, oc_fechasol, oc_prov_id, oc_tipomoneda, oc_forma_id, Oc_dtformapago, oc_monto, oc_estado) select @p0, bus_id, 1, @p1, @p2, 'SOLES', 1, 'Contado', 40, 'OC' from T_Buses where bus_nro=@p3", ped, Now.AddDays(-1), prov, bus)
@@ -610,7 +629,7 @@ Public Class ComprasConsultaOCTests
         Dim bus = "D" & Nuevo()
         Dim ot = CrearOT(bus)
         Dim ped = CInt(Escalar("select isnull(max(ped_id),0)+1 from PedidosTaller"))
-        Ejecutar("exec sppedidostaller_insert @p0, @p1, @p2, 1, (select bus_id from T_Buses where bus_nro=@p3), 5, 1, 'Sistemas', 'admin', 'Compra', 'Puerta', 'OC'", ped, ot, Now.AddDays(-1), bus)
+        Ejecutar("exec sppedidostaller_insert @p0, @p1, @p2, @p4, (select bus_id from T_Buses where bus_nro=@p3), 5, 1, 'Sistemas', 'admin', 'Compra', 'Puerta', 'OC'", ped, ot, Now.AddDays(-1), bus, CrearCentroCliente("Cliente " & bus))
         Ejecutar("insert into Compras (oc_ped_id, oc_bus_id, oc_Cc_id, oc_fechasol, oc_prov_id, oc_tipomoneda, oc_forma_id, Oc_dtformapago, oc_monto, oc_estado) select @p0, bus_id, 1, @p1, @p2, 'SOLES', 1, 'Contado', 90, 'OC' from T_Buses where bus_nro=@p3", ped, Now.AddDays(-1), CrearProveedor("Puertas " & bus), bus)
         Dim oc = CInt(Escalar("select max(oc_id) from Compras"))
         Dim emp = CrearEmpleado("Jefe" & bus, "MECANICA", "j" & bus, "Taller-Lima", 5)

@@ -69,6 +69,14 @@ Public Module Compras
         Return CInt(Escalar("select max(art_id) from Articulos"))
     End Function
 
+    ''' <summary>A corporate client's cost centre, the kind a request of any bus but bus_id 1 stores; returns its id.</summary>
+    Public Function CrearCentroCliente(nombre As String) As Integer
+        Dim id = Nuevo()
+        Ejecutar("insert into ClienteCorporativo (clicorp_id, clicorp_nombre) values (@p0, @p1)", id, nombre)
+        Ejecutar("insert into CcostoCliCorp (ccclicorp_id, ccclicorp_clicorp_id, ccclicorp_loc_id) values (@p0, @p0, 5)", id)
+        Return id
+    End Function
+
     ''' <summary>A workshop employee of the area (priv_areaEmpresarial) with the given request key.</summary>
     Public Function CrearEmpleado(apellido As String, area As String, clave As String, Optional local As String = "Taller-Lima", Optional nivel As Integer = 1) As Integer
         Dim id = Nuevo()
