@@ -5,13 +5,13 @@ INSERT INTO dbo.Locales (loc_id, loc_nombre, loc_TipoArea, loc_estado, Loc_login
 INSERT INTO dbo.Locales (loc_id, loc_nombre, loc_TipoArea, loc_estado, Loc_login, loc_Vinculacion, Loc_Terminal, loc_Actividad) VALUES (2, 'PLANNER', 'Administracion', 'Activo', 'SI', 'RRHH', 'Lima', 'Administracion')
 INSERT INTO dbo.Locales (loc_id, loc_nombre, loc_TipoArea, loc_estado, Loc_login, loc_Vinculacion, Loc_Terminal, loc_Actividad) VALUES (3, 'Operaciones', 'Todos', 'Activo', 'SI', 'RRHH', 'Lima', 'Operaciones')
 INSERT INTO dbo.Locales (loc_id, loc_nombre, loc_TipoArea, loc_estado, Loc_login, loc_Vinculacion, Loc_Terminal, loc_Actividad) VALUES (4, 'Logistica', 'Administracion', 'Activo', 'SI', 'RRHH', 'Lima', 'Administracion')
-INSERT INTO dbo.Locales (loc_id, loc_nombre, loc_TipoArea, loc_estado, Loc_login, loc_Vinculacion, Loc_Terminal, loc_Actividad) VALUES (5, 'Taller-Lima', 'Taller', 'Activo', 'SI', 'LOGISTICA', 'Lima', 'Mantenimiento')
+INSERT INTO dbo.Locales (loc_id, loc_nombre, loc_TipoArea, loc_estado, Loc_login, loc_Vinculacion, Loc_Terminal, loc_Actividad) VALUES (5, 'Taller-Lima', 'Taller', 'Activo', 'SI', 'LOGISTICA', 'Lima', 'Operaciones')
 INSERT INTO dbo.Locales (loc_id, loc_nombre, loc_TipoArea, loc_estado, Loc_login, loc_Vinculacion, Loc_Terminal, loc_Actividad) VALUES (6, 'Administracion', 'Administracion', 'Activo', 'SI', 'RRHH', 'Lima', 'Administracion')
 INSERT INTO dbo.Locales (loc_id, loc_nombre, loc_TipoArea, loc_estado, Loc_login, loc_Vinculacion, Loc_Terminal, loc_Actividad) VALUES (7, 'Gerencia', 'Administracion', 'Activo', 'SI', 'RRHH', 'Lima', 'Administracion')
 INSERT INTO dbo.Locales (loc_id, loc_nombre, loc_TipoArea, loc_estado, Loc_login, loc_Vinculacion, Loc_Terminal, loc_Actividad) VALUES (8, 'Almacen-Lima', 'Almacen', 'Activo', 'SI', 'LOGISTICA', 'Lima', 'Logistica')
-INSERT INTO dbo.Locales (loc_id, loc_nombre, loc_TipoArea, loc_estado, Loc_login, loc_Vinculacion, Loc_Terminal, loc_Actividad) VALUES (13, 'Taller-Lurin', 'Taller', 'Activo', 'SI', 'LOGISTICA', 'Lurin', 'Mantenimiento')
+INSERT INTO dbo.Locales (loc_id, loc_nombre, loc_TipoArea, loc_estado, Loc_login, loc_Vinculacion, Loc_Terminal, loc_Actividad) VALUES (13, 'Taller-Lurin', 'Taller', 'Activo', 'SI', 'LOGISTICA', 'Lurin', 'Operaciones')
 INSERT INTO dbo.Locales (loc_id, loc_nombre, loc_TipoArea, loc_estado, Loc_login, loc_Vinculacion, Loc_Terminal, loc_Actividad) VALUES (30, 'Almacen-Central', 'Almacen', 'Activo', 'SI', 'LOGISTICA', 'Lima', 'Logistica')
-INSERT INTO dbo.Locales (loc_id, loc_nombre, loc_TipoArea, loc_estado, Loc_login, loc_Vinculacion, Loc_Terminal, loc_Actividad) VALUES (31, 'Taller-PtePiedra', 'Taller', 'Activo', 'SI', 'LOGISTICA', 'Puente Piedra', 'Mantenimiento')
+INSERT INTO dbo.Locales (loc_id, loc_nombre, loc_TipoArea, loc_estado, Loc_login, loc_Vinculacion, Loc_Terminal, loc_Actividad) VALUES (31, 'Taller-PtePiedra', 'Taller', 'Activo', 'SI', 'LOGISTICA', 'Puente Piedra', 'Operaciones')
 GO
 
 -- Primer usuario (nivel 10, sede Sistemas) y su empleado.

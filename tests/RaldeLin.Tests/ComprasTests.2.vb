@@ -515,6 +515,17 @@ Public Class ComprasPedidosTallerTests
         Assert.DoesNotContain("Datos Incompletos", Mensajes)
         Assert.Equal("Cambio de zapatas", Escalar("select ped_observacion from PedidosTaller where ped_id=@p0", id))
     End Sub
+
+    <Fact>
+    Public Sub ElReporteDeEstadoListaLosTalleres()
+        Dim f = AbrirPedidos()
+        Ejecutar(Sub()
+                     f.BtnRepPedido.PerformClick()
+                     f.ChkTodos.Checked = True
+                     f.ChkTodos.Checked = False
+                 End Sub)
+        Assert.Equal("Taller-Lima", Leer(Function() f.CboRepSede.Text))
+    End Sub
 End Class
 
 ''' <summary>Old flow: the OC console that authorizes, annuls and recovers the OCs of workshop requests.</summary>
