@@ -119,6 +119,6 @@ INSERT INTO dbo.PisoLlanta (piso_id, piso_nombre) VALUES (1, 'Direccional')
 GO
 
 -- Pagos: la tabla no puede quedar vacia (el siguiente id es max(prov_id)+1 sin ISNULL);
--- la fila 0 no esta AUTORIZADO y ningun listado la muestra.
-INSERT INTO dbo.ProvisionPagos VALUES (0, '19000101', 0, '', 0, 0, 0, '', '19000101', 'SOLES', 0, 'Inactivo', 0, '', 'CANCELADO', 1, '', '')
+-- la fila 0 no esta AUTORIZADO ni CANCELADO y ningun listado la muestra.
+INSERT INTO dbo.ProvisionPagos VALUES (0, '19000101', 0, '', 0, 0, 0, '', '19000101', 'SOLES', 0, 'Inactivo', 0, '', 'PENDIENTE', 1, '', '')
 GO

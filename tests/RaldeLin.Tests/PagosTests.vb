@@ -225,6 +225,18 @@ Public Class PagosTests
     End Sub
 
     <Fact>
+    Public Sub CanceladosNoListaLaFilaDeArranque()
+        DatosBase()
+        Dim frm = Abrir(Of FrmRegPagos)(Function() Principal.ProvicionDePagosMenuItem)
+        Try
+            Ejecutar(Sub() frm.BtnCancelados.PerformClick())
+            Assert.Equal(-1, Leer(Function() Fila(frm.DgvProvision, "Id", 0)))
+        Finally
+            Cerrar(Of FrmRegPagos)()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub PagarMarcaLasProvisionesYSusComprasComoCanceladas()
         DatosBase()
         Dim oc1 = NuevaCompra(8121, 8101, "FACTURADO", 1, 100)
