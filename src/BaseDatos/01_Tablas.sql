@@ -673,11 +673,12 @@ CREATE TABLE dbo.Proveedores (
 )
 GO
 
--- INSERT posicional con 18 valores, en este orden.
+-- INSERT posicional con 18 valores, en este orden. La provision hecha a mano trae su centro de costo
+-- (v_CcostoCliCorp) en el tercero y '' (0: ninguna orden) en el ultimo; la de una orden, su oc_id.
 CREATE TABLE dbo.ProvisionPagos (
     prov_id int NOT NULL PRIMARY KEY,
     prov_fecha date NOT NULL,
-    prov_origen_id int NOT NULL,
+    prov_cc_id int NOT NULL,
     prov_codigo varchar(30) NULL,
     prov_prov_id int NOT NULL,
     prov_clasegr_id int NOT NULL,
@@ -692,7 +693,7 @@ CREATE TABLE dbo.ProvisionPagos (
     prov_estpago varchar(20) NOT NULL,
     prov_NroCuota int NOT NULL,
     prov_FormaPago varchar(20) NULL,
-    prov_nroletra varchar(30) NULL
+    prov_origen_id int NOT NULL
 )
 GO
 

@@ -762,7 +762,7 @@ LEFT JOIN dbo.v_cuentaprov cp ON cp.Ruc = pr.prov_doc AND cp.Principal = 1
 LEFT JOIN dbo.CLASEGRESO ce ON ce.clasegr_id = pp.prov_clasegr_id
 LEFT JOIN dbo.TIPOEGRESO te ON te.tpegr_id = pp.prov_tipoegr_id
 LEFT JOIN dbo.TIPODOCUMENTO td ON td.tipodoc_id = pp.prov_tpdoc_id
-LEFT JOIN dbo.v_CcostoCliCorp v ON v.ccclicorp_id = pp.prov_origen_id
+LEFT JOIN dbo.v_CcostoCliCorp v ON v.ccclicorp_id = pp.prov_cc_id
 LEFT JOIN dbo.Compras c ON c.oc_id = pp.prov_origen_id
 LEFT JOIN dbo.T_Buses b ON b.bus_id = c.oc_bus_id
 LEFT JOIN dbo.FormaPago f ON f.forma_id = c.oc_forma_id

@@ -553,7 +553,7 @@ Public Class ComprasConsultaOCTests
         Ejecutar("insert into Compras (oc_ped_id, oc_bus_id, oc_Cc_id, oc_fechasol, oc_prov_id, oc_tipomoneda, oc_forma_id, Oc_dtformapago, oc_monto, oc_estado) select @p0, bus_id, 1, @p1, @p2, 'SOLES', 1, 'Contado', 150.5, 'OC' from T_Buses where bus_nro=@p3", ped, Now.AddDays(-1), prov, bus)
         Dim oc = CInt(Escalar("select max(oc_id) from Compras"))
         Ejecutar("insert into DTPEDIDOSTALLER (dtp_ped_id, dtp_art_id, dtp_Precio, dtp_cantsol, dtp_cantcomp, dtp_estado, dtp_oc) values (@p0, @p1, 150.5, 1, 1, 'OC', @p2)", ped, art, oc)
-        Ejecutar("insert into ProvisionPagos values ((select max(prov_id)+1 from ProvisionPagos), @p0, @p1, 'P-1', @p2, 0, 0, '', @p0, 'SOLES', 150.5, 'PENDIENTE', 0, '', 'PENDIENTE', 1, 'Contado', '')", Now.Date, oc, prov)
+        Ejecutar("insert into ProvisionPagos values ((select max(prov_id)+1 from ProvisionPagos), @p0, 0, 'P-1', @p2, 0, 0, '', @p0, 'SOLES', 150.5, 'PENDIENTE', 0, '', 'PENDIENTE', 1, 'Contado', @p1)", Now.Date, oc, prov)
         Dim estados = Function() CStr(Escalar("select c.oc_estado + '/' + p.ped_estado + '/' + d.dtp_estado + '/' + v.prov_estado from Compras c, PedidosTaller p, DTPEDIDOSTALLER d, ProvisionPagos v where c.oc_id=@p0 and p.ped_id=c.oc_ped_id and d.dtp_oc=c.oc_id and v.prov_origen_id=c.oc_id", oc))
 
         Lanzar(Sub() Principal.ConsultaDeOCToolStripMenuItem.PerformClick())
@@ -603,7 +603,7 @@ Public Class ComprasConsultaOCTests
         For Each vence In {Now.Date, Now.Date.AddDays(7)}
             Ejecutar("insert into Compras (oc_ped_id, oc_bus_id, oc_Cc_id, oc_fechasol, oc_prov_id, oc_tipomoneda, oc_forma_id, Oc_dtformapago, oc_monto, oc_estado) select @p0, bus_id, 1, @p1, @p2, 'SOLES', 1, 'Contado', 40, 'OC' from T_Buses where bus_nro=@p3", ped, Now.AddDays(-1), prov, bus)
             ocs.Add(CInt(Escalar("select max(oc_id) from Compras")))
-            Ejecutar("insert into ProvisionPagos values ((select max(prov_id)+1 from ProvisionPagos), @p0, @p1, 'P', @p2, 0, 0, '', @p3, 'SOLES', 40, 'PENDIENTE', 0, '', 'PENDIENTE', 1, 'Contado', '')", Now.Date, ocs.Last(), prov, vence)
+            Ejecutar("insert into ProvisionPagos values ((select max(prov_id)+1 from ProvisionPagos), @p0, 0, 'P', @p2, 0, 0, '', @p3, 'SOLES', 40, 'PENDIENTE', 0, '', 'PENDIENTE', 1, 'Contado', @p1)", Now.Date, ocs.Last(), prov, vence)
         Next
         Lanzar(Sub() Principal.ConsultaDeOCToolStripMenuItem.PerformClick())
         Dim f = Forma(Of FrmConsultaOC)()

@@ -48,7 +48,7 @@ Public Class PagosTests
 
     Private Shared Sub NuevaProvision(id As Integer, origen As Integer, prov As Integer, moneda As String, monto As Decimal, estpago As String, Optional forma As String = "", Optional vence As Date = Nothing)
         If vence = Nothing Then vence = Today
-        Ejecutar("insert into ProvisionPagos values (@p0, @p1, @p2, 'FAC-' + cast(@p0 as varchar(10)), @p3, 8101, 8101, 'Provision de prueba', @p4, @p5, @p6, 'AUTORIZADO', 1, 'F001-' + cast(@p0 as varchar(10)), @p7, 1, @p8, '')",
+        Ejecutar("insert into ProvisionPagos values (@p0, @p1, 8101, 'FAC-' + cast(@p0 as varchar(10)), @p3, 8101, 8101, 'Provision de prueba', @p4, @p5, @p6, 'AUTORIZADO', 1, 'F001-' + cast(@p0 as varchar(10)), @p7, 1, @p8, @p2)",
                  id, Today, origen, prov, vence, moneda, monto, estpago, forma)
     End Sub
 
@@ -165,7 +165,7 @@ Public Class PagosTests
             Dim id As Integer = CInt(Escalar("select max(prov_id) from ProvisionPagos"))
             Dim p = Consultar("select * from ProvisionPagos where prov_id=@p0", id).Rows(0)
             Assert.Equal("FAC-" & id, p("prov_codigo"))
-            Assert.Equal(8101, CInt(p("prov_origen_id")))
+            Assert.Equal(8101, CInt(p("prov_cc_id")))
             Assert.Equal(8101, CInt(p("prov_prov_id")))
             Assert.Equal(250.5D, CDec(p("prov_monto")))
             Assert.Equal("PENDIENTE", p("prov_estpago"))
@@ -231,6 +231,38 @@ Public Class PagosTests
         Try
             Ejecutar(Sub() frm.BtnCancelados.PerformClick())
             Assert.Equal(-1, Leer(Function() Fila(frm.DgvProvision, "Id", 0)))
+        Finally
+            Cerrar(Of FrmRegPagos)()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub UnaProvisionNuevaNoTomaNiCancelaLaCompraDeIgualId()
+        DatosBase()
+        ' A cost centre whose id is also an order's id.
+        Dim oc = NuevaCompra(8221, 8101, "FACTURADO", 1, 90)
+        Ejecutar("insert into CCostos values (8221, 'CC MANUAL', 'Activo')")
+        Ejecutar("insert into ClienteCorporativo values (8221, 'CC MANUAL', 'Activo')")
+        Ejecutar("insert into CcostoCliCorp values (@p0, 8221, 1, 'Activo')", oc)
+        Dim frm = Abrir(Of FrmRegPagos)(Function() Principal.ProvicionDePagosMenuItem)
+        Try
+            Ejecutar(Sub()
+                         frm.BtnNuevo.PerformClick()
+                         Elegir(frm.CboCCosto, "CC MANUAL")
+                         Elegir(frm.CboProvedor, "PROVEEDOR PAGOS SAC")
+                         frm.TxtImporte.Text = "75"
+                         Elegir(frm.CboEstado, "AUTORIZADO")
+                         frm.BtnGuardar.PerformClick()
+                     End Sub)
+            Dim id As Integer = CInt(Escalar("select max(prov_id) from ProvisionPagos"))
+            Dim r As Integer = Leer(Function() Fila(frm.DgvProvision, "Id", id))
+            Assert.Equal({"CC MANUAL", "0"}, Leer(Function() {CStr(frm.DgvProvision("Ccostos", r).Value), CStr(frm.DgvProvision("NroPed", r).Value)}))
+            Ejecutar(Sub() Clic(frm.DgvProvision, "EstChk", r))
+            Respuestas.Enqueue(DialogResult.Yes)
+            Respuestas.Enqueue(DialogResult.Yes)
+            Ejecutar(Sub() frm.btnpagar.PerformClick())
+            Assert.Equal("CANCELADO", Escalar("select prov_estpago from ProvisionPagos where prov_id=@p0", id))
+            Assert.Equal(DBNull.Value, Escalar("select Oc_estadopago from Compras where oc_id=@p0", oc))
         Finally
             Cerrar(Of FrmRegPagos)()
         End Try
