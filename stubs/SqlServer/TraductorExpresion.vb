@@ -357,8 +357,6 @@ Partial Public Class Traductor
             ElseIf x.Clase = "V"c Then
                 x.Texto = "tsql_fecha(" & x.Texto & ")" : x.Tipo = "D"c
             End If
-        ElseIf tipo = "N"c AndAlso x.Clase = "L"c AndAlso x.Crudo = "" Then
-            x.Texto = "0" : x.Tipo = "N"c    ' SQL Server reads '' as 0 for a number
         ElseIf tipo = "B"c AndAlso x.Clase = "L"c Then
             If x.Crudo.Equals("True", StringComparison.OrdinalIgnoreCase) Then x.Texto = "1"
             If x.Crudo.Equals("False", StringComparison.OrdinalIgnoreCase) Then x.Texto = "0"
