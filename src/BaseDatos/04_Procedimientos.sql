@@ -565,6 +565,18 @@ BEGIN
 END
 GO
 
+-- Una linea de despacho (tipo 2) borrada devuelve al stock lo que spInventario_insert desconto.
+CREATE TRIGGER trInventario_delete ON Inventario AFTER DELETE
+AS
+BEGIN
+    SET NOCOUNT ON
+    UPDATE ArticuloAlmacen
+    SET ArtAlm_stock = ArtAlm_stock + ISNULL((SELECT SUM(d.inv_cantidad) FROM deleted d WHERE d.inv_tipoInv_id = 2
+        AND d.inv_art_id = ArticuloAlmacen.ArtAlm_Art_id AND d.inv_alm_id = ArticuloAlmacen.ArtAlm_Alm_id), 0)
+    WHERE ArtAlm_Art_id IN (SELECT inv_art_id FROM deleted WHERE inv_tipoInv_id = 2)
+END
+GO
+
 -- Lineas de despacho (tipo 2) de una guia.
 CREATE PROCEDURE spDocSalidaRepuestos
     @otart_id int,

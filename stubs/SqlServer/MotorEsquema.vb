@@ -113,7 +113,9 @@ Partial Public Class Motor
                 CrearRutina(toks, Unir(toks, 0, toks.Count))
             Case "TYPE"
                 CrearTipo(toks, k + 1)
-            Case "UNIQUE", "CLUSTERED", "NONCLUSTERED", "INDEX", "TRIGGER", "DATABASE", "SCHEMA", "LOGIN", "USER", "STATISTICS"
+            Case "TRIGGER"
+                CrearDisparador(toks, k + 1, ctx)
+            Case "UNIQUE", "CLUSTERED", "NONCLUSTERED", "INDEX", "DATABASE", "SCHEMA", "LOGIN", "USER", "STATISTICS"
                 ' indexes and the rest change no result here
             Case Else
                 Throw New ErrorSql("Incorrect syntax near '" & toks(k).Texto & "'.", 102)
@@ -309,6 +311,29 @@ Partial Public Class Motor
         Dim sql As String = trad.Traducir(Preparar(toks, k + 1, toks.Count, ctx))
         If altera Then Ejecutar("DROP VIEW IF EXISTS """ & nombre & """")
         Ejecutar("CREATE VIEW """ & nombre & """" & columnas & " AS " & sql)
+    End Sub
+
+    ''' <summary>CREATE TRIGGER name ON table AFTER|FOR DELETE AS body of plain statements: a SQLite trigger that
+    ''' runs them once for each deleted row, `deleted` being that one row. SQL Server runs them once for all the rows
+    ''' of the DELETE; both come to the same for a body that adds up what it reads from `deleted`.</summary>
+    Private Sub CrearDisparador(toks As List(Of Token), k As Integer, ctx As Contexto)
+        Dim nombre As String = LeerNombre(toks, k)
+        k += 1
+        Dim tabla As String = LeerNombre(toks, k)
+        If Not (toks(k + 1).Es("DELETE") AndAlso toks(k + 2).Es("AS")) Then Throw New ErrorSql("Only AFTER DELETE triggers are supported by this stand-in.", 50000)
+        Dim fila As List(Of Token) = Tokenizar("(SELECT " & String.Join(", ", catalogo(tabla).Select(Function(c) "OLD." & c.Nombre & " AS " & c.Nombre)) & ")")
+        Dim resto As New List(Of Token)
+        For Each t In toks.Skip(k + 3)
+            If t.Es("deleted") Then resto.AddRange(fila) Else resto.Add(t)
+        Next
+        Dim cuerpo As Sentencia = Analizar(resto)
+        If cuerpo.Hijos.Count = 1 AndAlso cuerpo.Hijos(0).Clase = ClaseSentencia.Bloque Then cuerpo = cuerpo.Hijos(0)
+        Dim sentencias As New List(Of String)
+        For Each s In cuerpo.Hijos
+            If s.Clase <> ClaseSentencia.Simple Then Throw New ErrorSql("Only plain statements are supported in a trigger by this stand-in.", 50000)
+            If Not s.Toks(0).Es("SET") Then sentencias.Add(trad.Traducir(Preparar(s.Toks, 0, s.Toks.Count, ctx)) & ";")
+        Next
+        Ejecutar("CREATE TRIGGER """ & nombre & """ AFTER DELETE ON """ & tabla & """ FOR EACH ROW BEGIN " & String.Join(" ", sentencias) & " END")
     End Sub
 
     Private Sub CrearTipo(toks As List(Of Token), k As Integer)

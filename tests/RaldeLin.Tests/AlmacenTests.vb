@@ -315,6 +315,7 @@ Public Class AlmacenTests
                      DobleClic(g.DgvArticulos)
                  End Sub)
         Assert.Equal(0, CInt(Escalar("SELECT COUNT(*) FROM Inventario WHERE inv_tipoInv_id=2 AND inv_doc_id=@p0", slip)))
+        Assert.Equal(10D, Stock(a, 8))
         Assert.Equal(0, Leer(Function() Visible(Of FrmGuiaDespacho).DgvArticulos.RowCount))
         Cerrar(Of FrmGuiaDespacho)()
         Cerrar(Of FrmOTRepuestos)()
