@@ -132,8 +132,11 @@ Public Class FrmUtiles
                 Dim cod As Long = Val(TxtPedido.Text)
                 Dim codoc As Long = DgvOCs.Item("Oc_id", DgvOCs.CurrentCell.RowIndex).Value
                 cad = "UPDATE PedidosTaller SET ped_estado ='OC' WHERE ped_id =" & cod
+                cls.actualizaDato(cad)
                 cad = "UPDATE Compras SET OC_ESTADO='OC' where oc_id=" & codoc
+                cls.actualizaDato(cad)
                 cad = "update DTPedidostaller set dtp_estado='OC', dtp_oc='' where dtp_ped_id =" & cod & " and dtp_oc=" & codoc
+                cls.actualizaDato(cad)
             End If
         End If
     End Sub

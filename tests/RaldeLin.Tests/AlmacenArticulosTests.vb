@@ -408,6 +408,23 @@ Public Class AlmacenArticulosTests
     End Sub
 
     <Fact>
+    Public Sub LosUtilitariosPasanUnPedidoYSuOrdenAOC()
+        IngresarAdmin()
+        Dim o = OrdenConLinea(Articulo(Nombre("ALM UTIL OC")))
+        Ejecutar(Sub()
+                     Principal.UtilesToolStripMenuItem.PerformClick()
+                     Dim f = RaldeLin.My.MyProject.Forms.FrmUtiles
+                     f.TxtPedido.Text = CStr(o.ped)
+                     f.BtnBuscar.PerformClick()
+                     f.BtnOc.PerformClick()
+                 End Sub)
+        Assert.Equal("OC", Escalar("SELECT ped_estado FROM PedidosTaller WHERE ped_id=@p0", o.ped))
+        Assert.Equal("OC", Escalar("SELECT oc_estado FROM Compras WHERE oc_id=@p0", o.oc))
+        Assert.Equal("OC", Escalar("SELECT dtp_estado FROM DTPEDIDOSTALLER WHERE dtp_ped_id=@p0", o.ped))
+        Cerrar(Of FrmUtiles)()
+    End Sub
+
+    <Fact>
     Public Sub UnTrasladoMueveElStockEntreAlmacenes()
         IngresarAdmin()
         Dim nom As String = Nombre("ALM TRASLADO")
