@@ -26,7 +26,10 @@ for i in $(seq 1 120); do grep -q listo "$out/sqlserver.log" && grep -q listo "$
 cp ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/* "$out/tests/"
 cp "$out/tests/RaldeLin.Tests.dll.config" "$out/tests/xunit.console.exe.config"
 rm -f "$out/results.xml"
-timeout -k 30 2700 xvfb-run -a mono "$out/tests/xunit.console.exe" "$out/tests/RaldeLin.Tests.dll" -noappdomain -parallel none -xml "$out/results.xml" "$@"
+# A home of its own: Mono's file dialog reopens the folder it last saw in ~/.mono/mwf_config, and one since
+# removed (an old clone's) keeps it from opening.
+rm -rf "$out/home"; mkdir -p "$out/home"
+HOME="$out/home" timeout -k 30 2700 xvfb-run -a mono "$out/tests/xunit.console.exe" "$out/tests/RaldeLin.Tests.dll" -noappdomain -parallel none -xml "$out/results.xml" "$@"
 code=$?
 if [ -f "$out/results.xml" ]; then
   passed=$(grep -o 'passed="[0-9]*"' "$out/results.xml" | head -1 | grep -o '[0-9]*')
