@@ -1118,12 +1118,14 @@ BEGIN
     DECLARE @dia datetime
     DECLARE @hora varchar(8)
     DECLARE @h int
-    SET @dia = CONVERT(datetime, LEFT(@fecha, CHARINDEX(' ', @fecha) - 1), 103)
-    SET @hora = SUBSTRING(@fecha, CHARINDEX(' ', @fecha) + 1, 8)
+    DECLARE @esp int
+    SET @esp = CHARINDEX(' ', @fecha)
+    SET @dia = CONVERT(datetime, LEFT(@fecha, @esp - 1), 103)
+    SET @hora = SUBSTRING(@fecha, @esp + 1, 8)
     SET @h = CAST(LEFT(@hora, 2) AS int)
     IF @h = 12
         SET @h = 0
-    IF UPPER(SUBSTRING(@fecha, CHARINDEX(' ', @fecha) + 9, 20)) LIKE '%P%'
+    IF UPPER(SUBSTRING(@fecha, @esp + 9, 20)) LIKE '%P%'
         SET @h = @h + 12
     SET @dia = DATEADD(second, @h * 3600 + CAST(SUBSTRING(@hora, 4, 2) AS int) * 60 + CAST(SUBSTRING(@hora, 7, 2) AS int), @dia)
     INSERT INTO CONTROLKM (ckm_bus_id, ckm_fecha, ckm_km, ckm_us_id) VALUES (@bus_id, @dia, @km, @us_id)
