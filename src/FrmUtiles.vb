@@ -135,7 +135,7 @@ Public Class FrmUtiles
                 cls.actualizaDato(cad)
                 cad = "UPDATE Compras SET OC_ESTADO='OC' where oc_id=" & codoc
                 cls.actualizaDato(cad)
-                cad = "update DTPedidostaller set dtp_estado='OC', dtp_oc='' where dtp_ped_id =" & cod & " and dtp_oc=" & codoc
+                cad = "update DTPedidostaller set dtp_estado='OC' where dtp_ped_id =" & cod & " and dtp_oc=" & codoc
                 cls.actualizaDato(cad)
             End If
         End If

@@ -439,6 +439,7 @@ Public Class AlmacenArticulosTests
         Assert.Equal("OC", Escalar("SELECT ped_estado FROM PedidosTaller WHERE ped_id=@p0", o.ped))
         Assert.Equal("OC", Escalar("SELECT oc_estado FROM Compras WHERE oc_id=@p0", o.oc))
         Assert.Equal("OC", Escalar("SELECT dtp_estado FROM DTPEDIDOSTALLER WHERE dtp_ped_id=@p0", o.ped))
+        Assert.Equal(o.oc, CInt(Escalar("SELECT dtp_oc FROM DTPEDIDOSTALLER WHERE dtp_ped_id=@p0", o.ped)))
         Cerrar(Of FrmUtiles)()
     End Sub
 
