@@ -10,7 +10,7 @@ Public Class FrmActualizacionEstadoPedidos
     ''' Called once from Load. With no Handles clause, opening the list does not refill it.
     ''' </summary>
     Private Sub cboUnidad_DropDown()
-        cad = "select 'Todos' as 'Unidad' union all select distinct Unidad from V_OTSolRptos order by Unidad desc"
+        cad = "select Unidad from (select 'Todos' as 'Unidad', 0 as ord union all select distinct Unidad, 1 from V_OTSolRptos) t order by ord, Unidad desc"
         cls.LlenarCBO(cboUnidad, cad)
     End Sub
 
@@ -36,7 +36,7 @@ Public Class FrmActualizacionEstadoPedidos
         ' Concluida.
         VerDatos()
 
-        cad = "select 'Todos' as 'Talleres' union all select distinct Taller from V_otsolRptos order by Talleres desc"
+        cad = "select Talleres from (select 'Todos' as 'Talleres', 0 as ord union all select distinct Taller, 1 from V_otsolRptos) t order by ord, Talleres desc"
         cls.LlenarCBO(cboTaller, cad)
 
         i1 = cboTaller.FindStringExact("Todos")

@@ -4,7 +4,7 @@ Public Class FrmReporteOcEntregado
 
 
     Private Sub cboUnidad_DropDown()
-        cad = "select 'Todos' as 'Unidad' union all select distinct Unidad from V_OTSolRptos order by Unidad desc"
+        cad = "select Unidad from (select 'Todos' as 'Unidad', 0 as ord union all select distinct Unidad, 1 from V_OTSolRptos) t order by ord, Unidad desc"
         cls.LlenarCBO(cboUnidad, cad)
 
     End Sub

@@ -405,6 +405,8 @@ Public Class ComprasSolicitudesTests
         Dim enCompra = CrearSolicitud(ot, art, "AUTORIZADO", "PEDIDO_EN_COMPRA")
         Dim concluida = CrearOT("T002", "OT Concluida")
         Dim cerrada = CrearSolicitud(concluida, art, "NUEVO")
+        ' A unit that sorts before "Todos" in the descending list leaves "Todos" first, unfiltered.
+        CrearSolicitud(CrearOT("U" & Nuevo()), art, "NUEVO")
         Dim f = AbrirValidacion()
         Ejecutar(Sub() f.btnVerTodos.PerformClick())
         Dim h = Forma(Of FrmActualizacionEstadoPedidos)()
