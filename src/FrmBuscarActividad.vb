@@ -54,6 +54,7 @@ Public Class FrmBuscarActividad
 
         If plan.Contains("MC") Then
             'Actividad
+            If DgvActividades.CurrentRow Is Nothing Then Exit Sub
             concepto_id = DgvActividades.Item("concepto_id", DgvActividades.CurrentRow.Index).Value
             cad = otid & "," & pm_id & "," & concepto_id & "," & Sem_id & ",'" & FechaInicio & "','" & FechaTermino & "','" & Observacion & "','" & estado & "',''"
             cls.actualizaDato("spOTActividad_insert " & cad)

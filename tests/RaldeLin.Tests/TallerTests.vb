@@ -398,6 +398,8 @@ Public Class ActividadesTests
                 Else
                     Ejecutar(Sub()
                                  b.CboPlan.Text = "MCP"
+                                 ' Agregar before any activity is listed adds nothing.
+                                 b.BtnAgregar.PerformClick()
                                  b.BtnLlenarActividad.PerformClick()
                                  b.TxtBusca.Text = "Soldar chasis " & u.Nro
                                  Elegir(b.DgvActividades, "concepto_id", correctiva)
