@@ -75,6 +75,7 @@ Public Class FrmClienteSubcontrata
     Private Sub BtnCCosto_Click(sender As Object, e As EventArgs) Handles BtnCCosto.Click
         ' Needs a current row. Column 0 holds subc_id, and column 1 holds the master name, which
         ' Agregar resolves back to a cli_id.
+        If DgvSubContrata.CurrentCell Is Nothing Then Exit Sub
         LblItem.Text = DgvSubContrata.Item(0, DgvSubContrata.CurrentCell.RowIndex).Value
         CboCliMaster.Text = DgvSubContrata.Item(1, DgvSubContrata.CurrentCell.RowIndex).Value
     End Sub

@@ -579,6 +579,8 @@ Public Class PagosTests
         Ejecutar("insert into Cliente values (8193, 'SUBCONTRATA PAGOS', 'SUBCONTRATA')")
         Dim frm = Abrir(Of FrmClienteSubcontrata)(Function() Principal.ClientesToolStripMenuItem)
         Try
+            ' Editar with no link listed yet does nothing.
+            Ejecutar(Sub() frm.BtnCCosto.PerformClick())
             Ejecutar(Sub()
                          frm.CboSubContrata.SelectedItem = "SUBCONTRATA PAGOS"
                          frm.CboCliMaster.SelectedItem = "MASTER PAGOS UNO"
