@@ -4,7 +4,7 @@ Partial Public Class FrmConsultaOC
     Private Sub TotalAutorizados()
         ''Importe de Autorizados Pagos Inmediatos SOLES
         cad = "select SUM(PROV_MONTO) from ProvisionPagos  where  prov_origen_id in " &
-              "(select oc_id from V_PedidosAutoriza where FechaAutoriza between '" & DtpFecTotal.Value & "'  and '" & DtpFecTotal.Value.AddDays(1) & "') and PROV_FormaPago ='Contado' and PROV_Tpmoneda='SOLES' and prov_fechavence  <= '" & DtpFecTotal.Value & "' " &
+              "(select oc_id from V_PedidosAutoriza where FechaAutoriza between '" & Format(DtpFecTotal.Value, "yyyyMMdd HH:mm:ss") & "'  and '" & Format(DtpFecTotal.Value.AddDays(1), "yyyyMMdd HH:mm:ss") & "') and PROV_FormaPago ='Contado' and PROV_Tpmoneda='SOLES' and prov_fechavence  <= '" & Format(DtpFecTotal.Value, "yyyyMMdd HH:mm:ss") & "' " &
               " and (prov_estado='AUTORIZADO' OR prov_estado ='CANCELADO') "
         ' Counts Contado provisions already due, for orders authorized from the picked moment up
         ' to one day later; a picker at 10:00 covers until 10:00 the next day.
@@ -12,8 +12,8 @@ Partial Public Class FrmConsultaOC
         LblImporteSH.Text = Format(importe, "#,###.00")
         ' Counts provisions whose due date equals the picked value exactly, for orders authorized
         ' up to that moment, whatever their payment form.
-        cad = "select SUM(PROV_MONTO) from ProvisionPagos  where  prov_origen_id in (select oc_id from V_PedidosAutoriza where FechaAutoriza <= '" & DtpFecTotal.Value & "') " &
-              " and PROV_Tpmoneda='SOLES'  and prov_fechavence  between '" & DtpFecTotal.Value & "'  and '" & DtpFecTotal.Value & "' " &
+        cad = "select SUM(PROV_MONTO) from ProvisionPagos  where  prov_origen_id in (select oc_id from V_PedidosAutoriza where FechaAutoriza <= '" & Format(DtpFecTotal.Value, "yyyyMMdd HH:mm:ss") & "') " &
+              " and PROV_Tpmoneda='SOLES'  and prov_fechavence  between '" & Format(DtpFecTotal.Value, "yyyyMMdd HH:mm:ss") & "'  and '" & Format(DtpFecTotal.Value, "yyyyMMdd HH:mm:ss") & "' " &
               " and (prov_estado='AUTORIZADO' OR prov_estado ='CANCELADO') "
         Dim importea As Double = cls.buscarDato(cad)
         LblImporteSA.Text = Format(importea, "#,###.00")
@@ -23,13 +23,13 @@ Partial Public Class FrmConsultaOC
         ''AUTORIZADOS CON VENCIMIENTO Y CONDICION "HOY" SON COMPRAS AUTORIZADOS POR SU INMEDIATO PAGO
         ''Importe de Autorizados Pagos Inmediatos Dolares
         cad = "select SUM(PROV_MONTO) from ProvisionPagos  where  prov_origen_id in " &
-              "(select oc_id from V_PedidosAutoriza where FechaAutoriza between '" & DtpFecTotal.Value & "'  and '" & DtpFecTotal.Value.AddDays(1) & "') and PROV_FormaPago ='Contado' and PROV_Tpmoneda='DOLAR' and prov_fechavence  <= '" & DtpFecTotal.Value & "' " &
+              "(select oc_id from V_PedidosAutoriza where FechaAutoriza between '" & Format(DtpFecTotal.Value, "yyyyMMdd HH:mm:ss") & "'  and '" & Format(DtpFecTotal.Value.AddDays(1), "yyyyMMdd HH:mm:ss") & "') and PROV_FormaPago ='Contado' and PROV_Tpmoneda='DOLAR' and prov_fechavence  <= '" & Format(DtpFecTotal.Value, "yyyyMMdd HH:mm:ss") & "' " &
               " and (prov_estado='AUTORIZADO' OR prov_estado ='CANCELADO') "
         ' Same two queries as for soles, filtered on PROV_Tpmoneda='DOLAR'.
         importe = cls.buscarDato(cad)
         LblImporteDH.Text = Format(importe, "#,###.00")
-        cad = "select SUM(PROV_MONTO) from ProvisionPagos  where  prov_origen_id in (select oc_id from V_PedidosAutoriza where FechaAutoriza <= '" & DtpFecTotal.Value & "') " &
-              " and PROV_Tpmoneda='DOLAR'  and prov_fechavence  between '" & DtpFecTotal.Value & "'  and '" & DtpFecTotal.Value & "' " &
+        cad = "select SUM(PROV_MONTO) from ProvisionPagos  where  prov_origen_id in (select oc_id from V_PedidosAutoriza where FechaAutoriza <= '" & Format(DtpFecTotal.Value, "yyyyMMdd HH:mm:ss") & "') " &
+              " and PROV_Tpmoneda='DOLAR'  and prov_fechavence  between '" & Format(DtpFecTotal.Value, "yyyyMMdd HH:mm:ss") & "'  and '" & Format(DtpFecTotal.Value, "yyyyMMdd HH:mm:ss") & "' " &
               " and (prov_estado='AUTORIZADO' OR prov_estado ='CANCELADO') "
         importea = cls.buscarDato(cad)
         LblImporteDA.Text = Format(importea, "#,###.00")

@@ -220,6 +220,11 @@ Partial Public Class FrmConsultaOC
             libro = Nothing
             Me.Cursor = Cursors.Default
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            If libro IsNot Nothing Then
+                libro.DisplayAlerts = False
+                libro.Quit()
+            End If
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error al exportar a Excel")
         End Try
     End Sub
@@ -237,9 +242,9 @@ Partial Public Class FrmConsultaOC
 
         cad = "SELECT NroPedido, Fechasol, Proveedor, CCostos, Placa, Monto, Tipomoneda, Oc_id, FechaAutoriza " &
             "FROM dbo.V_PedidosAutoriza WHERE (Oc_id IN (SELECT prov_origen_id FROM dbo.ProvisionPagos " &
-            "WHERE (prov_origen_id IN (SELECT Oc_id FROM dbo.V_PedidosAutoriza WHERE (FechaAutoriza BETWEEN '" & DtpFecTotal.Value & "' AND '" & DtpFecTotal.Value.AddDays(1) & "'))) AND (prov_FormaPago = 'Contado') AND (prov_fechavence <= '" & DtpFecTotal.Value & "') " &
-            "UNION select prov_origen_id from ProvisionPagos  where  prov_origen_id in (select oc_id from V_PedidosAutoriza where FechaAutoriza <= '" & DtpFecTotal.Value & "') " &
-            " and prov_fechavence  between '" & DtpFecTotal.Value & "'  and '" & DtpFecTotal.Value & "' " &
+            "WHERE (prov_origen_id IN (SELECT Oc_id FROM dbo.V_PedidosAutoriza WHERE (FechaAutoriza BETWEEN '" & Format(DtpFecTotal.Value, "yyyyMMdd HH:mm:ss") & "' AND '" & Format(DtpFecTotal.Value.AddDays(1), "yyyyMMdd HH:mm:ss") & "'))) AND (prov_FormaPago = 'Contado') AND (prov_fechavence <= '" & Format(DtpFecTotal.Value, "yyyyMMdd HH:mm:ss") & "') " &
+            "UNION select prov_origen_id from ProvisionPagos  where  prov_origen_id in (select oc_id from V_PedidosAutoriza where FechaAutoriza <= '" & Format(DtpFecTotal.Value, "yyyyMMdd HH:mm:ss") & "') " &
+            " and prov_fechavence  between '" & Format(DtpFecTotal.Value, "yyyyMMdd HH:mm:ss") & "'  and '" & Format(DtpFecTotal.Value, "yyyyMMdd HH:mm:ss") & "' " &
             " and (prov_estado='AUTORIZADO' OR prov_estado ='CANCELADO'))) AND (Estado = 'AUTORIZADO' OR Estado = 'SUSTENTADO' OR Estado = 'REGISTRADO' OR Estado = 'FACTURADO')"
         cls.LLenarGridview(Me.DgvDetalle, cad)
     End Sub
@@ -287,7 +292,7 @@ Partial Public Class FrmConsultaOC
         BtnAnular.Enabled = False
         BtnVerificarOC.Enabled = False
         PnlDetPP.Visible = True
-        cad = "Select prov_fechavence,prov_tpmoneda,sum(prov_monto) as monto From ProvisionPagos where prov_fechavence > '" & DtpFecTotal.Value & "' and (prov_estado='AUTORIZADO' or prov_estado='CANCELADO') group by prov_fechavence,prov_tpmoneda"
+        cad = "Select prov_fechavence,prov_tpmoneda,sum(prov_monto) as monto From ProvisionPagos where prov_fechavence > '" & Format(DtpFecTotal.Value, "yyyyMMdd HH:mm:ss") & "' and (prov_estado='AUTORIZADO' or prov_estado='CANCELADO') group by prov_fechavence,prov_tpmoneda"
         cls.LLenarGridview(Me.DgvProgramados, cad)
 
     End Sub
