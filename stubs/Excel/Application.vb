@@ -40,6 +40,7 @@ Namespace Microsoft.Office.Interop.Excel
         Public Property ScreenUpdating As Boolean = True
         Public Property EnableEvents As Boolean = True
         Public Property Calculation As XlCalculation = XlCalculation.xlCalculationAutomatic
+        Public Property DisplayAlerts As Boolean = True
 
         Public Function InchesToPoints(Inches As Double) As Double
             Return Inches * 72
@@ -47,6 +48,11 @@ Namespace Microsoft.Office.Interop.Excel
 
         ' Called late-bound by FrmRegCombustible: closes every workbook.
         Public Sub Close()
+            _workbooks.Close()
+        End Sub
+
+        ' Ends the application: its workbooks are closed unsaved.
+        Public Sub Quit()
             _workbooks.Close()
         End Sub
     End Class
