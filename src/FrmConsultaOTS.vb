@@ -194,6 +194,11 @@ Public Class FrmConsultaOTS
             End With
             Me.Cursor = Cursors.Default
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            If ApExcel IsNot Nothing AndAlso Not ApExcel.Visible Then
+                ApExcel.DisplayAlerts = False
+                ApExcel.Quit()
+            End If
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error al exportar a Excel")
         End Try
 
