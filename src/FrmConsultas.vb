@@ -154,6 +154,7 @@ Public Class FrmConsultas
                 Xcobro = Xcobro & " OR FormaPago like 'Credito'"
             End If
         End If
+        If xcanpen Then xFormapago = xFormapago & "(" & Xcobro & ") AND "
 
         ' Substring(0, 6) throws if xlocal has fewer than six characters. If xlocal starts with
         ' TALLER in any case, the summary and detail grids only get rows whose Localsol equals
@@ -475,10 +476,9 @@ Public Class FrmConsultas
                 ' In the credit grid's column order, N is Estado, which marks the end of the data,
                 ' and U is TC.
                 xhoja.Range("U1").Offset(Fila, 0).NumberFormat = "_(* #,##0_);_(* (#,##0);_(* ""-""??_);_(@_)"
-                ' Offset(Fila, 1) from V1 lands on column W. This three-decimal format is then
-                ' replaced by the two-decimal one set on W just below, and column V gets no format
-                ' here.
-                xhoja.Range("V1").Offset(Fila, 1).NumberFormat = "_(* #,##0.000_);_(* (#,##0.000);_(* ""-""??_);_(@_)"
+                ' Offset(Fila, 0) from V1 stays on column V, which gets this three-decimal format,
+                ' and W gets the two-decimal one set just below.
+                xhoja.Range("V1").Offset(Fila, 0).NumberFormat = "_(* #,##0.000_);_(* (#,##0.000);_(* ""-""??_);_(@_)"
                 xhoja.Range("W1").Offset(Fila, 0).NumberFormat = "_(* #,##0.00_);_(* (#,##0.00);_(* ""-""??_);_(@_)"
                 xhoja.Range("X1").Offset(Fila, 0).NumberFormat = "_(* #,##0.00_);_(* (#,##0.00);_(* ""-""??_);_(@_)"
                 xhoja.Range("Y1").Offset(Fila, 0).NumberFormat = "_(* #,##0.00_);_(* (#,##0.00);_(* ""-""??_);_(@_)"

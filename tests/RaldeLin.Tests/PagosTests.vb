@@ -490,6 +490,13 @@ Public Class PagosTests
                          frm.BtnBuscar.PerformClick()
                      End Sub)
             Assert.Equal(0, Leer(Function() frm.DgvConsulta.RowCount))
+            ' Cash or credit, but only PENDIENTES (credit): the cash purchase still drops out.
+            Ejecutar(Sub()
+                         frm.ChkContado.Checked = True
+                         frm.ChkPendientes.Checked = True
+                         frm.BtnBuscar.PerformClick()
+                     End Sub)
+            Assert.Equal(0, Leer(Function() frm.DgvConsulta.RowCount))
         Finally
             Cerrar(Of FrmConsultas)()
         End Try
