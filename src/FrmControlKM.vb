@@ -148,12 +148,12 @@ Public Class FrmControlKM
 
         desde = DtpDesde.Value.Date
         ' Adding one day makes the last chosen day count in full, since Fecha may carry a time.
-        ' For example, Hasta 10/03 queries up to 11/03 00:00, and BETWEEN includes that bound.
+        ' For example, Hasta 10/03 queries up to, but not including, 11/03 00:00.
         hasta = DtpHasta.Value.Date.AddDays(1)
 
         ' The dates are turned into text with the program's culture, so they reach the query
         ' day-first.
-        cad = "select ckm_id,Sede,CCosto,Fecha,Placa,Medida from V_ControlKM where Fecha between '" & desde & "' and '" & hasta & "' order by Placa,Medida,Fecha"
+        cad = "select ckm_id,Sede,CCosto,Fecha,Placa,Medida from V_ControlKM where Fecha >= '" & desde & "' and Fecha < '" & hasta & "' order by Placa,Medida,Fecha"
 
         cls.LLenarGridview(DgvKilometrajes, cad)
         SincerarFecha()
@@ -186,7 +186,7 @@ Public Class FrmControlKM
             ' Doubling quotes keeps a name with an apostrophe inside the SQL literal.
             Dim sedeSel As String = CboSede.Text.Replace("'", "''")
             ' Format returns text, so the grid's dd-MM-yyyy style does not apply to this column.
-            cad = "select ckm_id,Sede,CCosto,Format(Fecha,'dd/MM/yyyy') as Fecha,Placa,Medida from V_ControlKM where Sede='" & sedeSel & "' and Fecha between '" & desde & "' and '" & hasta & "' order by Placa,Medida,Fecha"
+            cad = "select ckm_id,Sede,CCosto,Format(Fecha,'dd/MM/yyyy') as Fecha,Placa,Medida from V_ControlKM where Sede='" & sedeSel & "' and Fecha >= '" & desde & "' and Fecha < '" & hasta & "' order by Placa,Medida,V_ControlKM.Fecha"
             cls.LLenarGridview(DgvKilometrajes, cad)
             SincerarFecha()
         Else
@@ -194,7 +194,7 @@ Public Class FrmControlKM
             desde = DtpDesde.Value.Date
             hasta = DtpHasta.Value.Date.AddDays(1)
             Dim placaSel As String = CboPlaca.Text.Replace("'", "''")
-            cad = "select ckm_id,Sede,CCosto,Format(Fecha,'dd/MM/yyyy') as Fecha,Placa,Medida from V_ControlKM where Placa='" & placaSel & "' and Fecha between '" & desde & "' and '" & hasta & "' order by Medida,Fecha"
+            cad = "select ckm_id,Sede,CCosto,Format(Fecha,'dd/MM/yyyy') as Fecha,Placa,Medida from V_ControlKM where Placa='" & placaSel & "' and Fecha >= '" & desde & "' and Fecha < '" & hasta & "' order by Medida,V_ControlKM.Fecha"
             cls.LLenarGridview(DgvKilometrajes, cad)
             SincerarFecha()
 

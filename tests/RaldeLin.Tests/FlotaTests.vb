@@ -425,6 +425,8 @@ Public Class FlotaTests
     <Fact>
     Public Sub VerKilometrajeTodosYPorPlaca()
         Dim placa As String = BusConLecturas()
+        ' A reading of tomorrow with no time part lies past Hasta (today).
+        Ejecutar("INSERT INTO CONTROLKM (ckm_bus_id, ckm_fecha, ckm_km, ckm_us_id) VALUES (@p0, @p1, 1300, 1)", CInt(Escalar("SELECT bus_id FROM T_Buses WHERE bus_placa=@p0", placa)), Date.Today.AddDays(1))
         Ejecutar(Sub() Principal.Button1.PerformClick())
         Dim f As FrmControlKM = Abierto(Of FrmControlKM)()
         Assert.True(Leer(Function() f.MdiParent Is Principal))
