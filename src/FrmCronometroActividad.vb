@@ -39,7 +39,7 @@ Public Class FrmCronometroActividad
             Exit Sub
         End If
 
-        sql = "UPDATE OTACTIVIDADES SET act_estadotiempo='Pausado', act_tiempoEjec=act_tiempoEjec + DATEDIFF( minute ,act_fechaCrono,'" & fecha & "') Where act_id=" & ActId
+        sql = "UPDATE OTACTIVIDADES SET act_estadotiempo='Pausado', act_tiempoEjec=act_tiempoEjec + DATEDIFF( minute ,act_fechaCrono,'" & fecha & "') Where act_id=" & ActId & " AND ISNULL(act_estadotiempo,'')<>'Pausado'"
         ctrl.actualizaDato(sql)
         Dim IdOT As Integer = Val(FrmOTActividad.lblot.Text)
         sql = "Select Act_id,Actividad,Tiempo_Ejec,NroDias,FechaInicio,FechaTermino,Observacion,Estado,TipoPlan,Km_Rev,Fec_Rev,EstadoTiempo,TiempoEstimado from V_OTActividades where OT=" & IdOT
@@ -56,9 +56,10 @@ Public Class FrmCronometroActividad
         ActId = Val(LblID.Text)
         fecha = Format(Now, "yyyyMMdd HH:mm:ss")
         sql = "Select Act_EstadoTiempo  From OTActividades Where act_id=" & ActId
-        ' When already paused, the pause added the elapsed minutes and act_fechaCrono still holds
-        ' the old start, so adding them again would count them twice.
-        If ctrl.buscarDatostr(sql) = "Pausado" Then
+        ' When already paused or finished, the pause or stop added the elapsed minutes and
+        ' act_fechaCrono still holds the old start, so adding them again would count them twice.
+        Dim estado As String = ctrl.buscarDatostr(sql)
+        If estado = "Pausado" OrElse estado = "Terminado" Then
             sql = "UPDATE OTACTIVIDADES SET act_estadotiempo='Terminado' Where act_id=" & ActId
         Else
             sql = "UPDATE OTACTIVIDADES SET act_estadotiempo='Terminado', act_tiempoEjec=act_tiempoEjec + DATEDIFF( minute ,act_fechaCrono,'" & fecha & "') Where act_id=" & ActId
