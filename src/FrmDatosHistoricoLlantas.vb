@@ -53,6 +53,10 @@ ELSE RIGHT( 'AAAAAAAAAA' + Unidad, 10 ) END"
         Me.Dispose()
     End Sub
     Private Sub DtFechaInicio_ValueChanged(sender As Object, e As EventArgs) Handles DTFechaInicio.ValueChanged
+        If cboUnidad.SelectedIndex > 0 Then
+            cboUnidad_SelectedIndexChanged(sender, e)
+            Exit Sub
+        End If
         Dim fecha As String
         Dim fecha2 As String
         fecha = Format(DTFechaInicio.Value, "yyyyMMdd")
@@ -68,8 +72,8 @@ ELSE RIGHT( 'AAAAAAAAAA' + Unidad, 10 ) END"
         If fecha = hoy And fecha2 = hoy Then
             verDatos()
         Else
-            ' This date filter ignores the selected unit. Only the unit handler combines both
-            ' filters.
+            ' This date filter runs only when no unit is selected. Only the unit handler combines
+            ' both filters.
             cad = "select * from v_historicoLlantas where Fecha>='" & fecha & "' 
 and Fecha<='" & fecha2 & "' order by fecha"
             cls.LLenarGridview(DataGridView1, cad)
@@ -77,6 +81,10 @@ and Fecha<='" & fecha2 & "' order by fecha"
 
     End Sub
     Private Sub DTFechaFin_ValueChanged(sender As Object, e As EventArgs) Handles DTFechaFin.ValueChanged
+        If cboUnidad.SelectedIndex > 0 Then
+            cboUnidad_SelectedIndexChanged(sender, e)
+            Exit Sub
+        End If
         Dim fecha As String
         Dim fecha2 As String
         fecha = Format(DTFechaInicio.Value, "yyyyMMdd")
@@ -196,6 +204,11 @@ and Fecha<='" & fecha2 & "' order by fecha"
             Me.Cursor = Cursors.Default
 
         Catch Ex As Exception
+            Me.Cursor = Cursors.Default
+            If objExcel IsNot Nothing Then
+                objExcel.DisplayAlerts = False
+                objExcel.Quit()
+            End If
             MsgBox(Ex.Message, MsgBoxStyle.Critical, "Error al exportar a Excel")
         End Try
     End Sub

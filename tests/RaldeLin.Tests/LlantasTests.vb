@@ -436,6 +436,7 @@ Public Class LlantasTests
         Dim bus = NuevoBus("LLH2")
         Montada(bus, NuevaLlanta("H2-A"), 8, "20250610", "Anterior")
         Montada(bus, NuevaLlanta("H2-B"), 8, "20250820")
+        Montada(NuevoBus("LLH3"), NuevaLlanta("H3-A"), 8, "20250615")
         Dim t = Tablero()
         Ejecutar(Sub() t.btnHistorico.PerformClick())
         Dim codigos = Function() Leer(Function() Frm.FrmDatosHistoricoLlantas.DataGridView1.Rows.Cast(Of DataGridViewRow).
@@ -446,6 +447,12 @@ Public Class LlantasTests
                      Frm.FrmDatosHistoricoLlantas.DTFechaFin.Value = New Date(2025, 6, 30)
                  End Sub)
         Assert.Equal({"H2-A"}, codigos())
+        ' With a unit chosen, a date change keeps that unit.
+        Ejecutar(Sub()
+                     Frm.FrmDatosHistoricoLlantas.cboUnidad.SelectedItem = "LLH2"
+                     Frm.FrmDatosHistoricoLlantas.DTFechaInicio.Value = New Date(2025, 6, 2)
+                 End Sub)
+        Assert.Equal({"LLH2"}, Leer(Function() Frm.FrmDatosHistoricoLlantas.DataGridView1.Rows.Cast(Of DataGridViewRow).Select(Function(f) CStr(f.Cells("Unidad").Value)).Distinct().ToArray()))
         Ejecutar(Sub() Frm.FrmDatosHistoricoLlantas.Close())
         Assert.True(Leer(Function() t.Enabled))
     End Sub
