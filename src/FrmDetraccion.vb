@@ -43,13 +43,13 @@ Public Class FrmDetraccion
             ' The id is obtained before the insert and shown in TxtId, so a later Modificar
             ' updates this row.
             Codigo = CInt(cls.generarCodigo("Select max(fam_id) From FamiliaArt"))
-            cad = Codigo & ",'" & xdetra & "'," & xlimite & "," & xtasa
+            cad = Codigo & ",'" & xdetra & "'," & xlimite.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & xtasa.ToString(System.Globalization.CultureInfo.InvariantCulture)
             cls.GuardarDatos("spServicios_Insert " & cad)
             TxtId.Text = Codigo
         Else 'modifica
             ' TxtId must hold a number here, or CInt throws.
             Codigo = CInt(TxtId.Text)
-            cad = Codigo & ",'" & xdetra & "'," & xlimite & "," & xtasa
+            cad = Codigo & ",'" & xdetra & "'," & xlimite.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & xtasa.ToString(System.Globalization.CultureInfo.InvariantCulture)
             cls.GuardarDatos("spServicios_update " & cad)
         End If
 
