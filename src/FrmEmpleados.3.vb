@@ -362,7 +362,12 @@ Partial Public Class frmEmpleados
         afptipocomi_id = ctrl.buscarCodigo("Select afpcomi_id From V_AfpComision Where NombreComision='" & cboTipoComi.Text.Replace("'", "''") & "'")
         ' CDbl raises an error on empty or non-numeric text, unlike the Val calls below, which
         ' give 0.
-        montoAfp = CDbl(txtMontocomi.Text)
+        Try
+            montoAfp = CDbl(txtMontocomi.Text)
+        Catch ex As Exception
+            MsgBox("El monto de comision no es valido", MsgBoxStyle.Critical, "Error")
+            Exit Sub
+        End Try
         codDocAfp = txtcodigoAfp.Text
         ' Val reads only the leading number and always uses "." as the decimal point. "1,500"
         ' gives 1 and "abc" gives 0.
@@ -373,9 +378,10 @@ Partial Public Class frmEmpleados
         produccion = Val(txtProductividad.Text)
         condTrabajo = Val(TxtAdePantado.Text)
 
-        ' The numeric values are turned into SQL text through the current culture's number
-        ' formatting.
-        sql = "UPDATE T_EMPLEADOS SET emp_bancuenta_id=" & bnacta_id & ",emp_nrocuenta='" & nrocta.Replace("'", "''") & "',emp_bancts_id=" & bnacts_id & ",emp_nrocts='" & nrocts.Replace("'", "''") & "',emp_sistPensionario='" & tipoSist.Replace("'", "''") & "',emp_afp_id=" & afp_id & ",emp_tpcomiafp_id=" & afptipocomi_id & ",emp_montocomiafp=" & montoAfp & ",emp_codigodocafp='" & codDocAfp.Replace("'", "''") & "',emp_sueldoPactado=" & sueldopactado & ",emp_sueldobasico=" & sueldobasico & ",emp_Movilidad=" & movilidad & ",emp_refrigerio=" & refrigerio & ",emp_produccion=" & produccion & ",emp_codntrabajo=" & condTrabajo & " Where emp_id=" & codigo
+        ' The numeric values are turned into SQL text with invariant number formatting, so "."
+        ' is always the decimal point.
+        Dim inv As System.Globalization.CultureInfo = System.Globalization.CultureInfo.InvariantCulture
+        sql = "UPDATE T_EMPLEADOS SET emp_bancuenta_id=" & bnacta_id & ",emp_nrocuenta='" & nrocta.Replace("'", "''") & "',emp_bancts_id=" & bnacts_id & ",emp_nrocts='" & nrocts.Replace("'", "''") & "',emp_sistPensionario='" & tipoSist.Replace("'", "''") & "',emp_afp_id=" & afp_id & ",emp_tpcomiafp_id=" & afptipocomi_id & ",emp_montocomiafp=" & montoAfp.ToString(inv) & ",emp_codigodocafp='" & codDocAfp.Replace("'", "''") & "',emp_sueldoPactado=" & sueldopactado.ToString(inv) & ",emp_sueldobasico=" & sueldobasico.ToString(inv) & ",emp_Movilidad=" & movilidad.ToString(inv) & ",emp_refrigerio=" & refrigerio.ToString(inv) & ",emp_produccion=" & produccion.ToString(inv) & ",emp_codntrabajo=" & condTrabajo.ToString(inv) & " Where emp_id=" & codigo
 
         ctrl.GuardarDatos(sql)
     End Sub

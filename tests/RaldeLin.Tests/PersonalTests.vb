@@ -381,6 +381,14 @@ Public Class PersonalTests
                      {"MontoComisionAfp", "SueldoBasico", "SueldoPactado", "movilidad", "refrigerio", "produccion", "condtrabajo"}.Select(Function(c) CDec(fila(c))))
         Releer(id)
         Assert.Equal(1500.5, Val(Leer(Function() Emp.txtSueldoBasico.Text)))
+        ' A cleared commission is refused with a message; the stored one stays.
+        Ejecutar(Sub()
+                     Emp.TabControl1.SelectedTab = Emp.TabPage5
+                     Emp.txtMontocomi.Text = ""
+                     Emp.btnguardarDP.PerformClick()
+                 End Sub)
+        Assert.Contains("El monto de comision no es valido", Mensajes)
+        Assert.Equal(1.55D, CDec(Escalar("select emp_montocomiafp from T_EMPLEADOS where emp_id=@p0", id)))
     End Sub
 
     <Fact>
