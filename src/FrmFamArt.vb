@@ -38,7 +38,7 @@ Public Class FrmFamArt
             cls.GuardarDatos("spFamilia_insert " & cad)
             TxtId.Text = id
         Else
-            id = CInt(TxtId.Text)
+            If Not Integer.TryParse(TxtId.Text, id) Then Exit Sub
             cad = CStr(id) & ",'" & fam & "'," & cla & ",'" & des & "'"
             cls.GuardarDatos("spFamilia_update " & cad)
         End If
@@ -60,6 +60,7 @@ Public Class FrmFamArt
     Private Sub BtnClase_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnClase.Click
         FrmClaseArticulos.ShowDialog()
         FrmClaseArticulos.Dispose()
+        cls.LlenarCBO(CboClasArticulo, "Select Clas_nombre From ClasesArt")
     End Sub
 
     Private Sub DataGridView1_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGridView1.SelectionChanged
