@@ -88,6 +88,10 @@ Public Class FrmGuiaDespacho
         ' This matches loc_tipoArea exactly 'Almacen', which is narrower than the Like 'Almacen%'
         ' filter used to fill the combo.
         centrocosto = cls.buscarid("select loc_id from Locales where loc_tipoArea='Almacen' And loc_nombre='" & Replace(cboAlmacen.Text, "'", "''") & "'")
+        If centrocosto = 0 Then
+            MsgBox("Por favor elija el Almacen para la salida de repuestos", vbCritical, "E R R O R")
+            Exit Sub
+        End If
         Emp_Id = centrocosto
         almacen = cboAlmacen.Text
         CargarArticulos()
@@ -177,8 +181,12 @@ Public Class FrmGuiaDespacho
         cad = "select area_id from Areastaller where area_nombre='" & Area1 & "'"
         area_id = cls.buscarCodigo(cad)
 
-        ' Txtart_id and txtcosto are converted strictly, so empty or non-numeric text throws here.
+        ' Txtart_id and txtcosto are converted strictly, so empty or non-numeric text is refused first.
         ' The quantity uses Val, which yields 0 instead.
+        If Not IsNumeric(Txtart_id.Text) Or Not IsNumeric(txtcosto.Text) Then
+            MsgBox("Seleccione el articulo", vbCritical, "E R R O R")
+            Exit Sub
+        End If
         art_id = Txtart_id.Text
         CanDes = Val(TxtCantidad.Text)
         costo = CDbl(txtcosto.Text)
@@ -396,6 +404,8 @@ Public Class FrmGuiaDespacho
         Dim inv_id As Long
 
         ' The grid source must expose a column named inv_id, or this lookup fails.
+        If DgvArticulos.CurrentCell Is Nothing Then Exit Sub
+        If DgvArticulos.Item("inv_id", DgvArticulos.CurrentCell.RowIndex).Value Is Nothing OrElse IsDBNull(DgvArticulos.Item("inv_id", DgvArticulos.CurrentCell.RowIndex).Value) Then Exit Sub
         inv_id = DgvArticulos.Item("inv_id", DgvArticulos.CurrentCell.RowIndex).Value
         cad = "DELETE inventario where inv_id=" & inv_id
         If MsgBox("Esta eliminando un item esta seguro de continuar?", vbQuestion + vbYesNo, "Eliminar Registro") = MsgBoxResult.Yes Then
@@ -431,6 +441,12 @@ Public Class FrmGuiaDespacho
         txtArticulo.AutoCompleteCustomSource = strarti
         ' This replaces the designer's Append mode with Suggest.
         txtArticulo.AutoCompleteMode = AutoCompleteMode.Suggest
+    End Sub
+
+    Private Sub cboAlmacen_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboAlmacen.SelectedIndexChanged
+        ' The articles offered, with their stock and cost, follow the warehouse chosen in the combo.
+        almacen = cboAlmacen.Text
+        CargarArticulos()
     End Sub
 
     Private Sub BtnCancelar_Click(sender As Object, e As EventArgs) Handles BtnCancelar.Click
