@@ -6,9 +6,10 @@ Public Class FrmHistoricoMantxBus
 
     Dim mess As Integer
     Private Sub cboMes_DropDown()
-        cad = "SELECT DATENAME(MONTH,Fecha) 'Mes' " &
-              "FROM V_HRKilometraje GROUP BY MONTH(FECHA),DATENAME(MONTH,Fecha)" & vbCrLf &
-              "ORDER BY MONTH(FECHA) ASC"
+        cad = "SELECT DATENAME(MONTH,DATEADD(MONTH,n,'20000101')) 'Mes' " &
+              "FROM (SELECT 0 n UNION ALL SELECT 1 UNION ALL SELECT 2 UNION ALL SELECT 3 UNION ALL SELECT 4 UNION ALL SELECT 5 " &
+              "UNION ALL SELECT 6 UNION ALL SELECT 7 UNION ALL SELECT 8 UNION ALL SELECT 9 UNION ALL SELECT 10 UNION ALL SELECT 11) M" & vbCrLf &
+              "ORDER BY n ASC"
         cls.LlenarCBO(cboMes, cad)
     End Sub
 
@@ -71,7 +72,7 @@ Public Class FrmHistoricoMantxBus
         If cboMes.FindStringExact(cboMes.Text) >= 0 And cboAño.FindStringExact(cboAño.Text) >= 0 Then
             año = Integer.Parse(cboAño.Text)
             ' The month number is the list position plus one, which matches the calendar month
-            ' only while V_HRKilometraje has rows for every month from January on.
+            ' because cboMes always lists all twelve months from January on.
             mess = Integer.Parse(cboMes.FindStringExact(cboMes.Text)) + 1
             completarMesesxKM(id_bus, año, mess)
 

@@ -277,6 +277,9 @@ Public Class MantenimientoTests
         Ejecutar("INSERT INTO RecorridoKm (rk_placa, rk_fecha, rk_km, rk_loc_id, rk_us_id) VALUES (@p0, @p1, 400, 5, 1)", u.Placa, New Date(Now.Year, 1, 10))
         Ejecutar("INSERT INTO RecorridoKm (rk_placa, rk_fecha, rk_km, rk_loc_id, rk_us_id) VALUES (@p0, @p1, 350, 5, 1)", u.Placa, New Date(Now.Year, 1, 11))
         Ejecutar("INSERT INTO RecorridoKm (rk_placa, rk_fecha, rk_km, rk_loc_id, rk_us_id) VALUES (@p0, @p1, 500, 5, 1)", u.Placa, New Date(Now.Year, 2, 11))
+        ' Last year: June and August only, so months before them have no kilometres.
+        Ejecutar("INSERT INTO RecorridoKm (rk_placa, rk_fecha, rk_km, rk_loc_id, rk_us_id) VALUES (@p0, @p1, 300, 5, 1)", u.Placa, New Date(Now.Year - 1, 6, 5))
+        Ejecutar("INSERT INTO RecorridoKm (rk_placa, rk_fecha, rk_km, rk_loc_id, rk_us_id) VALUES (@p0, @p1, 200, 5, 1)", u.Placa, New Date(Now.Year - 1, 8, 5))
         Dim hub = AbrirHub()
         Ejecutar(Sub()
                      Elegir(hub.DgvBuses, "Unidad", u.Nro)
@@ -293,6 +296,12 @@ Public Class MantenimientoTests
                      h.cboMes.Text = "Enero"
                  End Sub)
         Assert.Equal({"Febrero 500", "Enero 750"}, Leer(Function() h.DataGridViewKm.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value.ToString() & " " & CInt(r.Cells(2).Value)).ToArray()))
+        ' August of last year starts the list at August, whatever months the kilometres cover.
+        Ejecutar(Sub()
+                     h.cboAño.Text = CStr(Now.Year - 1)
+                     h.cboMes.Text = "Agosto"
+                 End Sub)
+        Assert.Equal({"Febrero 500", "Enero 750", "Agosto 200"}, Leer(Function() h.DataGridViewKm.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value.ToString() & " " & CInt(r.Cells(2).Value)).ToArray()))
         Ejecutar(Sub() h.Close())
         Assert.True(Leer(Function() hub.Enabled))
         Ejecutar(Sub() hub.Close())
