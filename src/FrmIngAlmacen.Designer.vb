@@ -352,6 +352,7 @@ Partial Class FrmIngAlmacen
         Me.BtnRendicion.TabIndex = 2
         Me.BtnRendicion.Text = "Confirmar Compra"
         Me.BtnRendicion.UseVisualStyleBackColor = True
+        Me.BtnRendicion.Visible = False
         '
         'BtnIngFacturacion
         '
