@@ -67,6 +67,7 @@ Public Class FrmIngAlmacen
     End Sub
 
     Private Sub BtnIngAlmacen_Click(sender As Object, e As EventArgs) Handles BtnIngAlmacen.Click
+        If DgvPedidos.CurrentCell Is Nothing Then Exit Sub
         If DgvPedidos("Estado", DgvPedidos.CurrentCell.RowIndex).Value = "REGISTRADO" Then
             MsgBox("ORDEN YA SE ENCUENTRA REGISTRADA", MsgBoxStyle.Information, "ADVERTENCIA")
             Exit Sub
@@ -75,6 +76,7 @@ Public Class FrmIngAlmacen
     End Sub
 
     Private Sub BtnIngFacturacion_Click(sender As Object, e As EventArgs) Handles BtnIngFacturacion.Click
+        If DgvPedidos.CurrentCell Is Nothing Then Exit Sub
         FrmIngFact.Show()
     End Sub
 

@@ -238,6 +238,25 @@ Public Class AlmacenTests
     End Sub
 
     <Fact>
+    Public Sub UnaBusquedaSinOrdenesNoAbreElIngreso()
+        IngresarAdmin()
+        Dim o = OrdenAutorizada("20123456789", Articulo(Nombre("ALM GRASA")), 2D, 1D)
+        Ejecutar(Sub()
+                     Principal.RecepcionComprasToolStripMenuItem.PerformClick()
+                     Dim f = RaldeLin.My.MyProject.Forms.FrmIngAlmacen
+                     f.TxtNPedido.Text = CStr(o.ped)
+                     f.BtnBusPedido.PerformClick()
+                     Assert.True(f.BtnIngAlmacen.Visible)
+                     f.TxtNPedido.Text = CStr(o.ped + 1000)
+                     f.BtnBusPedido.PerformClick()
+                     Assert.Equal(0, f.DgvPedidos.RowCount)
+                     f.BtnIngAlmacen.PerformClick()
+                 End Sub)
+        Assert.False(Leer(Function() Application.OpenForms.OfType(Of FrmIngGuia).Any()))
+        Cerrar(Of FrmIngAlmacen)()
+    End Sub
+
+    <Fact>
     Public Sub UnTallerSoloVeLasOrdenesDeSuSede()
         IngresarAdmin()
         Dim a1 As Integer = Articulo(Nombre("ALM SEDE"))
