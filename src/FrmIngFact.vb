@@ -33,7 +33,7 @@ Public Class FrmIngFact
         If TxtFactura.Text = "" Then Exit Sub
         Dim subtotal As Double = calculartotal()
         nroped = Val(LblPedido.Text)
-        cad = "UPDATE COMPRAS SET OC_factura='" & Replace(TxtFactura.Text, "'", "''") & "', OC_monto=" & subtotal & ", OC_estado='FACTURADO' where OC_id=" & nroped
+        cad = "UPDATE COMPRAS SET OC_factura='" & Replace(TxtFactura.Text, "'", "''") & "', OC_monto=" & subtotal.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", OC_estado='FACTURADO' where OC_id=" & nroped
         cls.actualizaDato(cad)
         regprovision()
         RegArticulo()
@@ -72,9 +72,11 @@ Public Class FrmIngFact
         For i = 0 To DgvDetPedidos.RowCount - 1
             ' Cell 4 is the inv_id column.
             numero = DgvDetPedidos.Rows(i).Cells(4).Value
+            ' A price cell left empty keeps the stored price.
+            If IsDBNull(DgvDetPedidos.Rows(i).Cells("Precio").Value) Then Continue For
             Precio_ = DgvDetPedidos.Rows(i).Cells("Precio").Value
 
-            cad = " UPDATE inventario SET inv_precio=" & Precio_ & "WHERE INV_ID=" & numero
+            cad = " UPDATE inventario SET inv_precio=" & Precio_.ToString(System.Globalization.CultureInfo.InvariantCulture) & " WHERE INV_ID=" & numero
             cls.actualizaDato(cad)
         Next
     End Sub
@@ -105,10 +107,11 @@ Public Class FrmIngFact
         If DgvDetPedidos.RowCount = 0 Then Exit Sub
         Dim precio As Double
         Dim cod As Long
-        precio = DgvDetPedidos("Precio", DgvDetPedidos.CurrentCell.RowIndex).Value
+        Dim valor As Object = DgvDetPedidos("Precio", DgvDetPedidos.CurrentCell.RowIndex).Value
+        If valor Is Nothing OrElse IsDBNull(valor) Then precio = 0 Else precio = valor
         cod = DgvDetPedidos("inv_id", DgvDetPedidos.CurrentCell.RowIndex).Value
         If precio > 0 Then
-            cad = "UPDATE INVENTARIO SET inv_precio=" & precio & " WHERE inv_id = " & cod
+            cad = "UPDATE INVENTARIO SET inv_precio=" & precio.ToString(System.Globalization.CultureInfo.InvariantCulture) & " WHERE inv_id = " & cod
             cls.GuardarDatos(cad)
             cargardgvdetpedido()
         Else

@@ -377,6 +377,14 @@ Public Class PagosTests
                          fac.DgvDetPedidos("Precio", r).Value = 12.5
                      End Sub)
             Assert.Equal(12.5D, CDec(Escalar("select inv_precio from Inventario where inv_id=8141")))
+            ' A cleared price cell is refused; the invoice is still confirmed and keeps that line's price.
+            Limpiar()
+            Ejecutar(Sub()
+                         Dim r = Fila(fac.DgvDetPedidos, "inv_id", 8142)
+                         fac.DgvDetPedidos.CurrentCell = fac.DgvDetPedidos("Precio", r)
+                         fac.DgvDetPedidos("Precio", r).Value = DBNull.Value
+                     End Sub)
+            Assert.Contains("Precio Incorrecto Verifique", Mensajes)
             Ejecutar(Sub()
                          fac.CboDocumento.SelectedItem = "Factura"
                          fac.TxtFactura.Text = "F001-8141"
@@ -386,6 +394,7 @@ Public Class PagosTests
             Assert.Equal("F001-8141", c("OC_factura"))
             Assert.Equal(40D, CDec(c("oc_monto")))
             Assert.Equal("FACTURADO", c("oc_estado"))
+            Assert.Equal(5D, CDec(Escalar("select inv_precio from Inventario where inv_id=8142")))
             Dim p = Consultar("select prov_tpdoc_id, prov_nrodoc from ProvisionPagos where prov_id=8141").Rows(0)
             Assert.Equal(1, CInt(p("prov_tpdoc_id")))
             Assert.Equal("F001-8141", p("prov_nrodoc"))
