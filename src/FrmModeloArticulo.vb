@@ -136,6 +136,7 @@ Public Class FrmModeloArticulo
             cls.actualizaDato(cad)
 
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Error")
 
         End Try
       
