@@ -36,9 +36,9 @@ Public Class FrmMovHerramientas
         cls.LlenarCBO(CboHerramientas, cad)
     End Sub
     Private Sub BtnRegistrar_Click(sender As System.Object, e As System.EventArgs) Handles BtnRegistrar.Click
-        ' Converting the Date to String uses the current culture's format, and that text is
+        ' The Date is converted to an unambiguous invariant text, and that text is
         ' inserted as-is into the procedure call.
-        Dim FechaEntrega As String = DtpFecEnt.Value
+        Dim FechaEntrega As String = DtpFecEnt.Value.ToString("yyyyMMdd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)
         Dim idRes As Integer = cls.buscarCodigo("Select emp_id From v_Empleados where Emp_Datos='" & Replace(CboResponsable.Text, "'", "''") & "'")
         Dim idSede As Integer = cls.buscarCodigo("Select loc_id From Locales where Loc_Nombre='" & Replace(CboSede.Text, "'", "''") & "' and  loc_TipoArea='Taller' and loc_estado ='Activo'   and loc_Vinculacion ='LOGISTICA'")
         Dim idHerra As Integer = cls.buscarCodigo("Select Top (1) art_id From V_ArticuloAlmacen where Articulo='" & Replace(CboHerramientas.Text, "'", "''") & "'")
@@ -90,12 +90,12 @@ Public Class FrmMovHerramientas
             cad = "select ID,Fecha,Cantidad,Herramienta,Sede,Nombres from V_movHerramientas"
             cls.LLenarGridview(DgvHerramientas, cad)
         Else
-            ' .Date zeroes the time, so the Date converts to a date-only string in the current
-            ' culture before " 00:00" and " 23:59" are appended to bound one day.
+            ' .Date zeroes the time, so the Date is written as invariant date-only text
+            ' before " 00:00" and " 23:59" are appended to bound one day.
             Dim FecBusq As Date = DtpFecEnt.Value.Date
             cad = "select ID,Fecha,Cantidad,Herramienta,Sede,Nombres from V_movHerramientas" _
-                & " where Fecha Between '" & FecBusq & " 00:00" _
-                & "' and '" & FecBusq & " 23:59'"
+                & " where Fecha Between '" & FecBusq.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & " 00:00" _
+                & "' and '" & FecBusq.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & " 23:59'"
             cls.LLenarGridview(DgvHerramientas, cad)
         End If
     End Sub
@@ -105,7 +105,7 @@ Public Class FrmMovHerramientas
     End Sub
 
     Private Sub BtnActualiza_Click(sender As Object, e As EventArgs) Handles BtnActualiza.Click
-        Dim FechaDev As String = DtpFecDev.Value
+        Dim FechaDev As String = DtpFecDev.Value.ToString("yyyyMMdd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)
         Dim CantDev As Integer = Val(TxtCantDev.Text)
         Dim Observa As String = TxtObserva.Text
         Dim id As Integer = Val(LblID.Text)
@@ -166,8 +166,8 @@ Public Class FrmMovHerramientas
         ChkVerTodos.Checked = False
         Dim FecBusq As Date = DtpFecEnt.Value.Date
         cad = "select ID,Fecha,Cantidad,Herramienta,Sede,Nombres from V_movHerramientas" _
-            & " where Fecha Between '" & FecBusq & " 00:00" _
-            & "' and '" & FecBusq & " 23:59'"
+            & " where Fecha Between '" & FecBusq.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & " 00:00" _
+            & "' and '" & FecBusq.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & " 23:59'"
         cls.LLenarGridview(DgvHerramientas, cad)
 
     End Sub
@@ -223,6 +223,8 @@ Public Class FrmMovHerramientas
             Me.Cursor = Cursors.Default
 
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            If xApp IsNot Nothing Then xApp.Quit()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error al exportar a Excel")
         End Try
 
