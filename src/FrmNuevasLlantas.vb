@@ -60,7 +60,7 @@ Public Class FrmNuevasLlantas
             ' for example 20240315.
             FechaModi = Format(DTFecha.Value, "yyyyMMdd")
             ' The brand name is matched with a case-sensitive collation.
-            Dim marca As Integer = cls.buscarDato("select Mar_id from Marcas where Mar_Nombre like '" & Replace(cboMarca.Text, "'", "''") & "' COLLATE SQL_Latin1_General_CP1_CS_AS")
+            Dim marca As Integer = cls.buscarDato("select Mar_id from Marcas where Mar_Nombre = '" & Replace(cboMarca.Text, "'", "''") & "' COLLATE SQL_Latin1_General_CP1_CS_AS")
             Dim Piso As Integer = cls.buscarDato("select piso_id from PisoLlanta where piso_nombre='" & Replace(cboPiso.Text, "'", "''") & "'")
             Dim Condi As Integer = cls.buscarDato("select condi_id from Condicionllanta where condi_nombre='" & Replace(cboCondicion.Text, "'", "''") & "'")
 
