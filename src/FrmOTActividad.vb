@@ -23,6 +23,7 @@ Public Class FrmOTActividad
 
 
     Private Sub DgvDatos_DoubleClick(sender As Object, e As EventArgs) Handles DgvDatos.DoubleClick
+        If DgvDatos.CurrentCell Is Nothing Then Exit Sub
         FrmOTdetalleAct.lblot.Text = lblot.Text
         FrmOTdetalleAct.Lblunidad.Text = lblunidad.Text
         FrmOTdetalleAct.Lblplaca.Text = Lblplaca.Text
