@@ -54,6 +54,7 @@ Public Class FrmOTRepuestos
             FrmGuiaDespacho.ShowDialog()
             FrmGuiaDespacho.Dispose()
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Information, "Error")
         End Try
     End Sub
 
