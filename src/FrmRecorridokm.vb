@@ -72,7 +72,7 @@ Public Class FrmRecorridokm
                 fecha = Format(selectfecha, "yyyyMMdd")
                 placa = row.Cells(1).Value
                 recorridokm = row.Cells(2).Value
-                m2 = "'" & Replace(placa, "'", "''") & "','" & fecha & "'," & recorridokm & "," & xloc_id & "," & xus_id
+                m2 = "'" & Replace(placa, "'", "''") & "','" & fecha & "'," & recorridokm.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & xloc_id & "," & xus_id
                 ' Rows are sent one at a time. If one fails, the rows before it have already been
                 ' sent.
                 cls.actualizaDato("spREcorridokm_Insert " & m2)
