@@ -52,6 +52,7 @@ Partial Public Class FrmRegPedidos
 
     Private Sub DgvCompras_SelectionChanged(sender As Object, e As EventArgs) Handles DgvCompras.SelectionChanged
         Dim xcod As Long
+        If DgvCompras.CurrentCell Is Nothing Then Exit Sub
         xcod = DgvCompras.Item(0, DgvCompras.CurrentCell.RowIndex).Value
         ' Returns a note only when the purchase is in state 'ANULADO OC'. This shows why it was
         ' cancelled.
@@ -118,7 +119,7 @@ Partial Public Class FrmRegPedidos
             xcan = dt(i)(1)
             ' Price and item are always sent as 0. Example: order 42, part 17, quantity 3 gives
             ' "42,17,0,3,0".
-            cad = xid & "," & xart & "," & xprec & "," & xcan & "," & xdtpitem
+            cad = xid & "," & xart & "," & xprec & "," & xcan.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & xdtpitem
             ' Level 1 users insert through the Solicita procedure. Every other level uses the
             ' plain insert.
             If xnivel = 1 Then
