@@ -46,7 +46,7 @@ Public Class FrmRegRepuestosOT
         Dim art_id As String = Val(lblArt_id.Text)
         Dim cantidad As Decimal
 
-        If Decimal.TryParse(txtCantidadArticulo.Text, cantidad) Then
+        If Decimal.TryParse(txtCantidadArticulo.Text, cantidad) AndAlso cantidad > 0 Then
         Else
             MessageBox.Show("Ingrese un número válido en Cantidad", "Error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             cantidad = 0
@@ -59,7 +59,7 @@ Public Class FrmRegRepuestosOT
         Else
             ' Positional arguments in the order order, part, area, employee, quantity; e.g.
             ' "12,7,3,5,2" for order 12, part 7, area 3, employee 5, quantity 2.
-            Dim qr As String = Ot_Id & "," & art_id & "," & Area_Id & "," & xemp_id & "," & cantidad
+            Dim qr As String = Ot_Id & "," & art_id & "," & Area_Id & "," & xemp_id & "," & cantidad.ToString(System.Globalization.CultureInfo.InvariantCulture)
             Dim db As New clsBd
             db.GuardarDatos("spSolRepuestos_insert " & qr)
             ' The form stays open after a save so more parts can be added.

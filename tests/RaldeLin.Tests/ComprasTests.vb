@@ -209,6 +209,14 @@ Public Class ComprasSolicitudesTests
                      r.btnRegArticulo.PerformClick()
                  End Sub)
         Assert.True(Leer(Function() r.Visible))           ' the dialog stays open for more parts
+        ' A quantity of 0 entered with Enter is refused.
+        Ejecutar(Sub()
+                     Evento(r.DgvArticulos, "OnDoubleClick", EventArgs.Empty)
+                     r.txtCantidadArticulo.Text = "0"
+                     Evento(r.txtCantidadArticulo, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                 End Sub)
+        Assert.Contains("Ingrese un número válido en Cantidad", Mensajes)
+        Assert.Equal(1, CInt(Escalar("select count(*) from OTSOLRPTOS where sol_ot_id=@p0", ot)))
         Cerrar(r)
         Dim fila = Consultar("select sol_art_id, sol_area_id, sol_emp_id, sol_cantidad, sol_estado from OTSOLRPTOS where sol_ot_id=@p0", ot).Rows(0)
         Assert.Equal({art, 3, emp}, {CInt(fila(0)), CInt(fila(1)), CInt(fila(2))})
