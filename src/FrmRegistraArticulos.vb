@@ -48,7 +48,7 @@ Public Class FrmRegistraArticulos
     Private Sub btnfamilia_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnfamilia.Click
         FrmFamArt.ShowDialog()
         FrmFamArt.Dispose()
-        ctrl.LlenarCBO(cbofamilia, "select fam_nombre from FamiliaArt Order by 1")
+        ctrl.LlenarCBO(cbofamilia, "select Distinct fam_nombre from FamiliaArt Order by 1")
     End Sub
 
     Private Sub btnmarca_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnmarca.Click
@@ -84,7 +84,7 @@ Public Class FrmRegistraArticulos
         kmven = Val(txtkmvcto.Text)
         stockMinimo = Val(txtstockmin.Text)
         stockActual = Val(txtstock.Text)
-        If detr = "" Then
+        If detr = "" OrElse cbofamilia.Text <> "SERVICIO" Then
             id_fam = ctrl.buscarCodigo("Select fam_id from FamiliaArt where fam_nombre='" & fam & "'")
         Else
             id_fam = ctrl.buscarCodigo("Select fam_id from FamiliaArt where fam_nombre='SERVICIO' and fam_tiposerv='" & detr & "'")
@@ -100,7 +100,7 @@ Public Class FrmRegistraArticulos
         id_sist = ctrl.buscarCodigo("Select sist_id From BusSistemas where sist_nombre='" & Replace(cboSistema.Text, "'", "''") & "'")
         aliasArt1 = Replace(txtAlias1.Text, "'", "''")
         aliasArt2 = Replace(txtAlias2.Text, "'", "''")
-        SQL = "'" & cod & "','" & nom & "'," & id_fam & "," & id_marca & "," & id_clase & "," & id_um & ",0," & stockMinimo & ",0," & id_estad & "," & fecven & "," & kmven & ",'" & estadoArt & "'," & id_sist & ",'" & aliasArt1 & "','" & aliasArt2 & "'"
+        SQL = "'" & cod & "','" & nom & "'," & id_fam & "," & id_marca & "," & id_clase & "," & id_um & ",0," & stockMinimo.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",0," & id_estad & "," & fecven & "," & kmven & ",'" & estadoArt & "'," & id_sist & ",'" & aliasArt1 & "','" & aliasArt2 & "'"
         If xnew Then
             art_id = ctrl.actualizaDato2("spArticulo_insert " & SQL)
             txtid.Text = Microsoft.VisualBasic.Right("00000000000" & art_id, 10)
@@ -111,7 +111,7 @@ Public Class FrmRegistraArticulos
             btnguardar.Enabled = False
         Else
             art_id = txtid.Text
-            SQL = art_id & ",'" & cod & "','" & nom & "'," & id_fam & "," & id_marca & "," & id_clase & "," & id_um & "," & stockMinimo & "," & id_estad & "," & fecven & "," & kmven & ",'" & estadoArt & "'," & id_sist & ",'" & aliasArt1 & "','" & aliasArt2 & "'"
+            SQL = art_id & ",'" & cod & "','" & nom & "'," & id_fam & "," & id_marca & "," & id_clase & "," & id_um & "," & stockMinimo.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & id_estad & "," & fecven & "," & kmven & ",'" & estadoArt & "'," & id_sist & ",'" & aliasArt1 & "','" & aliasArt2 & "'"
             ctrl.actualizaDato("spArticulo_update " & SQL)
             txtdato.Text = txtnombre.Text
         End If
@@ -302,7 +302,7 @@ Public Class FrmRegistraArticulos
             art_id = Val(txtid.Text)
             vers_id = Val(lblvers_id.Text)
             id_marca = ctrl.buscarid("Select mar_id From Marcas Where mar_nombre='" & Replace(cbomarca.Text, "'", "''") & "'")
-            Dim SQL As String = vers_id & "," & art_id & ",'" & nom & "'," & Cant & "," & id_marca
+            Dim SQL As String = vers_id & "," & art_id & ",'" & nom & "'," & Cant.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & id_marca
             ctrl.actualizaDato("spVersionArticulo_insert " & SQL)
             VerVersiones(art_id)
             Call btnnuevaversion_Click(sender, e)
@@ -332,6 +332,7 @@ Public Class FrmRegistraArticulos
         art_id = Val(txtid.Text)
         cantStcvk = Val(txtcantstock.Text)
         precioUnitario = Val(txtprecioUnit.Text)
+        If dgvSaldosArticulo.CurrentCell Is Nothing Then Exit Sub
         loc_id = dgvSaldosArticulo.Item(0, dgvSaldosArticulo.CurrentCell.RowIndex).Value
         Cstatus = dgvSaldosArticulo.Item(4, dgvSaldosArticulo.CurrentCell.RowIndex).Value
 
@@ -341,7 +342,7 @@ Public Class FrmRegistraArticulos
         End If
 
         If Cstatus.ToLower = "sinsaldo" Then
-            SQL = loc_id & "," & art_id & "," & cantStcvk & "," & precioUnitario
+            SQL = loc_id & "," & art_id & "," & cantStcvk.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & precioUnitario.ToString(System.Globalization.CultureInfo.InvariantCulture)
             ctrl.actualizaDato("spSaldoInicial " & SQL)
 
             SQL = "spSaldosxAlmacen_art " & Val(txtid.Text)

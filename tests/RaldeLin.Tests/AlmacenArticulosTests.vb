@@ -92,6 +92,33 @@ Public Class AlmacenArticulosTests
     End Sub
 
     <Fact>
+    Public Sub UnArticuloNuevoTomaSuFamiliaAunqueAntesSeVieraUnServicio()
+        IngresarAdmin()
+        Dim fam As Integer = CInt(Escalar("SELECT MAX(fam_id) + 1 FROM FamiliaArt"))
+        Programa.Ejecutar("INSERT INTO FamiliaArt (fam_id, fam_nombre, fam_clas_id, fam_destino, fam_tiposerv, fam_monto, fam_porcentaje) VALUES (@p0, 'SERVICIO', 1, 'RD', @p1, 0, 0)", fam, Nombre("MANO OBRA"))
+        Dim servicio As String = Nombre("ALM SERVICIO")
+        Dim s As Integer = Articulo(servicio, 10D, fam)
+        Dim nom As String = Nombre("ALM PERNO")
+        Dim f = Articulos()
+        Ejecutar(Sub()
+                     f.txtdato.Text = servicio
+                     Elegir(f.DataGridView1, "art_id", s)
+                     Assert.Equal("SERVICIO", f.cbofamilia.Text)
+                     f.btnnuevo.PerformClick()
+                     f.txtcodigo.Text = "K" & nom.Replace(" ", "").Substring(10)
+                     f.txtnombre.Text = nom
+                     f.cbofamilia.Text = "Repuestos"
+                     f.cbounidadmed.Text = "UND"
+                     f.btnguardar.PerformClick()
+                 End Sub)
+        Assert.Equal(1, CInt(Escalar("SELECT art_fam_id FROM Articulos WHERE art_nombre=@p0", nom)))
+        Cerrar(Of FrmRegistraArticulos)()
+        ' Other tests add a 'Servicio' family only where none exists, so this one goes again.
+        Programa.Ejecutar("DELETE FROM Articulos WHERE art_id=@p0", s)
+        Programa.Ejecutar("DELETE FROM FamiliaArt WHERE fam_id=@p0", fam)
+    End Sub
+
+    <Fact>
     Public Sub LasVersionesYElSaldoInicialDeUnArticulo()
         IngresarAdmin()
         Dim nom As String = Nombre("ALM DISCO")
