@@ -7,8 +7,7 @@ Public Class FrmRegistroKM
     Dim cad As String
     Dim busid As Integer
     ''' <summary>
-    ''' Set only when a plate is committed in column 0, and read when a reading is committed in
-    ''' column 1.
+    ''' Set only when a plate is committed in column 0, and shown in column 4 of that row.
     ''' </summary>
     Dim kmanterior As Double
     Private WithEvents cellTextBox As System.Windows.Forms.DataGridViewTextBoxEditingControl
@@ -61,6 +60,7 @@ Public Class FrmRegistroKM
                 cad = "Select mAX(ckm_km) from ControlKM where ckm_bus_id=" & busid
                 kmanterior = cls.buscarDato(cad)
                 DgvRegKM.Item(4, rowIndex).Value = kmanterior
+                DgvRegKM.Rows(rowIndex).Tag = busid
             End If
 
             If colIndex = 1 Then
@@ -69,9 +69,11 @@ Public Class FrmRegistroKM
 
                 Dim kmactual As Double = DgvRegKM.Item(1, rowIndex).Value
                 ' Strictly greater, so a reading equal to the previous one is refused as well.
-                ' kmanterior comes from the plate last entered in column 0 of any row, so the
-                ' plate must be entered before the reading.
-                If kmactual > kmanterior Then
+                ' The previous reading comes from column 4 of the same row, so the plate must be
+                ' entered before the reading.
+                If kmactual > CDbl(DgvRegKM.Item(4, rowIndex).Value) Then
+                    ' The reading is saved for the bus of this row's plate.
+                    busid = DgvRegKM.Rows(rowIndex).Tag
                     ' Converting a midnight Date to String gives only the date part, so the time
                     ' bounds can be appended to it.
                     Dim fecreg As String = DptFecReg.Value.Date
@@ -79,7 +81,7 @@ Public Class FrmRegistroKM
                     ' AM/PM.
                     Dim str As String = DptFecReg.Value.Date & Format(DateTime.Now, " hh:mm:ss tt")
                     'Guarda registro de Kilometraje del Control de Vehiculos
-                    cls.GuardarDatos("sp_KmInsert " & busid & ",'" & str & "'," & kmactual & "," & xus_id)
+                    cls.GuardarDatos("sp_KmInsert " & busid & ",'" & str & "'," & kmactual.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & xus_id)
                     ' The side list holds only the current user's records for the chosen day.
                     cad = "Select ckm_id,Placa,Medida from V_ControlKM where Fecha  Between '" & fecreg & " 00:00:00' and '" & fecreg & " 23:59:59' and usid=" & xus_id
                     cls.LLenarGridview(DgvRegistados, cad)
@@ -125,7 +127,7 @@ Public Class FrmRegistroKM
     Private Sub LstSede_Click(sender As Object, e As EventArgs) Handles LstSede.Click
         Dim rowIndex = DgvRegKM.CurrentRow.Index
         Dim colIndex = DgvRegKM.CurrentCell.ColumnIndex
-        If colIndex = 2 Then
+        If colIndex = 2 AndAlso LstSede.SelectedItem IsNot Nothing Then
             DgvRegKM.Item(2, rowIndex).Value = LstSede.SelectedItem.ToString
         End If
         LstSede.Location = New Point(12, 495)
@@ -137,7 +139,7 @@ Public Class FrmRegistroKM
         Dim str As String
         Dim str2 As Integer
         Dim fecreg As String = DptFecReg.Value.Date
-        If colIndex = 3 Then
+        If colIndex = 3 AndAlso LstCcosto.SelectedItem IsNot Nothing Then
             DgvRegKM.Item(3, rowIndex).Value = LstCcosto.SelectedItem.ToString
             str = DgvRegKM.Item(3, rowIndex).Value
             cad = "select ccclicorp_id from V_CcostoClicorp where clicorp_nombre='" & Replace(str, "'", "''") & "'"
@@ -162,9 +164,8 @@ Public Class FrmRegistroKM
 
     End Sub
     Private Sub cellTextBox_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cellTextBox.KeyPress
-        ' KeyPress fires before the typed character reaches the text box, so the search uses the
-        ' text without the latest key.
-        muestraplaca()
+        ' KeyPress fires before the typed character reaches the text box, so the search runs in
+        ' KeyUp, once the text includes the latest key.
     End Sub
 
     Sub muestraplaca()
@@ -177,7 +178,7 @@ Public Class FrmRegistroKM
         End If
     End Sub
     Private Sub cellTextBox_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cellTextBox.KeyUp
-
+        muestraplaca()
     End Sub
     Private Sub DataGridView1_EditingControlShowing(sender As System.Object, e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles DgvRegKM.EditingControlShowing
         ' Reassigning a WithEvents field moves the KeyDown, KeyPress and KeyUp handlers to the new
@@ -191,7 +192,7 @@ Public Class FrmRegistroKM
     Private Sub LstPlaca_Click(sender As Object, e As EventArgs) Handles LstPlaca.Click
         Dim rowIndex = DgvRegKM.CurrentRow.Index
         Dim colIndex = DgvRegKM.CurrentCell.ColumnIndex
-        If colIndex = 0 Then
+        If colIndex = 0 AndAlso LstPlaca.SelectedItem IsNot Nothing Then
             DgvRegKM.Item(0, rowIndex).Value = LstPlaca.SelectedItem.ToString
         End If
     End Sub
@@ -249,6 +250,7 @@ Public Class FrmRegistroKM
             xlApp = Nothing
             Me.Cursor = Cursors.Default
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
             MsgBox(ex.Message, 16, "Error al exportar a Excel")
         End Try
     End Sub
@@ -293,7 +295,7 @@ Public Class FrmRegistroKM
         Dim id As Integer = Val(Lblidckm.Text)
         Dim km As Double = Val(TxtKMActual.Text)
         ' This correction does not apply the not-lower check used on entry.
-        cad = "UPDATE CONTROLKM SET CKM_KM=" & km & " WHERE CKM_ID=" & id
+        cad = "UPDATE CONTROLKM SET CKM_KM=" & km.ToString(System.Globalization.CultureInfo.InvariantCulture) & " WHERE CKM_ID=" & id
         cls.actualizaDato(cad)
 
         'Actualiza DGV

@@ -556,6 +556,24 @@ Public Class FlotaTests
     End Sub
 
     <Fact>
+    Public Sub UnaLecturaSeComparaYGuardaConLaPlacaDeSuFila()
+        Dim placa As String = BusConLecturas()
+        Dim otra As String = Codigo("PO")
+        Dim bus As Integer = CInt(Escalar("SELECT bus_id FROM T_Buses WHERE bus_placa=@p0", placa))
+        Ejecutar("INSERT INTO CONTROLKM (ckm_bus_id, ckm_fecha, ckm_km, ckm_us_id) VALUES (@p0, @p1, 5000, 1)", NuevoBus(Codigo("FO"), otra), Date.Today.AddDays(-1))
+        Dim f As FrmRegistroKM = AbrirRegistroKM()
+        Ejecutar(Sub()
+                     Teclear(f.DgvRegKM, 0, 0, placa)
+                     Teclear(f.DgvRegKM, 1, 0, otra)
+                     Teclear(f.DgvRegKM, 0, 1, "1400")
+                 End Sub)
+        Assert.Empty(Mensajes)
+        Assert.Equal(1400, CInt(Escalar("SELECT MAX(ckm_km) FROM CONTROLKM WHERE ckm_bus_id=@p0", bus)))
+        Assert.Equal(1, CInt(Escalar("SELECT COUNT(*) FROM V_ControlKM WHERE Placa=@p0", otra)))
+        Cerrar(f)
+    End Sub
+
+    <Fact>
     Public Sub ElegirSedeYClienteAsignaElCentroDeCostoALaUnidad()
         Dim placa As String = Codigo("PS")
         Dim bus As Integer = NuevoBus(Codigo("FS"), placa)
