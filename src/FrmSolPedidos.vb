@@ -94,7 +94,7 @@ Public Class FrmSolPedidos
             End If
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -117,7 +117,7 @@ Public Class FrmSolPedidos
             End If
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -322,6 +322,7 @@ Public Class FrmSolPedidos
             If empid = 0 Then
                 MsgBox("Empleado no Autorizado o Clave incorrecta")
                 TXTCODIGO.Focus()
+                Exit Sub
             Else
                 sql = "Select emp_datos From V_Empleado Where emp_id=" & empid
                 tabactividades.Parent = TabControl1
@@ -410,6 +411,8 @@ Public Class FrmSolPedidos
         Else
             btncerrar.Text = "Cerrar"
             TXTCODIGO.Text = ""
+            lblsolicitante.Text = ""
+            tabactividades.Parent = Nothing
 
             TabControl1.SelectedIndex = 0
 

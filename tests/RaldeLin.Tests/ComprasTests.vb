@@ -234,6 +234,10 @@ Public Class ComprasSolicitudesTests
         Respuestas.Enqueue(DialogResult.Yes)
         Ejecutar(Sub() f.btnQuitarRepuesto.PerformClick())
         Assert.Equal("VALIDADO/PREPEDIDO", EstadoSol(validada))
+
+        ' "Cerrar Sesión" hides the OT tab again, so the next user must enter a key.
+        Ejecutar(Sub() f.btncerrar.PerformClick())
+        Assert.False(Leer(Function() f.TabControl1.TabPages.Contains(f.tabactividades)))
         Cerrar(f)
     End Sub
 
