@@ -51,7 +51,7 @@ Public Class FrmautorizarPedido
             End If
             lblUnidad.Text = DataGridView1.Item("Unidad", DataGridView1.CurrentCell.RowIndex).Value
             ctrl.LLenarGridview(DgvDatos, con)
-            If DataGridView1.Rows.Count < 0 Then
+            If DgvDatos.Rows.Count < 1 Then
                 MsgBox("No hay registros que procesar", vbInformation)
                 Exit Sub
             End If
