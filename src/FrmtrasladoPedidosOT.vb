@@ -66,6 +66,7 @@ Public Class FrmtrasladoPedidosOT
                 MsgBox("Se hizo el cambio de OT a los pedidos", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "INFORMACION")
             End If
         Catch ex As Exception
+            MsgBox("No se pudo completar el cambio de OT de los pedidos: " & ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "ERROR")
 
         End Try
     End Sub
