@@ -12,8 +12,10 @@ Partial Public Class MDIPrincipal
                 ' again once the new result is bound.
                 vFila = DgvOts.CurrentRow.Index
                 vBd.LLenarGridview(DgvOts, cad)
-                DgvOts.Rows(vFila).Selected = True
-                DgvOts.CurrentCell = DgvOts.Rows(vFila).Cells(0)
+                If vFila < DgvOts.Rows.Count Then
+                    DgvOts.Rows(vFila).Selected = True
+                    DgvOts.CurrentCell = DgvOts.Rows(vFila).Cells(0)
+                End If
             Else
                 vBd.LLenarGridview(DgvOts, cad)
             End If
@@ -150,7 +152,7 @@ Partial Public Class MDIPrincipal
                 Try
                     Dim frm As New FrmGeneraOT(mot) : frm.ShowDialog()
                 Catch ex As Exception
-
+                    MsgBox(ex.Message, MsgBoxStyle.Critical, "Error al abrir la Orden de Trabajo")
                 End Try
 
             End If
@@ -180,6 +182,8 @@ Partial Public Class MDIPrincipal
         FrmGuiaTraslado.Show()
     End Sub
     Private Sub RecepcionComprasToolStripMenuItem_Click_1(sender As Object, e As EventArgs) Handles RecepcionComprasToolStripMenuItem.Click
+        FrmIngAlmacen.BtnIngAlmacen.Visible = True
+        FrmIngAlmacen.BtnIngFacturacion.Visible = False
         FrmIngAlmacen.Show()
     End Sub
     Private Sub mnuconsultaope_Click(sender As Object, e As EventArgs) Handles mnuconsultaope.Click
@@ -540,6 +544,11 @@ Partial Public Class MDIPrincipal
 
             Me.Cursor = Cursors.Default
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            If xlib_app IsNot Nothing AndAlso Not xlib_app.Visible Then
+                xlib_app.DisplayAlerts = False
+                xlib_app.Quit()
+            End If
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error al exportar a Excel")
         End Try
     End Sub
