@@ -20,13 +20,15 @@ Public Class Prueba
             Dim mcad As Integer
             Dim p As Long
             If DgvOts.Rows.Count > 0 Then
-                ' Row position is kept across the refill and reselected afterwards; if the new
-                ' result has fewer rows, Rows(p) throws.
+                ' Row position is kept across the refill and reselected afterwards when the new
+                ' result still has that row.
                 p = DgvOts.CurrentRow.Index
                 cls.LLenarGridview(DgvOts, cad)
                 'selecciona la fila anterior
-                DgvOts.Rows(p).Selected = True
-                DgvOts.CurrentCell = DgvOts.Rows(p).Cells(0)
+                If p < DgvOts.Rows.Count Then
+                    DgvOts.Rows(p).Selected = True
+                    DgvOts.CurrentCell = DgvOts.Rows(p).Cells(0)
+                End If
             Else
                 cls.LLenarGridview(DgvOts, cad)
             End If
@@ -35,6 +37,7 @@ Public Class Prueba
             mcad = Val(cls.buscarDato(cad))
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
