@@ -222,7 +222,7 @@ Public Class clsBd
             Xus = dt.Rows(0).Item(1)
             xloc_id = dt.Rows(0).Item(3)
             xlocal = dt.Rows(0).Item(4)
-            xcopera = dt(0).Item(5)
+            xcopera = dt.Rows(0).Item(5)
             xnivel = dt.Rows(0).Item(6)
             xnivel2 = dt.Rows(0).Item(7)
             emp_id = dt.Rows(0).Item(8)
@@ -270,6 +270,8 @@ Public Class clsBd
 
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            conexion.Close()
         End Try
 
     End Sub
@@ -280,13 +282,17 @@ Public Class clsBd
         End If
         Dim cmd As SqlCommand
         cmd = New SqlCommand(sql, con)
-        cmd.ExecuteNonQuery()
-        con.Close()
+        Try
+            cmd.ExecuteNonQuery()
+        Finally
+            con.Close()
+        End Try
     End Sub
     Public Function actualizaQueryProcedure(sql As String) As Boolean
         Dim res = False
+        Dim conexion As SqlConnection = Nothing
         Try
-            Dim conexion As New SqlConnection(cadserver)
+            conexion = New SqlConnection(cadserver)
             If conexion.State = System.Data.ConnectionState.Closed Then conexion.Open()
             Dim cmd As New SqlCommand(sql, conexion)
             If cmd.ExecuteNonQuery() > 0 Then
@@ -295,14 +301,16 @@ Public Class clsBd
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         Finally
+            If conexion IsNot Nothing Then conexion.Close()
             Cn.Close()
         End Try
         Return res
     End Function
     Public Function actualizaQuery(sql As String) As Boolean
         Dim res = False
+        Dim conexion As SqlConnection = Nothing
         Try
-            Dim conexion As New SqlConnection(cadserver)
+            conexion = New SqlConnection(cadserver)
             If conexion.State = System.Data.ConnectionState.Closed Then conexion.Open()
             Dim cmd As New SqlCommand(sql, conexion)
             If cmd.ExecuteNonQuery() > 0 Then
@@ -311,6 +319,7 @@ Public Class clsBd
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         Finally
+            If conexion IsNot Nothing Then conexion.Close()
             Cn.Close()
         End Try
         Return res
@@ -443,7 +452,7 @@ Public Class clsBd
         da.Fill(dt)
 
         If dt.Rows.Count > 0 Then
-            buscarDato = CStr(0) + dt.Rows(0).Item(0).ToString
+            buscarDato = If(dt.Rows(0).Item(0).ToString.Trim = "", 0, CDbl(dt.Rows(0).Item(0).ToString))
         Else
             buscarDato = 0
         End If
