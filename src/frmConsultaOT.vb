@@ -60,8 +60,9 @@ Public Class FrmConsultaOT
     End Sub
 
     Private Sub btnReporte_Click(sender As Object, e As EventArgs) Handles btnReporte.Click
+        Dim excelApp As Microsoft.Office.Interop.Excel.Application = Nothing
         Try
-            Dim excelApp As New Microsoft.Office.Interop.Excel.Application()
+            excelApp = New Microsoft.Office.Interop.Excel.Application()
             Dim workbook As Microsoft.Office.Interop.Excel.Workbook = excelApp.Workbooks.Add
             Dim hoja As Microsoft.Office.Interop.Excel.Worksheet = CType(workbook.Sheets(1), Microsoft.Office.Interop.Excel.Worksheet)
 
@@ -74,6 +75,10 @@ Public Class FrmConsultaOT
             excelApp.Visible = True
 
         Catch ex As Exception
+            If excelApp IsNot Nothing AndAlso Not excelApp.Visible Then
+                excelApp.DisplayAlerts = False
+                excelApp.Quit()
+            End If
             MessageBox.Show("Error al exportar: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
