@@ -1,6 +1,9 @@
 Public Class frmconsultaUnidad
     Dim Ctrl As New clsBd
     Private Sub btnMenu_Click(sender As Object, e As EventArgs) Handles btnMenu.Click
+        While grupoFiltro.Controls.Count > 0
+            grupoFiltro.Controls(0).Dispose()
+        End While
         grupoFiltro.Controls.Clear()
         ' The caption holds the menu state. Height 62 leaves only the menu button showing above
         ' the filter group.
