@@ -221,10 +221,7 @@ Partial Public Class FrmConsultaOC
             Me.Cursor = Cursors.Default
         Catch ex As Exception
             Me.Cursor = Cursors.Default
-            If libro IsNot Nothing Then
-                libro.DisplayAlerts = False
-                libro.Quit()
-            End If
+            CerrarExcelOculto(libro)
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error al exportar a Excel")
         End Try
     End Sub

@@ -76,11 +76,7 @@ Public Class FrmConsultaOCDetalles
             Me.Cursor = Cursors.Default
         Catch ex As Exception
             Me.Cursor = Cursors.Default
-            If xlApp IsNot Nothing Then
-                xlApp.DisplayAlerts = False
-                xlApp.Quit()
-                xlApp = Nothing
-            End If
+            CerrarExcelOculto(xlApp)
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error al exportar a Excel")
         End Try
 

@@ -195,10 +195,7 @@ Public Class FrmConsultaOTS
             Me.Cursor = Cursors.Default
         Catch ex As Exception
             Me.Cursor = Cursors.Default
-            If ApExcel IsNot Nothing AndAlso Not ApExcel.Visible Then
-                ApExcel.DisplayAlerts = False
-                ApExcel.Quit()
-            End If
+            CerrarExcelOculto(ApExcel)
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error al exportar a Excel")
         End Try
 

@@ -205,10 +205,7 @@ and Fecha<='" & fecha2 & "' order by fecha"
 
         Catch Ex As Exception
             Me.Cursor = Cursors.Default
-            If objExcel IsNot Nothing Then
-                objExcel.DisplayAlerts = False
-                objExcel.Quit()
-            End If
+            CerrarExcelOculto(objExcel)
             MsgBox(Ex.Message, MsgBoxStyle.Critical, "Error al exportar a Excel")
         End Try
     End Sub

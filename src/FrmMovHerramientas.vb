@@ -224,7 +224,7 @@ Public Class FrmMovHerramientas
 
         Catch ex As Exception
             Me.Cursor = Cursors.Default
-            If xApp IsNot Nothing Then xApp.Quit()
+            CerrarExcelOculto(xApp)
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error al exportar a Excel")
         End Try
 

@@ -545,10 +545,7 @@ Partial Public Class MDIPrincipal
             Me.Cursor = Cursors.Default
         Catch ex As Exception
             Me.Cursor = Cursors.Default
-            If xlib_app IsNot Nothing AndAlso Not xlib_app.Visible Then
-                xlib_app.DisplayAlerts = False
-                xlib_app.Quit()
-            End If
+            CerrarExcelOculto(xlib_app)
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error al exportar a Excel")
         End Try
     End Sub

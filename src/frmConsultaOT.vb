@@ -75,10 +75,7 @@ Public Class FrmConsultaOT
             excelApp.Visible = True
 
         Catch ex As Exception
-            If excelApp IsNot Nothing AndAlso Not excelApp.Visible Then
-                excelApp.DisplayAlerts = False
-                excelApp.Quit()
-            End If
+            CerrarExcelOculto(excelApp)
             MessageBox.Show("Error al exportar: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub

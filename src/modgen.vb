@@ -19,6 +19,15 @@ Module modgen
     Public xprinter1 As String
     Public registrosGrilla As Integer
 
+    ''' <summary>After a failed export: ends the Excel it had started while still hidden, without asking to save;
+    ''' one already shown to the user stays open.</summary>
+    Public Sub CerrarExcelOculto(app As Excel.Application)
+        If app IsNot Nothing AndAlso Not app.Visible Then
+            app.DisplayAlerts = False
+            app.Quit()
+        End If
+    End Sub
+
     ''' <summary>Amount in Spanish words, e.g. 1475.59 → "mil cuatrocientos setenta y cinco con 59/100".</summary>
     Public Function Letras(monto As Double) As String
         Dim entero As Long = Int(Math.Round(monto, 2))
