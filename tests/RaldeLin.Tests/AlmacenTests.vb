@@ -293,6 +293,16 @@ Public Class AlmacenTests
         Abrir(Sub() Principal.BtnRepuestos.PerformClick(), Function() Visible(Of FrmOTRepuestos)() IsNot Nothing)
     End Sub
 
+    ''' <summary>Opens the OT's spare-parts list and double-clicks one of its slips.</summary>
+    Private Sub AbrirGuia(ot As Integer, slip As Integer)
+        AbrirRepuestos(ot)
+        Abrir(Sub()
+                  Dim f = Visible(Of FrmOTRepuestos)()
+                  Elegir(f.DgvGuias, "OtArtId", slip)
+                  DobleClic(f.DgvGuias)
+              End Sub, Function() Visible(Of FrmGuiaDespacho)() IsNot Nothing)
+    End Sub
+
     <Fact>
     Public Sub LaGuiaDeUnaOTDescuentaElStockYUnaLineaSeQuita()
         IngresarAdmin()
@@ -381,12 +391,7 @@ Public Class AlmacenTests
         Saldo(a, 8, 10D, 6D)
         Dim sol As Integer = Solicitud(o, a, 3, 2D)
         Dim slip As Integer = CInt(Escalar("spOtArticulospeed_insert 0, @p0, @p1, 8, 1, 1, 'reabierta'", Now.Date, o))
-        AbrirRepuestos(o)
-        Abrir(Sub()
-                  Dim f = Visible(Of FrmOTRepuestos)()
-                  Elegir(f.DgvGuias, "OtArtId", slip)
-                  DobleClic(f.DgvGuias)
-              End Sub, Function() Visible(Of FrmGuiaDespacho)() IsNot Nothing)
+        AbrirGuia(o, slip)
         Ejecutar(Sub()
                      Dim g = Visible(Of FrmGuiaDespacho)()
                      Assert.Equal(CStr(slip), g.lblid.Text)
@@ -429,12 +434,7 @@ Public Class AlmacenTests
         Saldo(a, 8, 10D, 5D)
         Saldo(a, 30, 4D, 9D)
         Dim slip As Integer = CInt(Escalar("spOtArticulospeed_insert 0, @p0, @p1, 8, 1, 1, 'otro almacen'", Now.Date, o))
-        AbrirRepuestos(o)
-        Abrir(Sub()
-                  Dim f = Visible(Of FrmOTRepuestos)()
-                  Elegir(f.DgvGuias, "OtArtId", slip)
-                  DobleClic(f.DgvGuias)
-              End Sub, Function() Visible(Of FrmGuiaDespacho)() IsNot Nothing)
+        AbrirGuia(o, slip)
         Limpiar()
         Ejecutar(Sub()
                      Dim g = Visible(Of FrmGuiaDespacho)()
