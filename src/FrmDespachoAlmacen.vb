@@ -453,8 +453,8 @@ Public Class FrmDespachoAlmacen
 
     End Sub
 
-    Private Sub txtCantidad_TextChanged(sender As Object, e As EventArgs) Handles txtCantidad.TextChanged
-        Dim solicitado As String = LblcantSol.Text
+    Private Sub txtCantidad_TextChanged(sender As Object, e As EventArgs) Handles txtCantidad.TextChanged, lblpendienteAnt.TextChanged
+        Dim solicitado As String = lblpendienteAnt.Text
         Dim aEntregar As String = txtCantidad.Text
         Dim valSolicitado As Decimal
         Dim valEntregar As Decimal

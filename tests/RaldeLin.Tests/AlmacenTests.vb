@@ -558,6 +558,23 @@ Public Class AlmacenTests
         Assert.True(Leer(Function() Visible(Of FrmRepuestoEntregado).DataGridView1.Rows.Cast(Of DataGridViewRow).Any(Function(r) CStr(r.Cells("Repuestos").Value) = nom AndAlso CInt(r.Cells("otart_id").Value) = doc)))
         Cerrar(Of FrmRepuestoEntregado)()
         Cerrar(Of FrmDespachoAlmacen)()
+
+        ' The pending unit, delivered later as offered, completes the request.
+        f = Despacho()
+        PedirRepuesto(f, b, o)
+        Assert.Equal("1", Leer(Function() f.txtCantidad.Text))
+        Ejecutar(Sub()
+                     f.btnEnviar.PerformClick()
+                     f.cboResponsableEntrega.SelectedItem = tecnico
+                     f.cboAlmacen.SelectedValue = 8
+                     f.btnEntrega.PerformClick()
+                 End Sub)
+        s = Consultar("SELECT sol_cantidad_entregada, sol_estado, sol_estadocompra FROM OTSOLRPTOS WHERE sol_id=@p0", sol).Rows(0)
+        Assert.Equal(4D, CDec(s("sol_cantidad_entregada")))
+        Assert.Equal("ENTREGADO", s("sol_estado"))
+        Assert.Equal("Atendido d/Stock", s("sol_estadocompra"))
+        Assert.Equal(6D, Stock(a, 8))
+        Cerrar(Of FrmDespachoAlmacen)()
     End Sub
 
     <Fact>
