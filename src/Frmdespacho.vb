@@ -77,7 +77,7 @@ Public Class Frmdespacho
             TipoInv = 2 ' Salidas 
             grupoSolicitante = grupo_id
             cantidad = Val(txtcantidad.Text)
-            cad = "Select Loc_id from Locales where loc_tipoArea='Almacen' and  Loc_Nombre='" & cboAlmacen.Text.Replace("'", "''") & "'"
+            cad = "Select Loc_id from Locales where loc_tipoArea like 'Almacen%' and  Loc_Nombre='" & cboAlmacen.Text.Replace("'", "''") & "'"
             Almacen = CTRL.buscarDato(cad)
 
             A = txtArticulo.Text
@@ -104,7 +104,7 @@ Public Class Frmdespacho
             End If
             ' The values are passed by position, so their order must match the parameter order of
             ' spInventario_insert.
-            cad = Almacen & "," & Tipomov & ",'" & fecha & "'," & TipoInv & "," & InvLote & "," & cantidad & "," & precio & "," & grupoSolicitante & "," & Compromiso & ",'S','" & Kilometraje & "'," & xus_id & ",'" & Serie.Replace("'", "''") & "'"
+            cad = Almacen & "," & Tipomov & ",'" & fecha & "'," & TipoInv & "," & InvLote & "," & Str(cantidad) & "," & Str(precio) & "," & grupoSolicitante & "," & Compromiso & ",'S','" & Kilometraje & "'," & xus_id & ",'" & Serie.Replace("'", "''") & "'"
             CTRL.actualizaDato("spInventario_insert " & cad)
 
 
@@ -139,7 +139,7 @@ Public Class Frmdespacho
                 ' previous value.
                 InvLote = Partes(1).ToString
 
-                cad = "Select Loc_id from Locales where loc_tipoArea='Almacen' and  Loc_Nombre='" & cboAlmacen.Text.Replace("'", "''") & "'"
+                cad = "Select Loc_id from Locales where loc_tipoArea like 'Almacen%' and  Loc_Nombre='" & cboAlmacen.Text.Replace("'", "''") & "'"
                 Almacen = CTRL.buscarDato(cad)
                 cad = "Select sald_precio from SaldoArticulo Where sald_alm_id=" & Almacen & " and sald_art_id=" & InvLote
                 precio = CTRL.buscarDato(cad)

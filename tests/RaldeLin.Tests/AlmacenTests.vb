@@ -622,6 +622,11 @@ Public Class AlmacenTests
         Dim nom As String = Nombre("ALM FOCO")
         Dim a As Integer = Articulo(nom)
         Saldo(a, 8, 6D, 4D)
+        ' A warehouse whose area type only starts with "Almacen", as the warehouse list allows.
+        Dim alm As Integer = CInt(Escalar("SELECT MAX(loc_id) + 1 FROM Locales"))
+        Dim nomAlm As String = Nombre("Almacen-Taller")
+        Programa.Ejecutar("INSERT INTO Locales (loc_id, loc_nombre, loc_TipoArea) VALUES (@p0, @p1, 'Almacen Taller')", alm, nomAlm)
+        Saldo(a, alm, 5D, 3D)
         Dim f = Despacho()
         Abrir(Sub() f.btnInsumos.PerformClick(), Function() Visible(Of Frmdespacho)() IsNot Nothing)
         Limpiar()
@@ -656,6 +661,29 @@ Public Class AlmacenTests
                      d.BtnAnular.PerformClick()
                  End Sub)
         Assert.Equal(0, CInt(Escalar("SELECT COUNT(*) FROM Inventario WHERE inv_tipoInv_id=2 AND inv_cc_id=@p0 AND inv_art_id=@p1", b, a)))
+
+        ' A fractional quantity from that warehouse, on a machine whose culture writes a decimal comma.
+        Ejecutar(Sub()
+                     Dim d = Visible(Of Frmdespacho)()
+                     d.cboAlmacen.SelectedIndex = d.cboAlmacen.FindStringExact(nomAlm)
+                     d.txtArticulo.Text = nom & "|" & a
+                     Tecla(d.txtArticulo, Keys.Enter)
+                     Assert.Equal("3", d.txtPrecio.Text)
+                     d.txtcantidad.Text = "1.5"
+                     Dim cultura = System.Threading.Thread.CurrentThread.CurrentCulture
+                     Try
+                         System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("es-ES")
+                         d.btnRegistrar.PerformClick()
+                     Finally
+                         System.Threading.Thread.CurrentThread.CurrentCulture = cultura
+                     End Try
+                 End Sub)
+        inv = Consultar("SELECT inv_alm_id, inv_cantidad, inv_precio FROM Inventario WHERE inv_tipoInv_id=2 AND inv_cc_id=@p0 AND inv_art_id=@p1", b, a)
+        Assert.Equal(1, inv.Rows.Count)
+        Assert.Equal(alm, CInt(inv.Rows(0)("inv_alm_id")))
+        Assert.Equal(1.5D, CDec(inv.Rows(0)("inv_cantidad")))
+        Assert.Equal(3D, CDec(inv.Rows(0)("inv_precio")))
+        Assert.Equal(3.5D, Stock(a, alm))
         Cerrar(Of Frmdespacho)()
         Cerrar(Of FrmDespachoAlmacen)()
     End Sub
