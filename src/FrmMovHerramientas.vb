@@ -127,19 +127,21 @@ Public Class FrmMovHerramientas
     End Sub
 
     Private Sub DgvHerramientas_Click(sender As Object, e As EventArgs) Handles DgvHerramientas.Click
+        If DgvHerramientas.CurrentCell Is Nothing Then Exit Sub
         Try
-            ' Each value is read by grid column name. An empty return date makes CDate throw, and
-            ' the Catch skips the remaining assignments, so TxtObserva keeps its previous text.
+            ' Each value is read by grid column name. A loan not yet returned has no return date, so
+            ' DtpFecDev keeps its value, and its return quantity and remark load as empty text.
             LblID.Text = CStr(DgvHerramientas("id", DgvHerramientas.CurrentCell.RowIndex).Value)
             CboSede.Text = CStr(DgvHerramientas("TallerUbica", DgvHerramientas.CurrentCell.RowIndex).Value)
             CboHerramientas.Text = CStr(DgvHerramientas("Herramienta", DgvHerramientas.CurrentCell.RowIndex).Value)
             TxtCantidad.Text = CStr(DgvHerramientas("Cantidad", DgvHerramientas.CurrentCell.RowIndex).Value)
             DtpFecEnt.Value = CDate(DgvHerramientas("fechaEntr", DgvHerramientas.CurrentCell.RowIndex).Value)
             CboResponsable.Text = CStr(DgvHerramientas("empAsig", DgvHerramientas.CurrentCell.RowIndex).Value)
-            TxtCantDev.Text = CStr(DgvHerramientas("CantDev", DgvHerramientas.CurrentCell.RowIndex).Value)
-            DtpFecDev.Value = CDate(DgvHerramientas("FechaDev", DgvHerramientas.CurrentCell.RowIndex).Value)
-            TxtObserva.Text = CStr(DgvHerramientas("Observacion", DgvHerramientas.CurrentCell.RowIndex).Value)
+            TxtCantDev.Text = Convert.ToString(DgvHerramientas("CantDev", DgvHerramientas.CurrentCell.RowIndex).Value)
+            If IsDate(DgvHerramientas("FechaDev", DgvHerramientas.CurrentCell.RowIndex).Value) Then DtpFecDev.Value = CDate(DgvHerramientas("FechaDev", DgvHerramientas.CurrentCell.RowIndex).Value)
+            TxtObserva.Text = Convert.ToString(DgvHerramientas("Observacion", DgvHerramientas.CurrentCell.RowIndex).Value)
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "ERROR")
         End Try
     End Sub
 

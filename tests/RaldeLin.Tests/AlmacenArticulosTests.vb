@@ -363,6 +363,8 @@ Public Class AlmacenArticulosTests
         Assert.Equal(5, CInt(mov.Rows(0)("mh_loc_id")))
         Assert.Equal(2, CInt(mov.Rows(0)("mh_cantidad")))
         Assert.Equal(Now.Date, CDate(mov.Rows(0)("mh_fecha")).Date)
+        Programa.Ejecutar("INSERT INTO MovHerramientas (mh_emp_id, mh_loc_id, mh_art_id, mh_fecha, mh_cantidad) SELECT emp_id, 5, @p0, @p1, 1 FROM T_EMPLEADOS WHERE emp_apellidos + ', ' + emp_nombres=@p2", a, Now, mecanico)
+        Dim otro As Integer = CInt(Escalar("SELECT MAX(mh_id) FROM MovHerramientas WHERE mh_art_id=@p0", a))
 
         Dim antes As Date = Now
         Ejecutar(Sub()
@@ -382,6 +384,20 @@ Public Class AlmacenArticulosTests
         Assert.Equal("Conforme", dev("mh_observa"))
         Assert.False(IsDBNull(dev("mh_fechadev")))
         Assert.Contains(nom, Libro(antes))
+
+        ' The returned loan loads its return; the next one, still out, loads none.
+        Limpiar()
+        Ejecutar(Sub()
+                     Elegir(f.DgvHerramientas, "id", id)
+                     GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.DgvHerramientas, {EventArgs.Empty})
+                     Assert.Equal("Conforme", f.TxtObserva.Text)
+                     Elegir(f.DgvHerramientas, "id", otro)
+                     GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.DgvHerramientas, {EventArgs.Empty})
+                     Assert.Equal("1", f.TxtCantidad.Text)
+                     Assert.Equal("", f.TxtCantDev.Text)
+                     Assert.Equal("", f.TxtObserva.Text)
+                 End Sub)
+        Assert.Empty(Mensajes)
         Cerrar(Of FrmMovHerramientas)()
     End Sub
 
