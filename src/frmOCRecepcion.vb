@@ -34,7 +34,7 @@ Public Class frmOCRecepcion
 
     Private Sub btnGuardar_Click(sender As Object, e As EventArgs) Handles btnGuardar.Click
         ' Recoger datos de cabecera
-        Dim ocId As Long = cmbOrdenCompra.SelectedValue
+        Dim ocId As Long = Val(LblNroCompra.Text)
         Dim fecha As Date = dtpFecha.Value.Date
         ' Val gives 0 for empty or non-numeric text and reads only the leading digits, so "12a"
         ' becomes 12.
@@ -99,12 +99,14 @@ Public Class frmOCRecepcion
             parametros.Add(paramTabla)
             ' Ejecutar el SP para guardar la recepción
             Dim nuevaId = cls.EjecutarSPyObtenerID("spGuardar_OCRecepcion", parametros)
+            If nuevaId < 0 Then Exit Sub
         Catch ex As Exception
             ' Manejar error
             MessageBox.Show("Error al guardar la recepción: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
         End Try
-        ' The form closes after a save and after the error message alike. Only the Exit Sub paths
-        ' above keep it open.
+        ' The form closes only after a save. The Exit Sub paths above, errors included, keep it
+        ' open with its rows.
         Me.Close()
     End Sub
 

@@ -702,4 +702,40 @@ Public Class ComprasOrdenesTests
         End Try
     End Sub
 End Class
+
+Partial Public Class ComprasRecepcionTests
+    <Fact>
+    Public Sub UnaRecepcionFallidaQuedaAbiertaYSeGuardaConLaOCDeSusItems()
+        Dim art, art2 As Integer
+        Dim oc = OCAutorizada(art)
+        Dim otra = OCAutorizada(art2)
+        Dim v = AbrirRecepciones()
+        Lanzar(Sub() v.BtnAgregar.PerformClick())
+        Dim r = Forma(Of frmOCRecepcion)()
+        Ejecutar(Sub()
+                     r.cmbOrdenCompra.SelectedValue = oc
+                     r.BtnVerOC.PerformClick()
+                     r.dgvArticulosOC.Rows(0).Cells("Seleccionar").Value = True
+                     r.BtnEnviar.PerformClick()
+                 End Sub)
+        ' A quantity that is no number is reported and the form keeps its rows to correct it.
+        Ejecutar(Sub()
+                     r.dgvarticulorecepcion.Rows(0).Cells("Cant_Recibida").Value = "dos"
+                     r.btnGuardar.PerformClick()
+                 End Sub)
+        Assert.Contains(Mensajes, Function(m) m.StartsWith("Error al guardar la recepción"))
+        Assert.True(Leer(Function() r.Visible))
+        Assert.Equal(1, Leer(Function() Filas(r.dgvarticulorecepcion)))
+        ' Another order picked in the combo before saving doesn't take the receipt of these items.
+        Ejecutar(Sub()
+                     r.dgvarticulorecepcion.Rows(0).Cells("Cant_Recibida").Value = 2D
+                     r.cmbOrdenCompra.SelectedValue = otra
+                     r.btnGuardar.PerformClick()
+                 End Sub)
+        Esperar(Function() Not r.Visible)
+        Assert.Equal(1, CInt(Escalar("select count(*) from OCRecepcion where ocr_oc_id=@p0", oc)))
+        Assert.Equal(0, CInt(Escalar("select count(*) from OCRecepcion where ocr_oc_id=@p0", otra)))
+    End Sub
+End Class
+
 End Namespace
