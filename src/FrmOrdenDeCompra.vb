@@ -31,10 +31,10 @@ Public Class FrmOrdenDeCompra
 	End Sub
 
 	Private Sub btnEditar_Click(sender As Object, e As EventArgs) Handles btnEditar.Click
+		If DataGridView1.CurrentCell Is Nothing Then Exit Sub
 		FrmGenerarOC.Show()
 		Try
-			' Column 0 must stay oc_id. With no current cell this throws, and the empty Catch
-			' swallows it, so the edit form opened above stays blank.
+			' Column 0 must stay oc_id.
 			Dim nro As Long = Val(DataGridView1.Item(0, DataGridView1.CurrentCell.RowIndex).Value)
 			Dim TbDatos As New DataTable
 			Dim csql As String
