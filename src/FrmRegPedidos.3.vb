@@ -425,20 +425,20 @@ Partial Public Class FrmRegPedidos
     End Sub
 
     Private Sub CboRepSede_SelectedValueChanged(sender As Object, e As EventArgs) Handles CboRepSede.SelectedValueChanged
-        ChkTodos.Checked = False
+        If CboRepSede.SelectedIndex >= 0 Then ChkTodos.Checked = False
     End Sub
 
     Private Sub ChkTodos_CheckedChanged(sender As Object, e As EventArgs) Handles ChkTodos.CheckedChanged
-        ' Unchecking "all" selects the first sede, so CboRepSede must already be filled, which
-        ' BtnRepPedido does; otherwise SelectedIndex 0 throws.
-        If ChkTodos.Checked Then CboRepSede.Text = "" Else CboRepSede.SelectedIndex = 0
+        ' Unchecking "all" selects the first sede when none is picked, so CboRepSede must already
+        ' be filled, which BtnRepPedido does; otherwise SelectedIndex 0 throws.
+        If ChkTodos.Checked Then CboRepSede.SelectedIndex = -1 Else If CboRepSede.SelectedIndex < 0 Then CboRepSede.SelectedIndex = 0
     End Sub
 
     Private Sub BtnCloseOt_Click(sender As Object, e As EventArgs) Handles BtnCloseOt.Click
         PanelOT.Visible = False
     End Sub
     Private Sub CboRPlaca_SelectedValueChanged(sender As Object, e As EventArgs) Handles CboRPlaca.SelectedValueChanged
-        ChkBuses.Checked = False
+        If CboRPlaca.SelectedIndex >= 0 Then ChkBuses.Checked = False
     End Sub
 
     Private Sub CboRPlaca_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CboRPlaca.SelectedIndexChanged
@@ -448,7 +448,7 @@ Partial Public Class FrmRegPedidos
     Private Sub ChkBuses_CheckedChanged(sender As Object, e As EventArgs) Handles ChkBuses.CheckedChanged
         ' Same rule as the sede filter: CboRPlaca must already be filled before "all" is
         ' unchecked.
-        If ChkBuses.Checked Then CboRPlaca.Text = "" Else CboRPlaca.SelectedIndex = 0
+        If ChkBuses.Checked Then CboRPlaca.SelectedIndex = -1 Else If CboRPlaca.SelectedIndex < 0 Then CboRPlaca.SelectedIndex = 0
     End Sub
 
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles BtnCotiza.Click

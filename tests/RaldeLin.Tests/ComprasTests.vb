@@ -746,4 +746,33 @@ Partial Public Class ComprasRecepcionTests
     End Sub
 End Class
 
+Partial Public Class ComprasPedidosTallerTests
+    <Fact>
+    Public Sub ElReporteDeEstadoGuardaLaSedeYLaPlacaElegidas()
+        CrearOT("Q" & Nuevo())
+        CrearOT("Q" & Nuevo())
+        Dim f = AbrirPedidos()
+        ' Picking a sede and a plate unchecks "all" and keeps the one picked.
+        Ejecutar(Sub()
+                     f.BtnRepPedido.PerformClick()
+                     f.CboRepSede.SelectedIndex = f.CboRepSede.Items.Count - 1
+                     f.CboRPlaca.SelectedIndex = f.CboRPlaca.Items.Count - 1
+                 End Sub)
+        Assert.Equal("Taller-PtePiedra", Leer(Function() f.CboRepSede.Text))
+        Assert.Equal(Leer(Function() CStr(f.CboRPlaca.Items(f.CboRPlaca.Items.Count - 1))), Leer(Function() f.CboRPlaca.Text))
+        Assert.False(Leer(Function() f.ChkTodos.Checked OrElse f.ChkBuses.Checked))
+        ' Checking "all" again keeps it checked; unchecking it shows the first sede and plate.
+        Ejecutar(Sub()
+                     f.ChkTodos.Checked = True
+                     f.ChkBuses.Checked = True
+                 End Sub)
+        Assert.True(Leer(Function() f.ChkTodos.Checked AndAlso f.ChkBuses.Checked))
+        Ejecutar(Sub()
+                     f.ChkTodos.Checked = False
+                     f.ChkBuses.Checked = False
+                 End Sub)
+        Assert.Equal("Taller-Lima", Leer(Function() f.CboRepSede.Text))
+        Assert.Equal(Leer(Function() CStr(f.CboRPlaca.Items(0))), Leer(Function() f.CboRPlaca.Text))
+    End Sub
+End Class
 End Namespace
