@@ -201,8 +201,9 @@ Public Class FrmPlanMante
 
         Dim xcmd As String
         ' ShowDialog returns when the form closes, so the reload below brings in the activities
-        ' added there.
-        My.Forms.frmConceptos.ShowDialog()
+        ' added there. A copy of its own opens even while the shared catalogue is shown.
+        Dim frm As New frmConceptos
+        frm.ShowDialog()
         'Actualzando los datos de actividades
         xcmd = "Select concepto_nombre From Conceptos Order by 1 "
         ctrl.LlenarCBO(cboConceptos, xcmd)

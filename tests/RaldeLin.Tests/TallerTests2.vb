@@ -104,8 +104,12 @@ Public Class ConsultasTallerTests
         Assert.Equal(65000, CInt(Escalar("SELECT pmm_km_maximo FROM PlanManteModelo WHERE pmm_id=@p0", id)))
         Ejecutar(Sub() f.BtnDelete.PerformClick())
         Assert.Equal(0, CInt(Escalar("SELECT COUNT(*) FROM PlanManteModelo WHERE pmm_mod_id=@p0", u.ModId)))
-        ' "***" opens the catalogue; an activity added there is in the list once it closes.
-        Ejecutar(Sub() f.cmdNuevo.PerformClick())
+        ' "***" opens the catalogue, also while the activity list is open; an activity added there is
+        ' in the list once it closes.
+        Ejecutar(Sub()
+                     Principal.ListadoActividadesSRLToolStripMenuItem.PerformClick()
+                     f.cmdNuevo.PerformClick()
+                 End Sub)
         Dim listo = SinEsperar(Sub() f.btnActividad.PerformClick())
         Dim cat = Esperado(Of frmConceptos)()
         Ejecutar("INSERT INTO Conceptos (concepto_nombre, concepto_estado, concepto_tipoman) VALUES (@p0, 'Activo', 'MP')", "Nueva actividad " & u.Nro)
