@@ -49,7 +49,7 @@ Public Class FrmParametros
 
 
     Private Sub Txtrmv_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Txtrmv.KeyPress
-        Dim fecha As DateTime
+        Dim fecha As String
         ' Only Enter (character 13) triggers the save, and every other key reaches the text box
         ' unchanged.
         If Convert.ToInt32(e.KeyChar) = Convert.ToInt32(13) Then
@@ -78,7 +78,7 @@ Public Class FrmParametros
     End Sub
 
     Private Sub Txtrma_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Txtrma.KeyPress
-        Dim fecha As DateTime
+        Dim fecha As String
         If Convert.ToInt32(e.KeyChar) = Convert.ToInt32(13) Then
 
             Dim Importe As Double

@@ -437,6 +437,7 @@ Public Class MantenimientoTests
     <Fact>
     Public Sub ParametrosActualizaRemuneracionYComisiones()
         If CInt(Escalar("SELECT COUNT(*) FROM ParametroPlanilla WHERE parpla_id=1")) = 0 Then Ejecutar("INSERT INTO ParametroPlanilla (parpla_id, parpla_valor1) VALUES (1, 1025)")
+        If CInt(Escalar("SELECT COUNT(*) FROM ParametroPlanilla WHERE parpla_id=2")) = 0 Then Ejecutar("INSERT INTO ParametroPlanilla (parpla_id, parpla_valor1) VALUES (2, 11000)")
         If CInt(Escalar("SELECT COUNT(*) FROM Afps WHERE afp_id=901")) = 0 Then
             Ejecutar("INSERT INTO Afps (afp_id, afp_nombre, afp_sistema) VALUES (901, 'AFP Prueba', 'SPP')")
             Ejecutar("INSERT INTO AfpComisiones (afpcomi_id, afpcomi_afp_id, afpcomi_nombre, afpcomi_Fondo, afpcomi_Comision, afpcomi_Prima) VALUES (901, 901, 'Mixta', 10, 0, 1.37)")
@@ -453,9 +454,24 @@ Public Class MantenimientoTests
                  End Sub)
         Assert.Equal(1, Mensajes.Count)
         Assert.NotEqual(1200D, CDec(Escalar("SELECT parpla_valor1 FROM ParametroPlanilla WHERE parpla_id=1")))
+        ' A month-first machine culture still saves today's date (days after the 12th did not convert).
         Respuestas.Enqueue(DialogResult.Yes)
-        Ejecutar(Sub() Evento(f.Txtrmv, "OnKeyPress", New KeyPressEventArgs(ChrW(13))))
+        Respuestas.Enqueue(DialogResult.Yes)
+        Ejecutar(Sub()
+                     Dim cultura = Threading.Thread.CurrentThread.CurrentCulture
+                     Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+                     Try
+                         Evento(f.Txtrmv, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+                         f.Txtrma.Text = "12000"
+                         Evento(f.Txtrma, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+                     Finally
+                         Threading.Thread.CurrentThread.CurrentCulture = cultura
+                     End Try
+                 End Sub)
         Assert.Equal(1200D, CDec(Escalar("SELECT parpla_valor1 FROM ParametroPlanilla WHERE parpla_id=1")))
+        Assert.Equal(Today, CDate(Escalar("SELECT parpla_fecha FROM ParametroPlanilla WHERE parpla_id=1")))
+        Assert.Equal(12000D, CDec(Escalar("SELECT parpla_valor1 FROM ParametroPlanilla WHERE parpla_id=2")))
+        Assert.Equal(Today, CDate(Escalar("SELECT parpla_fecha FROM ParametroPlanilla WHERE parpla_id=2")))
         Ejecutar(Sub()
                      Dim fila = f.DgvMixta.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells(0).Value) = 901)
                      fila.Cells("Comision").Value = 1.47
