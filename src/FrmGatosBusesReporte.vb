@@ -307,7 +307,7 @@ ELSE RIGHT( 'AAAAAAAAAA' + Unidad, 10 ) END"
             h = 1
             Do
                 vl1 = ws.Range("B1").Offset(h, 0).Value
-                If vl1 = "" Then Exit Do Else h = h + 1
+                If "" & vl1 = "" Then Exit Do Else h = h + 1
                 If h > 10000 Then Exit Do
             Loop
 
@@ -339,7 +339,7 @@ ELSE RIGHT( 'AAAAAAAAAA' + Unidad, 10 ) END"
             ' it.
             ws = Nothing : wb = Nothing : app = Nothing
             Cursor = Cursors.Default
-        Catch A As Exception : MsgBox(A.Message, MsgBoxStyle.Critical, "Error al exportar a Excel") : End Try
+        Catch A As Exception : Cursor = Cursors.Default : CerrarExcelOculto(app) : MsgBox(A.Message, MsgBoxStyle.Critical, "Error al exportar a Excel") : End Try
     End Sub
 
     Private Sub btnReporte_Click(sender As Object, e As EventArgs) Handles btnReporte.Click
