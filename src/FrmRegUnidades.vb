@@ -131,7 +131,7 @@ Public Class FrmRegUnidades
                 XNroPlaca & "'," & cmarca & "," & cmodelo & ",'" & _
                 xChasis & "','" & xMotor & "','" & xfab & "','" & _
                 xColores & "'," & xAsientos & "," & xpasajeros & ",'" & _
-                xservicio & "','" & xObs & "'," & xGalonaje & "," & xrendimiento & ",'" & _
+                xservicio & "','" & xObs & "'," & xGalonaje.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & xrendimiento.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'" & _
                 xGPS & "','" & XTUC & "','" & xEje & "','" & _
                 xEstado & "','" & xPropietario & "'," & Val(txtPisos.Text) & "," & Val(txtPaxNivel1.Text)
             cls.GuardarDatos("spBuses_insert " & cad)
@@ -143,7 +143,7 @@ Public Class FrmRegUnidades
                 XNroPlaca & "'," & cmarca & "," & cmodelo & ",'" & _
                 xChasis & "','" & xMotor & "','" & xfab & "','" & _
                 xColores & "'," & xAsientos & "," & xpasajeros & ",'" & _
-                xservicio & "','" & xObs & "'," & xGalonaje & "," & xrendimiento & ",'" & _
+                xservicio & "','" & xObs & "'," & xGalonaje.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & xrendimiento.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'" & _
                 xGPS & "','" & XTUC & "','" & xEje & "','" & _
                 xEstado & "','" & xPropietario & "'," & Val(txtPisos.Text) & "," & Val(txtPaxNivel1.Text)
             cls.GuardarDatos("spBuses_update " & cad)
@@ -199,8 +199,8 @@ Public Class FrmRegUnidades
                 TxtPax.Text = "" & DataGridView1.Item("Pax", DataGridView1.CurrentCell.RowIndex).Value
                 CboServicio.Text = "" & DataGridView1.Item("TipoServicio", DataGridView1.CurrentCell.RowIndex).Value
                 TxtObs.Text = "" & DataGridView1.Item("Observaciones", DataGridView1.CurrentCell.RowIndex).Value
-                TxtGalonaje.Text = "" & DataGridView1.Item("galonaje", DataGridView1.CurrentCell.RowIndex).Value
-                TxtRendimiento.Text = "" & DataGridView1.Item("tanqueo", DataGridView1.CurrentCell.RowIndex).Value
+                TxtGalonaje.Text = Convert.ToString(DataGridView1.Item("galonaje", DataGridView1.CurrentCell.RowIndex).Value, System.Globalization.CultureInfo.InvariantCulture)
+                TxtRendimiento.Text = Convert.ToString(DataGridView1.Item("tanqueo", DataGridView1.CurrentCell.RowIndex).Value, System.Globalization.CultureInfo.InvariantCulture)
                 TxtGPS.Text = "" & DataGridView1.Item("ReceptorGps", DataGridView1.CurrentCell.RowIndex).Value
                 CboEstado.Text = "" & DataGridView1.Item("Estado", DataGridView1.CurrentCell.RowIndex).Value
                 TxtTUC.Text = "" & DataGridView1.Item("bus_tuc", DataGridView1.CurrentCell.RowIndex).Value

@@ -286,23 +286,31 @@ Public Class FlotaTests
         Dim unidad As String = Codigo("FM")
         Dim bus As Integer = NuevoBus(unidad, Codigo("PM"))
         Ejecutar("INSERT INTO ModeloBus (mod_id, mod_nombre) VALUES ((SELECT ISNULL(MAX(mod_id),0)+1 FROM ModeloBus), @p0)", "Mod" & unidad)
-        Ejecutar("UPDATE T_Buses SET bus_mod_id=(SELECT mod_id FROM ModeloBus WHERE mod_nombre=@p0) WHERE bus_id=@p1", "Mod" & unidad, bus)
+        Ejecutar("UPDATE T_Buses SET bus_mod_id=(SELECT mod_id FROM ModeloBus WHERE mod_nombre=@p0), bus_galonaje=80.5 WHERE bus_id=@p1", "Mod" & unidad, bus)
         Dim total As Integer = CInt(Escalar("SELECT COUNT(*) FROM T_Buses"))
         Ejecutar(Sub() Principal.ComponentesDeUnidadToolStripMenuItem.PerformClick())
         Dim f As FrmRegUnidades = Abierto(Of FrmRegUnidades)()
         Ejecutar(Sub()
-                     f.RdBCodigo.Checked = True
-                     f.TxtBusca.Text = unidad
-                     f.DataGridView1.CurrentCell = f.DataGridView1(2, 0)
-                     f.BtnModificar.PerformClick()
-                     f.TxtColor.Text = "Rojo y blanco"
-                     f.TxtRendimiento.Text = "4.5"
-                     f.BtnGuardar.PerformClick()
+                     ' On a system whose decimal separator is a comma.
+                     Dim cultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+                     Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES")
+                     Try
+                         f.RdBCodigo.Checked = True
+                         f.TxtBusca.Text = unidad
+                         f.DataGridView1.CurrentCell = f.DataGridView1(2, 0)
+                         f.BtnModificar.PerformClick()
+                         f.TxtColor.Text = "Rojo y blanco"
+                         f.TxtRendimiento.Text = "4.5"
+                         f.BtnGuardar.PerformClick()
+                     Finally
+                         Threading.Thread.CurrentThread.CurrentCulture = cultura
+                     End Try
                  End Sub)
         Assert.Empty(Mensajes)
         Dim fila As DataRow = Consultar("SELECT * FROM T_Buses WHERE bus_id=@p0", bus).Rows(0)
         Assert.Equal("Rojo y blanco", fila("bus_colores"))
         Assert.Equal(4.5D, CDec(fila("bus_rendimiento")))
+        Assert.Equal(80.5D, CDec(fila("bus_galonaje")))
         Assert.Equal(unidad, fila("bus_nro"))
         Assert.Equal(total, CInt(Escalar("SELECT COUNT(*) FROM T_Buses")))
         Cerrar(f)
