@@ -92,6 +92,7 @@ Public Class FrmRegistroKM
 
             End If
         Catch ex As Exception
+            MsgBox(ex.Message, 16, "Error en Registro de KM")
         End Try
     End Sub
     Private Sub DgvRegKM_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DgvRegKM.CellContentClick

@@ -560,6 +560,11 @@ Public Class FlotaTests
                  End Sub)
         Assert.Contains("Revisar KM es menor que el anterior registrado", Mensajes)
         Assert.Equal(2, CInt(Escalar("SELECT COUNT(*) FROM V_ControlKM WHERE Placa=@p0", placa)))
+        ' A reading that is not a number is not saved, and the user is told.
+        Limpiar()
+        Ejecutar(Sub() Teclear(f.DgvRegKM, 0, 1, "1400 km"))
+        Assert.Single(Mensajes)
+        Assert.Equal(2, CInt(Escalar("SELECT COUNT(*) FROM V_ControlKM WHERE Placa=@p0", placa)))
         Cerrar(f)
     End Sub
 
