@@ -70,7 +70,7 @@ Partial Class FrmNuevocontrold2unidad
         'Label4
         '
         Me.Label4.AutoSize = True
-        Me.Label4.Location = New System.Drawing.Point(75, 482)
+        Me.Label4.Location = New System.Drawing.Point(75, 254)
         Me.Label4.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(54, 13)
@@ -90,7 +90,7 @@ Partial Class FrmNuevocontrold2unidad
         '
         Me.btnGrabar.BackColor = System.Drawing.Color.Teal
         Me.btnGrabar.ForeColor = System.Drawing.Color.White
-        Me.btnGrabar.Location = New System.Drawing.Point(256, 247)
+        Me.btnGrabar.Location = New System.Drawing.Point(256, 292)
         Me.btnGrabar.Margin = New System.Windows.Forms.Padding(4)
         Me.btnGrabar.Name = "btnGrabar"
         Me.btnGrabar.Size = New System.Drawing.Size(129, 41)
@@ -102,7 +102,7 @@ Partial Class FrmNuevocontrold2unidad
         '
         Me.btnCancelar.BackColor = System.Drawing.Color.Red
         Me.btnCancelar.ForeColor = System.Drawing.Color.White
-        Me.btnCancelar.Location = New System.Drawing.Point(98, 247)
+        Me.btnCancelar.Location = New System.Drawing.Point(98, 292)
         Me.btnCancelar.Margin = New System.Windows.Forms.Padding(4)
         Me.btnCancelar.Name = "btnCancelar"
         Me.btnCancelar.Size = New System.Drawing.Size(129, 41)
@@ -113,7 +113,7 @@ Partial Class FrmNuevocontrold2unidad
         'cboEstado
         '
         Me.cboEstado.FormattingEnabled = True
-        Me.cboEstado.Location = New System.Drawing.Point(188, 479)
+        Me.cboEstado.Location = New System.Drawing.Point(188, 251)
         Me.cboEstado.Margin = New System.Windows.Forms.Padding(4)
         Me.cboEstado.Name = "cboEstado"
         Me.cboEstado.Size = New System.Drawing.Size(176, 21)
@@ -178,7 +178,7 @@ Partial Class FrmNuevocontrold2unidad
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.DodgerBlue
-        Me.ClientSize = New System.Drawing.Size(474, 304)
+        Me.ClientSize = New System.Drawing.Size(474, 349)
         Me.ControlBox = False
         Me.Controls.Add(Me.txtID)
         Me.Controls.Add(Me.Label6)

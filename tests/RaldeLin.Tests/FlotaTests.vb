@@ -1084,6 +1084,7 @@ Public Class FlotaTests
                  End Sub)
         Dim n As FrmNuevocontrold2unidad = Abierto(Of FrmNuevocontrold2unidad)()
         Assert.Equal({"0", "", ""}, Leer(Function() {n.txtID.Text, n.cboTramo.Text, n.txtCantidad.Text}))
+        Assert.True(Leer(Function() n.ClientRectangle.Contains(n.cboEstado.Bounds)))
         Ejecutar(Sub()
                      n.cboTramo.Text = t.Item1
                      n.cboBus.Text = t.Item2
