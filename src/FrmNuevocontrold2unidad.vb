@@ -39,7 +39,7 @@ Public Class FrmNuevocontrold2unidad
         cboTramo.Text = ""
         cboBus.Text = ""
         txtCantidad.Text = ""
-        cboEstado.Text = ""
+        cboEstado.Text = "Activo"
 
     End Sub
 

@@ -1094,6 +1094,14 @@ Public Class FlotaTests
                  End Sub)
         Assert.Equal({7D, 10D, 12.5D}, Consultar("SELECT Cantidad FROM v_d2tramobus WHERE Tramo=@p0 ORDER BY Cantidad", t.Item1).Rows.Cast(Of DataRow).Select(Function(r) CDec(r(0))).ToArray())
         Assert.Equal("0", Leer(Function() n.txtID.Text))
+        ' A second record saved without touching the state.
+        Ejecutar(Sub()
+                     n.cboTramo.Text = t.Item1
+                     n.cboBus.Text = t.Item2
+                     n.txtCantidad.Text = "9"
+                     n.btnGrabar.PerformClick()
+                 End Sub)
+        Assert.Equal("Activo", Escalar("SELECT Estado FROM v_d2tramobus WHERE Tramo=@p0 AND Cantidad=9", t.Item1))
         fila = Leer(Function() FilaDe(f.DataGridView1, "d2_id", t.Item3.ToString()))
         Ejecutar(Sub()
                      f.DataGridView1.CurrentCell = f.DataGridView1(1, fila)
@@ -1102,7 +1110,7 @@ Public Class FlotaTests
                      n.btnGrabar.PerformClick()
                  End Sub)
         Assert.Equal(11D, CDec(Escalar("SELECT d2_cantidad FROM D2TramoBus WHERE d2_id=@p0", t.Item3)))
-        Assert.Equal(3, CInt(Escalar("SELECT COUNT(*) FROM v_d2tramobus WHERE Tramo=@p0", t.Item1)))
+        Assert.Equal(4, CInt(Escalar("SELECT COUNT(*) FROM v_d2tramobus WHERE Tramo=@p0", t.Item1)))
         Cerrar(n)
         Cerrar(f)
     End Sub
