@@ -9,10 +9,10 @@ Public Class FrmMantUsuario
         XX = txtUsuario.Text
         Xlocal = cboMantUsuario.Text
         If txtUsuario.Text <> "" Then
-            cad = "select us_id, Empleado,Usuario, Clave,Clave2,priv_local,Coperaciones,Nivel,loc_Asignado,Estado from V_Usuarios where Usuario like  '" + Replace(XX, "'", "''") + "%' "
+            cad = "select us_id, Empleado,Usuario, priv_local,Coperaciones,Nivel,loc_Asignado,Estado from V_Usuarios where Usuario like  '" + Replace(XX, "'", "''") + "%' "
         End If
         If cboMantUsuario.Text <> "" Then
-            cad = "select us_id, Empleado,Usuario, Clave,Clave2,priv_local,Coperaciones,Nivel,loc_Asignado,Estado from V_Usuarios  where estado Like 'Activo' and loc_Asignado like '" + Replace(Xlocal, "'", "''") + "'"
+            cad = "select us_id, Empleado,Usuario, priv_local,Coperaciones,Nivel,loc_Asignado,Estado from V_Usuarios  where estado Like 'Activo' and loc_Asignado like '" + Replace(Xlocal, "'", "''") + "'"
         End If
         If XX = "" And Xlocal = "" Then
             VerDatos()
@@ -31,7 +31,7 @@ Public Class FrmMantUsuario
         Dim Xlocal As String
         Xlocal = cboMantUsuario.Text
         If cboMantUsuario.Text <> " " Then
-            cad = "select us_id, Empleado,Usuario, Clave,Clave2,priv_local,Coperaciones,Nivel,loc_Asignado,Estado from V_Usuarios where estado Like 'Activo' and loc_Asignado like '" + Replace(Xlocal, "'", "''") + "'"
+            cad = "select us_id, Empleado,Usuario, priv_local,Coperaciones,Nivel,loc_Asignado,Estado from V_Usuarios where estado Like 'Activo' and loc_Asignado like '" + Replace(Xlocal, "'", "''") + "'"
             cls.LLenarGridview(DataGridView1, cad)
         End If
     End Sub
@@ -42,17 +42,22 @@ Public Class FrmMantUsuario
 
     Private Sub VerDatos()
         Dim ssql As String
-        ssql = "select top 100 us_id, Empleado,Usuario, Clave,Clave2,priv_local,Coperaciones,Nivel,loc_Asignado,Estado from V_Usuarios "
+        ssql = "select top 100 us_id, Empleado,Usuario, priv_local,Coperaciones,Nivel,loc_Asignado,Estado from V_Usuarios "
         cls.LLenarGridview(DataGridView1, ssql)
     End Sub
 
     Private Sub btnEditar_Click(sender As Object, e As EventArgs) Handles btnEditar.Click
+        If DataGridView1.CurrentCell Is Nothing Then Exit Sub
         FrmEditarUsuario.lbl_id.Text = "" & DataGridView1.Item("Us_Id", DataGridView1.CurrentCell.RowIndex).Value
         FrmEditarUsuario.cboEmpleado.Text = "" & DataGridView1.Item("Empleado", DataGridView1.CurrentCell.RowIndex).Value
         FrmEditarUsuario.txtUsuario.Text = "" & DataGridView1.Item("Usuario", DataGridView1.CurrentCell.RowIndex).Value
-        FrmEditarUsuario.txtclaveA.Text = DataGridView1.Item("Clave", DataGridView1.CurrentCell.RowIndex).Value
+        Dim da As New SqlClient.SqlDataAdapter("select Clave, Clave2 from V_Usuarios where us_id=@id", cadenasql)
+        da.SelectCommand.Parameters.AddWithValue("@id", DataGridView1.Item("Us_Id", DataGridView1.CurrentCell.RowIndex).Value)
+        Dim dt As New DataTable
+        da.Fill(dt)
+        FrmEditarUsuario.txtclaveA.Text = "" & dt.Rows(0)("Clave")
         FrmEditarUsuario.txtClaveB.Text = FrmEditarUsuario.txtclaveA.Text
-        FrmEditarUsuario.txtClave2a.Text = DataGridView1.Item("Clave2", DataGridView1.CurrentCell.RowIndex).Value
+        FrmEditarUsuario.txtClave2a.Text = "" & dt.Rows(0)("Clave2")
         FrmEditarUsuario.txtClave2b.Text = FrmEditarUsuario.txtClave2a.Text
         FrmEditarUsuario.cbopriv_local.Text = "" & DataGridView1.Item("priv_local", DataGridView1.CurrentCell.RowIndex).Value
         FrmEditarUsuario.cbocoperacion.Text = "" & DataGridView1.Item("Coperaciones", DataGridView1.CurrentCell.RowIndex).Value
@@ -77,7 +82,7 @@ Public Class FrmMantUsuario
     Private Sub TxtEmpleado_TextChanged(sender As Object, e As EventArgs) Handles TxtEmpleado.TextChanged
         Dim Xemp As String
         Xemp = TxtEmpleado.Text
-        cad = "select us_id, Empleado,Usuario, Clave,Clave2,priv_local,Coperaciones,Nivel,loc_Asignado,Estado from V_Usuarios"
+        cad = "select us_id, Empleado,Usuario, priv_local,Coperaciones,Nivel,loc_Asignado,Estado from V_Usuarios"
         cad = cad + " where empleado Like '%" + Replace(Xemp, "'", "''") + "%'"
         cls.LLenarGridview(DataGridView1, cad)
 

@@ -464,6 +464,13 @@ Public Class PersonalTests
                      Usu.btnVer.PerformClick()
                  End Sub)
         Assert.Equal({"lst_ana", "lst_beto", "lst_carla"}, UsuariosListados())
+        ' A row copied from the list (Ctrl+C) carries no password.
+        Dim copiado As String = Leer(Function()
+                                         Usu.DataGridView1.CurrentCell = Usu.DataGridView1.Rows(0).Cells("Usuario")
+                                         Return CStr(Usu.DataGridView1.GetClipboardContent().GetData(DataFormats.UnicodeText))
+                                     End Function)
+        Assert.Contains("lst_ana", copiado)
+        Assert.DoesNotContain("clave", copiado.Split(ControlChars.Tab, ControlChars.Cr, ControlChars.Lf))
         ' A local chosen in CARGO LOCAL lists the active users of that local, and so does VER.
         Dim deGerencia = Sub()
                              Dim filas = Leer(Function() Usu.DataGridView1.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("Usuario").Value & "|" & r.Cells("loc_Asignado").Value & "|" & r.Cells("Estado").Value).ToList())
@@ -487,6 +494,12 @@ Public Class PersonalTests
         ' The employee's name filters as it is typed.
         Ejecutar(Sub() Usu.TxtEmpleado.Text = "Usuario lst_b")
         Assert.Equal({"lst_beto"}, UsuariosListados())
+        ' EDITAR on a list that shows no user opens nothing.
+        Ejecutar(Sub()
+                     Usu.TxtEmpleado.Text = "Usuario lst_z"
+                     Usu.btnEditar.PerformClick()
+                 End Sub)
+        Assert.False(Leer(Function() Application.OpenForms.OfType(Of FrmEditarUsuario).Any()))
         Assert.Empty(Mensajes)
     End Sub
 
