@@ -34,7 +34,7 @@ Public Class FrmEditarUsuario
         cls.actualizaDato("spUsuario_insert " + cad)
         ' --- Actualiza el Grid View
 
-        cad = "select us_id, Empleado,Usuario, Clave,Clave2,Priv_local,Coperaciones,Nivel,loc_Asignado,Estado from V_Usuarios"
+        cad = "select us_id, Empleado,Usuario, Priv_local,Coperaciones,Nivel,loc_Asignado,Estado from V_Usuarios"
         cls.LLenarGridview(FrmMantUsuario.DataGridView1, cad)
         Me.Close()
     End Sub
