@@ -77,6 +77,7 @@ Public Class FrmRegPagos
             ' With no row ticked the reference is cleared, so the clicked row becomes the new
             ' reference.
             If xct = 0 Then
+                xestado = True
                 xruc = ""
                 xsede = ""
                 xmoneda = ""
@@ -109,12 +110,12 @@ Public Class FrmRegPagos
     Private Sub DgvProvision_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DgvProvision.CellContentClick
         BtnModificar.Enabled = True
         ' A row whose check cell reads True here is written back as PENDIENTE in black, otherwise
-        ' as PROCESO in red. CANCELADO rows are never changed. Only a click on the check column
-        ' counts, and it updates the row in LblId, which SelectionChanged sets.
+        ' as PROCESO in red. CANCELADO rows and a refused tick are never changed. Only a click on
+        ' the check column counts, and it updates the row in LblId, which SelectionChanged sets.
         If e.ColumnIndex <> 0 Then Exit Sub
         Dim xtic As Boolean = DgvProvision(0, DgvProvision.CurrentCell.RowIndex).Value
         Dim xest As String = DgvProvision("EstPago", DgvProvision.CurrentCell.RowIndex).Value
-        If xest <> "CANCELADO" Then
+        If xest <> "CANCELADO" And xestado Then
             Dim currentRow = DgvProvision.CurrentRow
             If xtic = True Then
                 cad = "UPDATE ProvisionPagos SET Prov_Estpago='PENDIENTE' WHERE prov_id=" & Val(LblId.Text)

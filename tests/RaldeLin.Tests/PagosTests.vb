@@ -314,6 +314,29 @@ Public Class PagosTests
     End Sub
 
     <Fact>
+    Public Sub TrasUnaMarcaRechazadaYRecargarSePuedeMarcarOtraVez()
+        DatosBase()
+        NuevaProvision(8124, NuevaCompra(8124, 8101, "FACTURADO", 1, 40), 8101, "SOLES", 40, "PENDIENTE")
+        NuevaProvision(8125, NuevaCompra(8125, 8102, "FACTURADO", 1, 50), 8102, "SOLES", 50, "PENDIENTE")
+        Dim frm = Abrir(Of FrmRegPagos)(Function() Principal.ProvicionDePagosMenuItem)
+        Try
+            Dim f = Function(id As Integer) Leer(Function() Fila(frm.DgvProvision, "Id", id))
+            Dim r1 = f(8124), r2 = f(8125)
+            Ejecutar(Sub() Clic(frm.DgvProvision, "EstChk", r1))
+            Ejecutar(Sub() Clic(frm.DgvProvision, "EstChk", r2))
+            Assert.False(Leer(Function() CBool(frm.DgvProvision("EstChk", r2).Value)))
+            Assert.Equal("PENDIENTE", Escalar("select prov_estpago from ProvisionPagos where prov_id=8125"))
+            ' The reload drops every tick, so the next tick sets a new reference and stays.
+            Ejecutar(Sub() frm.BtnContado.PerformClick())
+            r2 = f(8125)
+            Ejecutar(Sub() Clic(frm.DgvProvision, "EstChk", r2))
+            Assert.True(Leer(Function() CBool(frm.DgvProvision("EstChk", r2).Value)))
+        Finally
+            Cerrar(Of FrmRegPagos)()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub ExportarProvisionesLlevaLaGrillaAExcel()
         DatosBase()
         NuevaProvision(8131, 8101, 8101, "SOLES", 77.25D, "PENDIENTE", "Contado")
