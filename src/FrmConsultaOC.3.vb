@@ -96,7 +96,7 @@ Partial Public Class FrmConsultaOC
                     Dim forma_pago As String = DgvCompras.CurrentRow.Cells("formapago").Value
                     Dim nroComprobante As String = cls.buscarDatostr("Select Oc_Serie From Compras where oc_id=" & idcompra)
                     Dim xempautoriza As Integer = modgen.xus_id
-                    Dim nrocorrelativo As Integer
+                    Dim nrocorrelativo As Integer = idcompra
                     ' Both ids must match, so the order is only authorized while it still belongs
                     ' to the request in TxtNroPedido. The date and time from DTFecOC are stored as
                     ' the authorization date.
@@ -110,9 +110,9 @@ Partial Public Class FrmConsultaOC
                     cad = "Select Ped_Estado From PedidosTaller Where Ped_id=" & Val(TxtNroPedido.Text)
                     Dim estadoped As String = cls.buscarDatostr(cad)
                     If estadoped = "PENDIENTE_OC" Or estadoped = "PENDIENTE" Then
-                        cad = "UPDATE PEDIDOSTALLER SET PED_ESTADO='PENDIENTE', PED_fechaautoriza='" & fechavence & "', PED_MONTO=" & Val(TxtMontoPedido.Text) & " WHERE PED_ID=" & Val(TxtNroPedido.Text)
+                        cad = "UPDATE PEDIDOSTALLER SET PED_ESTADO='PENDIENTE', PED_fechaautoriza='" & fechavence & "', PED_MONTO=" & Val(Replace(TxtMontoPedido.Text, ",", "")) & " WHERE PED_ID=" & Val(TxtNroPedido.Text)
                     ElseIf estadoped = "OC" Then
-                        cad = "UPDATE PEDIDOSTALLER SET PED_ESTADO='AUTORIZADO', PED_fechaautoriza='" & fechavence & "', PED_MONTO=" & Val(TxtMontoPedido.Text) & " WHERE PED_ID=" & Val(TxtNroPedido.Text)
+                        cad = "UPDATE PEDIDOSTALLER SET PED_ESTADO='AUTORIZADO', PED_fechaautoriza='" & fechavence & "', PED_MONTO=" & Val(Replace(TxtMontoPedido.Text, ",", "")) & " WHERE PED_ID=" & Val(TxtNroPedido.Text)
                     End If
                     ' For any other request state cad still holds the SELECT above, so this call
                     ' changes no request row.
@@ -177,7 +177,7 @@ Partial Public Class FrmConsultaOC
         Dim dt As New DataTable
         ' Only the first Compras row of the request supplies currency, supplier and payment term;
         ' a request with no order makes Rows(0) throw before anything is inserted.
-        cad = "SELECT oc_Ped_id, oc_tipomoneda, oc_prov_id,Oc_dtformapago FROM Compras where oc_ped_id=" & nroPedidoSel
+        cad = "SELECT oc_id, oc_tipomoneda, oc_prov_id,Oc_dtformapago FROM Compras where oc_ped_id=" & nroPedidoSel
         dt = cls.LlenarDT(cad)
         nrooc = dt.Rows(0).Item(0)
         xprov_tpmoneda = dt.Rows(0).Item(1)
