@@ -23,11 +23,11 @@ Partial Public Class FrmConsultaOC
 
                 cad = "UPDATE COMPRAS SET oc_ESTADO='ANULADO OC',oc_locallog='" & xadmin & "', oc_fechaautoriza='" & formatoFecha & "' WHERE OC_ID=" & xidoc
                 cls.actualizaDato(cad)
-                cad = "UPDATE PEDIDOSTALLER SET PED_ESTADO='ANULADO OC', PED_fechaautoriza='" & formatoFecha & "', PED_MONTO=" & Val(TxtMontoPedido.Text) & " WHERE PED_ID=" & Val(TxtNroPedido.Text)
+                cad = "UPDATE PEDIDOSTALLER SET PED_ESTADO='ANULADO OC', PED_fechaautoriza='" & formatoFecha & "', PED_MONTO=" & Val(Replace(TxtMontoPedido.Text, ",", "")) & " WHERE PED_ID=" & Val(TxtNroPedido.Text)
                 cls.actualizaDato(cad)
-                cad = "UPDATE ProvisionPagos set prov_estado='ANULADO OC' where prov_origen_id IN (SELECT OC_ID  FROM COMPRAS WHERE Oc_Ped_Id =" & Val(TxtNroPedido.Text) & ")"
+                cad = "UPDATE ProvisionPagos set prov_estado='ANULADO OC' where prov_origen_id IN (SELECT OC_ID  FROM COMPRAS WHERE Oc_Id =" & xidoc & ")"
                 cls.actualizaDato(cad)
-                cad = "UPDATE DTPEDIDOSTALLER SET dtp_estado='ANULADO OC' where dtp_ped_id=" & Val(TxtNroPedido.Text)
+                cad = "UPDATE DTPEDIDOSTALLER SET dtp_estado='ANULADO OC' where dtp_oc=" & xidoc
                 cls.actualizaDato(cad)
 
                 Try
@@ -55,11 +55,11 @@ Partial Public Class FrmConsultaOC
 
                 cad = "UPDATE COMPRAS SET oc_ESTADO='OC',oc_locallog='" & xadmin & "', oc_fechaautoriza='" & formatoFecha & "' WHERE OC_ID=" & xidoc
                 cls.actualizaDato(cad)
-                cad = "UPDATE PEDIDOSTALLER SET PED_ESTADO='OC', PED_fechaautoriza='" & formatoFecha & "', PED_MONTO=" & Val(TxtMontoPedido.Text) & " WHERE PED_ID=" & Val(TxtNroPedido.Text)
+                cad = "UPDATE PEDIDOSTALLER SET PED_ESTADO='OC', PED_fechaautoriza='" & formatoFecha & "', PED_MONTO=" & Val(Replace(TxtMontoPedido.Text, ",", "")) & " WHERE PED_ID=" & Val(TxtNroPedido.Text)
                 cls.actualizaDato(cad)
-                cad = "UPDATE ProvisionPagos set prov_estado='OC' where prov_origen_id IN (SELECT OC_ID  FROM COMPRAS WHERE Oc_Ped_Id =" & Val(TxtNroPedido.Text) & ")"
+                cad = "UPDATE ProvisionPagos set prov_estado='OC' where prov_origen_id IN (SELECT OC_ID  FROM COMPRAS WHERE Oc_Id =" & xidoc & ")"
                 cls.actualizaDato(cad)
-                cad = "UPDATE DTPEDIDOSTALLER SET dtp_estado='OC' where dtp_ped_id=" & Val(TxtNroPedido.Text)
+                cad = "UPDATE DTPEDIDOSTALLER SET dtp_estado='OC' where dtp_oc=" & xidoc
                 cls.actualizaDato(cad)
 
                 Try
@@ -318,7 +318,7 @@ Partial Public Class FrmConsultaOC
             Dim serie As String = cls.buscarDatostr("Select Oc_Serie From Compras where oc_id=" & idoc)
             Dim cajachica As Integer = xus_id
 
-            Dim correlativo As Integer
+            Dim correlativo As Integer = idoc
             cad = "UPDATE COMPRAS SET oc_ESTADO='AUTORIZADO',oc_locallog='" & xadmin & "', oc_fechaautoriza='" & formatoFecha & "', OC_CORRELATIVO=" & correlativo & ", OC_empautoriza_id=" & cajachica & "  WHERE OC_PED_ID=" & Val(TxtNroPedido.Text) & " AND  oc_id=" & idoc
             cls.actualizaDato(cad)
 
@@ -333,9 +333,9 @@ Partial Public Class FrmConsultaOC
         cad = "Select Ped_Estado From PedidosTaller Where Ped_id=" & Val(TxtNroPedido.Text)
         Dim estado As String = cls.buscarDatostr(cad)
         If estado = "PENDIENTE_OC" Or estado = "PENDIENTE" Then
-            cad = "UPDATE PEDIDOSTALLER SET PED_ESTADO='PENDIENTE', PED_fechaautoriza='" & formatoFecha & "', PED_MONTO=" & Val(TxtMontoPedido.Text) & " WHERE PED_ID=" & Val(TxtNroPedido.Text)
+            cad = "UPDATE PEDIDOSTALLER SET PED_ESTADO='PENDIENTE', PED_fechaautoriza='" & formatoFecha & "', PED_MONTO=" & Val(Replace(TxtMontoPedido.Text, ",", "")) & " WHERE PED_ID=" & Val(TxtNroPedido.Text)
         ElseIf estado = "OC" Then
-            cad = "UPDATE PEDIDOSTALLER SET PED_ESTADO='AUTORIZADO', PED_fechaautoriza='" & formatoFecha & "', PED_MONTO=" & Val(TxtMontoPedido.Text) & " WHERE PED_ID=" & Val(TxtNroPedido.Text)
+            cad = "UPDATE PEDIDOSTALLER SET PED_ESTADO='AUTORIZADO', PED_fechaautoriza='" & formatoFecha & "', PED_MONTO=" & Val(Replace(TxtMontoPedido.Text, ",", "")) & " WHERE PED_ID=" & Val(TxtNroPedido.Text)
         End If
 
         cls.actualizaDato(cad)
@@ -366,7 +366,7 @@ Partial Public Class FrmConsultaOC
         Dim serie As String = cls.buscarDatostr("Select Oc_Serie From Compras where oc_id=" & idoc)
         Dim cajachica As Integer = xus_id
 
-        Dim correlativo As Integer
+        Dim correlativo As Integer = idoc
         cad = "UPDATE COMPRAS SET oc_ESTADO='AUTORIZADO',oc_locallog='" & xadmin & "', oc_fechaautoriza='" & formatoFecha & "', OC_CORRELATIVO=" & correlativo & ", OC_empautoriza_id=" & cajachica & "  WHERE OC_PED_ID=" & Val(TxtNroPedido.Text) & " AND  oc_id=" & idoc
         cls.actualizaDato(cad)
 
@@ -380,9 +380,9 @@ Partial Public Class FrmConsultaOC
         cad = "Select Ped_Estado From PedidosTaller Where Ped_id=" & Val(TxtNroPedido.Text)
         Dim estado As String = cls.buscarDatostr(cad)
         If estado = "PENDIENTE_OC" Or estado = "PENDIENTE" Then
-            cad = "UPDATE PEDIDOSTALLER SET PED_ESTADO='PENDIENTE', PED_fechaautoriza='" & formatoFecha & "', PED_MONTO=" & Val(TxtMontoPedido.Text) & " WHERE PED_ID=" & Val(TxtNroPedido.Text)
+            cad = "UPDATE PEDIDOSTALLER SET PED_ESTADO='PENDIENTE', PED_fechaautoriza='" & formatoFecha & "', PED_MONTO=" & Val(Replace(TxtMontoPedido.Text, ",", "")) & " WHERE PED_ID=" & Val(TxtNroPedido.Text)
         ElseIf estado = "OC" Then
-            cad = "UPDATE PEDIDOSTALLER SET PED_ESTADO='AUTORIZADO', PED_fechaautoriza='" & formatoFecha & "', PED_MONTO=" & Val(TxtMontoPedido.Text) & " WHERE PED_ID=" & Val(TxtNroPedido.Text)
+            cad = "UPDATE PEDIDOSTALLER SET PED_ESTADO='AUTORIZADO', PED_fechaautoriza='" & formatoFecha & "', PED_MONTO=" & Val(Replace(TxtMontoPedido.Text, ",", "")) & " WHERE PED_ID=" & Val(TxtNroPedido.Text)
         End If
 
         cls.actualizaDato(cad)
