@@ -574,10 +574,11 @@ Public Class ComprasConsultaOCTests
         Assert.Equal(1, Leer(Function() Filas(f.DgvDetPedidos)))
         conNotas(f.BtnAutorizar, "Aprobado gerencia")
         Assert.Equal("AUTORIZADO/AUTORIZADO/AUTORIZADO/AUTORIZADO", estados())
-        Dim c = Consultar("select oc_locallog, OC_empautoriza_id, oc_fechaautoriza from Compras where oc_id=@p0", oc).Rows(0)
+        Dim c = Consultar("select oc_locallog, OC_empautoriza_id, oc_fechaautoriza, OC_CORRELATIVO from Compras where oc_id=@p0", oc).Rows(0)
         Assert.Equal("Aprobado gerencia", c(0))
         Assert.Equal(modgen.xus_id, CInt(c(1)))
         Assert.Equal(Now.Date, CDate(c(2)).Date)
+        Assert.Equal(oc, CInt(c(3)))                                        ' the OC keeps its own number
         Assert.EndsWith(".50", Leer(Function() f.LblImporteSH.Text))        ' the day's total keeps its cents
 
         ' "Autorizadas" lists it; annulled (confirmed) it moves to "Anuladas", where it is recovered.
@@ -626,6 +627,7 @@ Public Class ComprasConsultaOCTests
         Assert.Equal(2, CInt(Escalar("select count(*) from Compras where oc_ped_id=@p0 and oc_estado='OC'", ped)))
         Ejecutar(Sub() f.BtnTodos.PerformClick())
         Assert.Equal(2, CInt(Escalar("select count(*) from Compras where oc_ped_id=@p0 and oc_estado='AUTORIZADO' and oc_locallog='Ambas'", ped)))
+        Assert.Equal(ocs, Consultar("select OC_CORRELATIVO from Compras where oc_ped_id=@p0 order by oc_id", ped).Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))).ToList())
         Assert.Equal("AUTORIZADO", Escalar("select ped_estado from PedidosTaller where ped_id=@p0", ped))
 
         ' The day's detail lists the OC due today; "PP" the one programmed for later.
@@ -633,6 +635,49 @@ Public Class ComprasConsultaOCTests
         Assert.Contains(ocs(0), Leer(Function() f.DgvDetalle.Rows.Cast(Of DataGridViewRow).Select(Function(r) CInt(r.Cells("oc_iddet").Value)).ToList()))
         Ejecutar(Sub() f.BtnPP.PerformClick())
         Assert.Contains(Now.Date.AddDays(7), Leer(Function() f.DgvProgramados.Rows.Cast(Of DataGridViewRow).Select(Function(r) CDate(r.Cells(0).Value).Date).ToList()))
+    End Sub
+
+    <Fact>
+    Public Sub UnaDeDosOCsSeAutorizaSolaYLaOtraSeAnulaYRecuperaSinTocarLaPrimera()
+        Dim bus = "K" & Nuevo()
+        Dim ot = CrearOT(bus)
+        Dim art = CrearArticulo("Zapata " & bus)
+        Dim prov = CrearProveedor("Frenos " & bus)
+        Dim ped = CInt(Escalar("select isnull(max(ped_id),0)+1 from PedidosTaller"))
+        Ejecutar("exec sppedidostaller_insert @p0, @p1, @p2, @p4, (select bus_id from T_Buses where bus_nro=@p3), 5, 1, 'Sistemas', 'admin', 'Compra', 'Frenos', 'OC'", ped, ot, Now.AddDays(-1), bus, CrearCentroCliente("Cliente " & bus))
+        Dim ocs As New List(Of Integer)
+        For Each monto In {800, 700}
+            Ejecutar("insert into Compras (oc_ped_id, oc_bus_id, oc_Cc_id, oc_fechasol, oc_prov_id, oc_tipomoneda, oc_forma_id, Oc_dtformapago, oc_monto, oc_estado) select @p0, bus_id, 1, @p1, @p2, 'SOLES', 1, 'Contado', @p4, 'OC' from T_Buses where bus_nro=@p3", ped, Now.AddDays(-1), prov, bus, monto)
+            ocs.Add(CInt(Escalar("select max(oc_id) from Compras")))
+            Ejecutar("insert into DTPEDIDOSTALLER (dtp_ped_id, dtp_art_id, dtp_Precio, dtp_cantsol, dtp_cantcomp, dtp_estado, dtp_oc) values (@p0, @p1, @p2, 1, 1, 'OC', @p3)", ped, art, monto, ocs.Last())
+            Ejecutar("insert into ProvisionPagos values ((select max(prov_id)+1 from ProvisionPagos), @p0, 0, 'P', @p2, 0, 0, '', @p0, 'SOLES', @p3, 'PENDIENTE', 0, '', 'PENDIENTE', 1, 'Contado', @p1)", Now.Date, ocs.Last(), prov, monto)
+        Next
+        Dim estados = Function() Consultar("select c.oc_estado + '/' + d.dtp_estado + '/' + v.prov_estado from Compras c, DTPEDIDOSTALLER d, ProvisionPagos v where c.oc_ped_id=@p0 and d.dtp_oc=c.oc_id and v.prov_origen_id=c.oc_id order by c.oc_id", ped).Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))).ToArray()
+        Lanzar(Sub() Principal.ConsultaDeOCToolStripMenuItem.PerformClick())
+        Dim f = Forma(Of FrmConsultaOC)()
+        Dim conNotas = Sub(boton As Button, oc As Integer)
+                           Ejecutar(Sub()
+                                        Elegir(f.DgvPedidos, "ped_id", ped)
+                                        Elegir(f.DgvCompras, "oc_id", oc)
+                                        boton.PerformClick()
+                                        f.TxtNotasAdmin.Text = "Frenos"
+                                        f.BtnAceptar.PerformClick()
+                                    End Sub)
+                       End Sub
+        ' "Una" authorizes only the chosen OC, with its own number; the request keeps the 1,500.00 of both.
+        conNotas(f.BtnAutorizar, ocs(0))
+        Ejecutar(Sub() f.BtnUna.PerformClick())
+        Assert.Equal({"AUTORIZADO/AUTORIZADO/AUTORIZADO", "OC/OC/PENDIENTE"}, estados())
+        Assert.Equal(ocs(0), CInt(Escalar("select OC_CORRELATIVO from Compras where oc_id=@p0", ocs(0))))
+        Assert.Equal(1500D, CDec(Escalar("select PED_MONTO from PedidosTaller where ped_id=@p0", ped)))
+        ' Annulling and recovering the other OC leaves the authorized one, its lines and its payment alone.
+        Respuestas.Enqueue(DialogResult.Yes)
+        conNotas(f.BtnAnular, ocs(1))
+        Assert.Equal({"AUTORIZADO/AUTORIZADO/AUTORIZADO", "ANULADO OC/ANULADO OC/ANULADO OC"}, estados())
+        Ejecutar(Sub() f.BtnAnuladas.PerformClick())
+        Respuestas.Enqueue(DialogResult.Yes)
+        conNotas(f.BtnAnular, ocs(1))
+        Assert.Equal({"AUTORIZADO/AUTORIZADO/AUTORIZADO", "OC/OC/OC"}, estados())
     End Sub
 
     <Fact>
