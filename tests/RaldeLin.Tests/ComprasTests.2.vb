@@ -35,10 +35,7 @@ Public Class ComprasRecepcionTests
         Return v
     End Function
 
-    <Fact>
-    Public Sub SeRecibeParteDeUnaOCAutorizada()
-        Dim art As Integer
-        Dim oc = OCAutorizada(art)
+    Private Function VerOC(oc As Integer) As frmOCRecepcion
         Dim v = AbrirRecepciones()
         Lanzar(Sub() v.BtnAgregar.PerformClick())
         Dim r = Forma(Of frmOCRecepcion)()
@@ -46,6 +43,14 @@ Public Class ComprasRecepcionTests
                      r.cmbOrdenCompra.SelectedValue = oc
                      r.BtnVerOC.PerformClick()
                  End Sub)
+        Return r
+    End Function
+
+    <Fact>
+    Public Sub SeRecibeParteDeUnaOCAutorizada()
+        Dim art As Integer
+        Dim oc = OCAutorizada(art)
+        Dim r = VerOC(oc)
         Assert.Equal("Almacen-Lima", Leer(Function() r.lbAlmacensugerido.Text))
         Assert.Equal(1, Leer(Function() Filas(r.dgvArticulosOC)))
         Ejecutar(Sub()
@@ -231,6 +236,35 @@ Public Class ComprasRecepcionTests
                      q.btnConsultar.PerformClick()
                  End Sub)
         Assert.Equal({"El rango de fechas no puede exceder los 30 días.", "Se seleccionó mal el Proveedor. Debe tener el formato: ID | Nombre"}, Mensajes.ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub UnaRecepcionFallidaQuedaAbiertaYSeGuardaConLaOCDeSusItems()
+        Dim art, art2 As Integer
+        Dim oc = OCAutorizada(art)
+        Dim otra = OCAutorizada(art2)
+        Dim r = VerOC(oc)
+        Ejecutar(Sub()
+                     r.dgvArticulosOC.Rows(0).Cells("Seleccionar").Value = True
+                     r.BtnEnviar.PerformClick()
+                 End Sub)
+        ' A quantity that is no number is reported and the form keeps its rows to correct it.
+        Ejecutar(Sub()
+                     r.dgvarticulorecepcion.Rows(0).Cells("Cant_Recibida").Value = "dos"
+                     r.btnGuardar.PerformClick()
+                 End Sub)
+        Assert.Contains(Mensajes, Function(m) m.StartsWith("Error al guardar la recepción"))
+        Assert.True(Leer(Function() r.Visible))
+        Assert.Equal(1, Leer(Function() Filas(r.dgvarticulorecepcion)))
+        ' Another order picked in the combo before saving doesn't take the receipt of these items.
+        Ejecutar(Sub()
+                     r.dgvarticulorecepcion.Rows(0).Cells("Cant_Recibida").Value = 2D
+                     r.cmbOrdenCompra.SelectedValue = otra
+                     r.btnGuardar.PerformClick()
+                 End Sub)
+        Esperar(Function() Not r.Visible)
+        Assert.Equal(1, CInt(Escalar("select count(*) from OCRecepcion where ocr_oc_id=@p0", oc)))
+        Assert.Equal(0, CInt(Escalar("select count(*) from OCRecepcion where ocr_oc_id=@p0", otra)))
     End Sub
 End Class
 
@@ -525,6 +559,34 @@ Public Class ComprasPedidosTallerTests
                      f.ChkTodos.Checked = False
                  End Sub)
         Assert.Equal("Taller-Lima", Leer(Function() f.CboRepSede.Text))
+    End Sub
+
+    <Fact>
+    Public Sub ElReporteDeEstadoGuardaLaSedeYLaPlacaElegidas()
+        CrearOT("Q" & Nuevo())
+        CrearOT("Q" & Nuevo())
+        Dim f = AbrirPedidos()
+        ' Picking a sede and a plate unchecks "all" and keeps the one picked.
+        Ejecutar(Sub()
+                     f.BtnRepPedido.PerformClick()
+                     f.CboRepSede.SelectedIndex = f.CboRepSede.Items.Count - 1
+                     f.CboRPlaca.SelectedIndex = f.CboRPlaca.Items.Count - 1
+                 End Sub)
+        Assert.Equal("Taller-PtePiedra", Leer(Function() f.CboRepSede.Text))
+        Assert.Equal(Leer(Function() CStr(f.CboRPlaca.Items(f.CboRPlaca.Items.Count - 1))), Leer(Function() f.CboRPlaca.Text))
+        Assert.False(Leer(Function() f.ChkTodos.Checked OrElse f.ChkBuses.Checked))
+        ' Checking "all" again keeps it checked; unchecking it shows the first sede and plate.
+        Ejecutar(Sub()
+                     f.ChkTodos.Checked = True
+                     f.ChkBuses.Checked = True
+                 End Sub)
+        Assert.True(Leer(Function() f.ChkTodos.Checked AndAlso f.ChkBuses.Checked))
+        Ejecutar(Sub()
+                     f.ChkTodos.Checked = False
+                     f.ChkBuses.Checked = False
+                 End Sub)
+        Assert.Equal("Taller-Lima", Leer(Function() f.CboRepSede.Text))
+        Assert.Equal(Leer(Function() CStr(f.CboRPlaca.Items(0))), Leer(Function() f.CboRPlaca.Text))
     End Sub
 End Class
 
