@@ -237,6 +237,7 @@ Public Class FrmDespachoAlmacen
     End Sub
 
     Private Sub btnEntrega_Click(sender As Object, e As EventArgs) Handles btnEntrega.Click
+        If DataGridView1.CurrentCell Is Nothing Or ListView1.Items.Count = 0 Then Exit Sub
         Dim fechst As String
         fechst = Format(dtfechasalida.Value, "yyyyMMdd")
         Dim motSal As Long = cls.buscarCodigo("select msal_id from MotivoSalidaArticulo where msal_nombre = 'Consumo'")

@@ -85,9 +85,8 @@ Public Class FrmGuiaDespacho
         Ord_fecha = Format(DtpFecDespacho.Value, "yyyyMMdd")
 
         ot_id = Val(lblot_id.Text)
-        ' This matches loc_tipoArea exactly 'Almacen', which is narrower than the Like 'Almacen%'
-        ' filter used to fill the combo.
-        centrocosto = cls.buscarid("select loc_id from Locales where loc_tipoArea='Almacen' And loc_nombre='" & Replace(cboAlmacen.Text, "'", "''") & "'")
+        ' loc_tipoArea is matched with the Like 'Almacen%' filter used to fill the combo.
+        centrocosto = cls.buscarid("select loc_id from Locales where loc_tipoArea like 'Almacen%' And loc_nombre='" & Replace(cboAlmacen.Text, "'", "''") & "'")
         If centrocosto = 0 Then
             MsgBox("Por favor elija el Almacen para la salida de repuestos", vbCritical, "E R R O R")
             Exit Sub
@@ -135,7 +134,7 @@ Public Class FrmGuiaDespacho
 
         'GUARDAR LO PEDIDO....
 
-        loc_id = cls.buscarid("select loc_id from Locales where loc_tipoArea='Almacen' And loc_nombre='" & Replace(cboAlmacen.Text, "'", "''") & "'")
+        loc_id = cls.buscarid("select loc_id from Locales where loc_tipoArea like 'Almacen%' And loc_nombre='" & Replace(cboAlmacen.Text, "'", "''") & "'")
 
         ordpc_id = Val(lblid.Text)
         fi = Format(dtfechaitem.Value, "yyyyMMdd")

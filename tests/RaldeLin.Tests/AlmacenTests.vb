@@ -311,14 +311,18 @@ Public Class AlmacenTests
         Dim o As Integer = OT(b)
         Dim nom As String = Nombre("ALM PASTILLA")
         Dim a As Integer = Articulo(nom)
-        Saldo(a, 8, 10D, 5D)
+        ' A warehouse whose area type only starts with "Almacen", as the warehouse list allows.
+        Dim alm As Integer = CInt(Escalar("SELECT MAX(loc_id) + 1 FROM Locales"))
+        Dim nomAlm As String = Nombre("Almacen-Guia")
+        Programa.Ejecutar("INSERT INTO Locales (loc_id, loc_nombre, loc_TipoArea) VALUES (@p0, @p1, 'Almacen Taller')", alm, nomAlm)
+        Saldo(a, alm, 10D, 5D)
         AbrirRepuestos(o)
         Assert.Equal(modelo, Leer(Function() Visible(Of FrmOTRepuestos).lblModelo.Text))
         Abrir(Sub() Visible(Of FrmOTRepuestos).BtnAgregar.PerformClick(), Function() Visible(Of FrmGuiaDespacho)() IsNot Nothing)
         Dim slip As Integer = 0
         Ejecutar(Sub()
                      Dim g = Visible(Of FrmGuiaDespacho)()
-                     g.cboAlmacen.Text = "Almacen-Lima"
+                     g.cboAlmacen.Text = nomAlm
                      g.BtnGuardar.PerformClick()
                      slip = CInt(g.lblid.Text)
                      g.txtArticulo.Text = Entrada(g.txtArticulo, nom)
@@ -330,11 +334,11 @@ Public Class AlmacenTests
         Assert.Equal(1, Leer(Function() Visible(Of FrmOTRepuestos).DgvGuias.RowCount))
         Dim inv = Consultar("SELECT inv_alm_id, inv_cantidad, inv_precio, inv_cc_id FROM Inventario WHERE inv_tipoInv_id=2 AND inv_doc_id=@p0 AND inv_art_id=@p1", slip, a)
         Assert.Equal(1, inv.Rows.Count)
-        Assert.Equal(8, CInt(inv.Rows(0)("inv_alm_id")))
+        Assert.Equal(alm, CInt(inv.Rows(0)("inv_alm_id")))
         Assert.Equal(3D, CDec(inv.Rows(0)("inv_cantidad")))
         Assert.Equal(5D, CDec(inv.Rows(0)("inv_precio")))
         Assert.Equal(b, CInt(inv.Rows(0)("inv_cc_id")))
-        Assert.Equal(7D, Stock(a, 8))
+        Assert.Equal(7D, Stock(a, alm))
         Assert.Equal(1, Leer(Function() Visible(Of FrmGuiaDespacho).DgvArticulos.RowCount))
 
         Respuestas.Enqueue(DialogResult.Yes)
@@ -344,7 +348,7 @@ Public Class AlmacenTests
                      DobleClic(g.DgvArticulos)
                  End Sub)
         Assert.Equal(0, CInt(Escalar("SELECT COUNT(*) FROM Inventario WHERE inv_tipoInv_id=2 AND inv_doc_id=@p0", slip)))
-        Assert.Equal(10D, Stock(a, 8))
+        Assert.Equal(10D, Stock(a, alm))
         Assert.Equal(0, Leer(Function() Visible(Of FrmGuiaDespacho).DgvArticulos.RowCount))
         Cerrar(Of FrmGuiaDespacho)()
         Cerrar(Of FrmOTRepuestos)()
@@ -538,6 +542,14 @@ Public Class AlmacenTests
         Assert.Equal("ENTREGADO_PARCIAL", s("sol_estado"))
         Assert.Equal("PREPEDIDO", s("sol_estadocompra"))
         Assert.Equal(doc, CInt(s("sol_docEntrega_id")))
+        ' With the dispatch list now empty, Entrega saves no empty document.
+        Limpiar()
+        Ejecutar(Sub()
+                     f.cboResponsableEntrega.SelectedItem = tecnico
+                     f.btnEntrega.PerformClick()
+                 End Sub)
+        Assert.Empty(Mensajes)
+        Assert.Equal(doc, CInt(Escalar("SELECT MAX(otart_id) FROM OTArticulos")))
 
         ' The pending unit goes to purchasing.
         Assert.Equal(1, Leer(Function() f.ListArt1.Items.Count))
@@ -561,6 +573,8 @@ Public Class AlmacenTests
 
         ' The pending unit, delivered later as offered, completes the request.
         f = Despacho()
+        ' Before any OT is listed, Entrega does nothing.
+        Ejecutar(Sub() f.btnEntrega.PerformClick())
         PedirRepuesto(f, b, o)
         Assert.Equal("1", Leer(Function() f.txtCantidad.Text))
         Ejecutar(Sub()
