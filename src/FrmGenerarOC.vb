@@ -96,9 +96,9 @@ Public Class FrmGenerarOC
         ztoc_unid = cls.buscarCodigo("select bus_id from T_BUSES where bus_nro = '" & SqlTexto(cboUnidad.Text) & "'")
         ztocarea = cls.buscarCodigo("Select area_id From AreasTaller Where area_nombre='" & SqlTexto(cboareataller.Text) & "'")
 
-        ' The warehouse name is matched as a prefix, and only rows whose type is exactly Almacen
-        ' qualify.
-        ztoc_alm = cls.buscarCodigo("select  loc_id from Locales where loc_tipoArea = 'Almacen' and loc_nombre like '" & SqlTexto(cboAlmacen.Text) & "%'")
+        ' The warehouse name is matched as a prefix, among the types starting with Almacen as the
+        ' combo lists them.
+        ztoc_alm = cls.buscarCodigo("select  loc_id from Locales where loc_tipoArea like 'Almacen%' and loc_nombre like '" & SqlTexto(cboAlmacen.Text) & "%'")
 
         ' yyyyMMdd with a trailing space. zfecha2 becomes the text "0" and is sent quoted.
         zfecha1 = Format(DtFechaCompraOC.Value, "yyyyMMdd ")

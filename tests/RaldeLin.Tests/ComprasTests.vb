@@ -505,6 +505,9 @@ Public Class ComprasOrdenesTests
         Dim sol2 = CrearSolicitud(ot, art2, "AUTORIZADO", "PEDIDO_EN_COMPRA", 1)
         Dim prov = "Repuestos Lima " & ot
         CrearProveedor(prov)
+        ' A warehouse whose area type only starts with "Almacen", as the warehouse list allows.
+        Dim alm = CInt(Escalar("select max(loc_id) + 1 from Locales"))
+        Ejecutar("insert into Locales (loc_id, loc_nombre, loc_TipoArea) values (@p0, @p1, 'Almacen Taller')", alm, "Almacen-G" & ot)
         Dim o = AbrirOrdenes()
         Lanzar(Sub() o.btnNuevaOC.PerformClick())
         Dim g = Forma(Of FrmGenerarOC)()
@@ -516,7 +519,7 @@ Public Class ComprasOrdenesTests
                      g.cboCentroCosto.Text = "ObteniaPasajes"
                      g.cboUnidad.Text = bus
                      g.cboareataller.Text = "Mecanica"
-                     g.cboAlmacen.Text = "Almacen-Lima"
+                     g.cboAlmacen.Text = "Almacen-G" & ot
                      g.cboProveedor.Text = prov
                      g.txtnrocoti.Text = "COT-" & ot
                      g.cboTipoMoneda.Text = "Soles"
@@ -528,8 +531,9 @@ Public Class ComprasOrdenesTests
                  End Sub)
         Assert.Contains("Puede Imprimir la OC, despues de su Autorización", Mensajes)
         Dim oc = CInt(Escalar("select max(oc_id) from Compras"))
-        Dim c = Consultar("select oc_estado, oc_monto, oc_prov_id, oc_nrocotiza from Compras where oc_id=@p0", oc).Rows(0)
+        Dim c = Consultar("select oc_estado, oc_monto, oc_prov_id, oc_nrocotiza, Oc_locAlm_id from Compras where oc_id=@p0", oc).Rows(0)
         Assert.Equal("OC-NUEVA", c(0))
+        Assert.Equal(alm, CInt(c(4)))
         Assert.Equal(218D, CDec(c(1)))                             ' 2 x 59 + 1 x 100
         Assert.Equal("COT-" & ot, c(3))
         Assert.Equal({sol1, sol2}, Consultar("select dtc_detitem from DetalleCompra where dtc_oc_id=@p0 order by dtc_detitem", oc).Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))).ToArray())
