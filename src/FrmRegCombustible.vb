@@ -115,7 +115,8 @@ Public Class FrmRegCombustible
         Dim cod_local As Integer = cls.buscarCodigo("Select Loc_id FROM Locales where Loc_Nombre='" & CboLocal.Text.Replace("'", "''") & "'")
         Dim cod_cc As Integer = cls.buscarCodigo("Select cc_id FROM CCostos where cc_nombre='" & CboCCostos.Text.Replace("'", "''") & "'")
         Dim km As Double = Val(TxtKM.Text)
-        ' xnew is set by BtnNuevo_Click and cleared once the new entry is inserted.
+        ' xnew is set by BtnNuevo_Click and cleared once the new entry is inserted or a grid row
+        ' is chosen.
         If xnew Then
             cad = "'" & fecha & "'," & cod_Prov & "," & cod_Doc & ",'" & numdoc & "'," & cod_bus & "," & cantidad & "," & precio & ",'" & cod_usuario & "'," & cod_local & "," & cod_cc & "," & km
             cls.GuardarDatos("spPetroleo_insert " & cad)
@@ -172,9 +173,9 @@ Public Class FrmRegCombustible
         Dim errores1 As String = ""
         Dim errores2 As String = ""
         Dim doc1 As String = ""
-        ' First pass: every row needs a plate (cell 1), a provider document (cell 2), non-zero
-        ' cells 3 and 4, and document text (cell 5); cell 6 is not checked. Row numbers are
-        ' 1-based, e.g. "|3|7". Nothing is saved if any row fails.
+        ' First pass: every row needs a date (cell 0), a plate (cell 1), a provider document
+        ' (cell 2), non-zero cells 3 and 4, and document text (cell 5); cell 6 is not checked.
+        ' Row numbers are 1-based, e.g. "|3|7". Nothing is saved if any row fails.
         For Each row As DataGridViewRow In DgvDatExport.Rows
             archivo = "" & row.Cells(1).Value
             ndoc = "" & row.Cells(2).Value
@@ -185,7 +186,7 @@ Public Class FrmRegCombustible
             CantidadRow = 0 & row.Cells(4).Value
             tipodoc = "" & row.Cells(5).Value
             Nro = Nro + 1
-            If archivo = "" Or ndoc = "" Or precio = 0 Or CantidadRow = 0 Or tipodoc = "" Then
+            If Not IsDate(row.Cells(0).Value) Or archivo = "" Or ndoc = "" Or precio = 0 Or CantidadRow = 0 Or tipodoc = "" Then
                 errores = errores & "|" & Nro
             End If
         Next
@@ -232,8 +233,8 @@ Public Class FrmRegCombustible
             Exit Sub
         End If
         ' Third pass inserts the rows. A row is written only when its cell 0 is not empty and the
-        ' previous row's cell 0 parsed as a date. The first row is always eligible. After any row
-        ' whose cell 0 is not a date, including an empty one, the next row is skipped.
+        ' previous row's cell 0 parsed as a date; the first pass has already required a date in
+        ' every row, so each row is written.
         For Each row As DataGridViewRow In DgvDatExport.Rows
             id = "" & row.Cells(0).Value
             If xiniciar And id <> "" Then
@@ -286,10 +287,10 @@ Public Class FrmRegCombustible
         PnlImporta.Visible = False
     End Sub
     Private Sub vercombustible(inicio As Integer, fin As Integer)
-        ' The day window is applied to each entry before grouping. A plate is listed if any of its
-        ' entries is 4 to 365 days old, even when it has a newer one. Dias is the age of its
-        ' newest entry inside the window, and rows are sorted by it.
-        cad = "Select Placa,FORMAT(max(fecha),'dd/MM/yyyy') AS Fecha,DATEDIFF (DAY, max(fecha) ,SYSDATETIME() )  as Dias from V_Petroleo  Where DATEDIFF (DAY, fecha ,SYSDATETIME() ) between " & inicio & " and " & fin & " group by Placa order by dias"
+        ' The day window is applied to each plate's newest entry, after grouping: a plate is
+        ' listed when its last entry is 4 to 365 days old. Dias is that entry's age, and rows are
+        ' sorted by it.
+        cad = "Select Placa,FORMAT(max(fecha),'dd/MM/yyyy') AS Fecha,DATEDIFF (DAY, max(fecha) ,SYSDATETIME() )  as Dias from V_Petroleo group by Placa having DATEDIFF (DAY, max(fecha) ,SYSDATETIME() ) between " & inicio & " and " & fin & " order by dias"
         cls.LLenarGridview(DgvCombustible, cad)
         Dim NroUnidades As Integer = DgvCombustible.RowCount
         LblNroUnidades.Text = NroUnidades
@@ -302,6 +303,7 @@ Public Class FrmRegCombustible
         GrpCombustible.Visible = False
     End Sub
     Private Sub DgvConsumos_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DgvConsumos.CellContentClick
+        xnew = False
         TxtCorrelativo.Text = "" & DgvConsumos.Item("Id", DgvConsumos.CurrentCell.RowIndex).Value
         CboProveedor.Text = "" & DgvConsumos.Item("Proveedor", DgvConsumos.CurrentCell.RowIndex).Value
         ' The grid value is converted to a Date through its text, so this depends on the current
@@ -367,17 +369,20 @@ Public Class FrmRegCombustible
         Else
             xproveedor = ""
         End If
+        If USUARIO <> "" Then
+            xUsuario = " AND Usuario='" & USUARIO.Replace("'", "''") & "'"
+        End If
         If xtiempo = "" And xplaca = "" And xproveedor = "" And xUsuario = "" Then
             MsgBox("Ingrese datos para realizar su consulta", vbInformation + vbOKOnly, "Faltan Datos")
             Exit Sub
         Else
-            cad = "Select pet_id,Fecha,CONVERT(VARCHAR(10), Hora, 108) as Hora,Bus,Placa,TipoDocumento,NumDoc,Cantidad,Precio,Importe,Proveedor,Usuario,CCostos,Km From V_Petroleo Where" & xtiempo & xplaca & xproveedor & " order by Fecha ASC"
+            cad = "Select pet_id,Fecha,CONVERT(VARCHAR(10), Hora, 108) as Hora,Bus,Placa,TipoDocumento,NumDoc,Cantidad,Precio,Importe,Proveedor,Usuario,CCostos,Km From V_Petroleo Where" & xtiempo & xplaca & xproveedor & xUsuario & " order by Fecha ASC"
             cls.LLenarGridview(DgvConsumos, cad)
-            cad = "Select Count(Distinct Placa) From V_Petroleo Where" & xtiempo & xplaca & xproveedor
+            cad = "Select Count(Distinct Placa) From V_Petroleo Where" & xtiempo & xplaca & xproveedor & xUsuario
             TxtTunidades.Text = cls.buscarDato(cad)
-            cad = "Select Sum(Cantidad) From V_Petroleo Where" & xtiempo & xplaca & xproveedor
+            cad = "Select Sum(Cantidad) From V_Petroleo Where" & xtiempo & xplaca & xproveedor & xUsuario
             TxtCantGal.Text = FormatNumber(cls.buscarDato(cad), 2, , , TriState.True)
-            cad = "Select Sum(Importe) From V_Petroleo Where" & xtiempo & xplaca & xproveedor
+            cad = "Select Sum(Importe) From V_Petroleo Where" & xtiempo & xplaca & xproveedor & xUsuario
             TxtMontoTotal.Text = FormatNumber(cls.buscarDato(cad), 2, , , TriState.True)
         End If
     End Sub
@@ -412,6 +417,7 @@ Public Class FrmRegCombustible
     Private Sub DgvConsumos_KeyDown(sender As Object, e As KeyEventArgs) Handles DgvConsumos.KeyDown
         ' Mirrors DgvConsumos_CellContentClick so keyboard navigation keeps the edit fields on the
         ' current row.
+        xnew = False
         TxtCorrelativo.Text = "" & DgvConsumos.Item("Id", DgvConsumos.CurrentCell.RowIndex).Value
         CboProveedor.Text = "" & DgvConsumos.Item("Proveedor", DgvConsumos.CurrentCell.RowIndex).Value
         DtpFecha.Value = "" & DgvConsumos.Item("Fecha", DgvConsumos.CurrentCell.RowIndex).Value & " " & DgvConsumos.Item("Hora", DgvConsumos.CurrentCell.RowIndex).Value

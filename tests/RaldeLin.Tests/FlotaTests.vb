@@ -754,7 +754,9 @@ Public Class FlotaTests
         Dim prov As Integer = NuevoProveedor("Grifo " & unidad, "20" & unidad)
         NuevaCarga(bus, prov, Date.Today.AddHours(6.5), 30D, 14D)
         Dim f As FrmRegCombustible = AbrirCombustible()
+        ' Nuevo pressed first: the row chosen afterwards is still updated, not inserted again.
         Ejecutar(Sub()
+                     f.BtnNuevo.PerformClick()
                      f.DgvConsumos.CurrentCell = f.DgvConsumos("Placa", FilaDe(f.DgvConsumos, "Placa", placa))
                      Disparar(f.DgvConsumos, "OnCellContentClick", New DataGridViewCellEventArgs(f.DgvConsumos.CurrentCell.ColumnIndex, f.DgvConsumos.CurrentCell.RowIndex))
                      f.BtnModifica.PerformClick()
@@ -804,6 +806,12 @@ Public Class FlotaTests
                  End Sub)
         Assert.Equal({placa, placa}, Leer(Function() Columna(f.DgvConsumos, "Placa")))
         Assert.Equal({"1", "30.00", "460.00"}, Leer(Function() {f.TxtTunidades.Text, f.TxtCantGal.Text, f.TxtMontoTotal.Text}))
+        ' A user chosen narrows the query to that user's loads.
+        Ejecutar(Sub()
+                     f.CboUsuario.Text = "otro" & unidad
+                     f.BtnConsulta.PerformClick()
+                 End Sub)
+        Assert.Empty(Leer(Function() Columna(f.DgvConsumos, "Placa")))
         Ejecutar(Sub()
                      f.ChkTodosReg.Checked = True
                      f.BtnVerReg.PerformClick()
@@ -888,6 +896,13 @@ Public Class FlotaTests
                          {"12/12/2026 08:30", "ZZZ-999", ruc, "40", "15.1", "V-2", "1"}), Sub() f.BtnCargarDatos.PerformClick())
         Ejecutar(Sub() f.BtnGuardarDatos.PerformClick())
         Assert.Equal({"Unidades no Registradas: |ZZZ-999->2", "Proveedores no Registrados: |10999999999"}, Mensajes)
+        ' A row whose date is not a date is refused, not skipped with the row after it.
+        Limpiar()
+        ConArchivo(Libro("Hoja1", {"Fecha", "Placa", "RUC", "Galones", "Precio", "Vale", "Km"},
+                         {"sin fecha", placa, ruc, "40", "15.1", "V-1", "1"},
+                         {"12/12/2026 08:30", placa, ruc, "40", "15.1", "V-2", "1"}), Sub() f.BtnCargarDatos.PerformClick())
+        Ejecutar(Sub() f.BtnGuardarDatos.PerformClick())
+        Assert.Equal({"Datos incompletos en el registro: |1"}, Mensajes)
         Ejecutar(Sub() f.Button2.PerformClick())
         Assert.False(Leer(Function() f.PnlImporta.Visible))
         Assert.Equal(0, CInt(Escalar("SELECT COUNT(*) FROM Petroleo WHERE pet_bus_id=@p0", bus)))
@@ -898,7 +913,13 @@ Public Class FlotaTests
     Public Sub UnidadesConCargasAntiguasSeSenalanYSeListan()
         Dim unidad As String = Codigo("FV"), placa As String = Codigo("PV")
         Dim bus As Integer = NuevoBus(unidad, placa)
-        NuevaCarga(bus, NuevoProveedor("Grifo " & unidad, "20" & unidad), Date.Today.AddDays(-10).AddHours(6), 10D, 15D)
+        Dim prov As Integer = NuevoProveedor("Grifo " & unidad, "20" & unidad)
+        NuevaCarga(bus, prov, Date.Today.AddDays(-10).AddHours(6), 10D, 15D)
+        ' A unit that also loaded today is up to date and not listed.
+        Dim placaAlDia As String = Codigo("PV")
+        Dim alDia As Integer = NuevoBus(Codigo("FV"), placaAlDia)
+        NuevaCarga(alDia, prov, Date.Today.AddDays(-10).AddHours(6), 10D, 15D)
+        NuevaCarga(alDia, prov, Date.Today.AddHours(6), 10D, 15D)
         Dim f As FrmRegCombustible = AbrirCombustible()
         Assert.Equal("Combustible Incompletos", Leer(Function() f.BtnCombustible.Text))
         Assert.Equal(Drawing.Color.Red, Leer(Function() f.BtnCombustible.BackColor))
@@ -907,6 +928,7 @@ Public Class FlotaTests
         Dim fila As Integer = Leer(Function() FilaDe(f.DgvCombustible, "Placa", placa))
         Assert.Equal("10", Leer(Function() f.DgvCombustible("Dias", fila).Value.ToString()))
         Assert.Equal(Date.Today.AddDays(-10).ToString("dd/MM/yyyy"), Leer(Function() f.DgvCombustible("Fecha", fila).Value.ToString()))
+        Assert.DoesNotContain(placaAlDia, Leer(Function() Columna(f.DgvCombustible, "Placa")))
         Ejecutar(Sub() f.Button3.PerformClick())
         Assert.False(Leer(Function() f.GrpCombustible.Visible))
         Cerrar(f)
