@@ -111,7 +111,7 @@ Partial Public Class frmEmpleados
         Dim idloc As Long = ctrl.buscarCodigo("Select Loc_id from Locales  Where loc_nombre='" & CboLocalasig.Text.Replace("'", "''") & "'")
         Dim foto As Byte()
         Dim memory As New IO.MemoryStream
-        If picFoto.Image Is Nothing Then
+        If picFoto.Image Is Nothing Or picFoto.Image Is picFoto.InitialImage Then
             Dim sinFoto = DBNull.Value
         Else
             ' RawFormat saves the image in its loaded encoding rather than converting it.
@@ -142,9 +142,9 @@ Partial Public Class frmEmpleados
                 .AddWithValue("@NumLicencia", nrolic)
                 .AddWithValue("@puntoslic", puntos)
                 .AddWithValue("@estado", estadoemp)
-                ' foto is assigned only when an image exists, so an empty picture is sent as
-                ' DBNull.
-                If picFoto.Image Is Nothing Then
+                ' foto is assigned only when a photo exists, so an empty picture or the placeholder
+                ' is sent as DBNull.
+                If picFoto.Image Is Nothing Or picFoto.Image Is picFoto.InitialImage Then
                     .AddWithValue("@foto", DBNull.Value)
                 Else
                     .AddWithValue("@foto", foto)
@@ -179,7 +179,7 @@ Partial Public Class frmEmpleados
                 .AddWithValue("@NumLicencia", nrolic)
                 .AddWithValue("@puntoslic", puntos)
                 .AddWithValue("@estado", estadoemp)
-                If picFoto.Image Is Nothing Then
+                If picFoto.Image Is Nothing Or picFoto.Image Is picFoto.InitialImage Then
                     .AddWithValue("@foto", DBNull.Value)
                 Else
                     .AddWithValue("@foto", foto)

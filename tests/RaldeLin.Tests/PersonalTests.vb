@@ -226,6 +226,15 @@ Public Class PersonalTests
         Assert.Equal("15", Leer(Function() Emp.txtpuntoslic.Text))
         Assert.Equal("Operaciones", Leer(Function() Emp.CboLocalasig.Text))
         Assert.Empty(Mensajes)
+        ' Saved without choosing a photo, a new employee keeps none: the placeholder is not stored.
+        Ejecutar(Sub()
+                     Emp.btnnuevo.PerformClick()
+                     Emp.txtapellido.Text = "Mamani Sin Foto"
+                     Emp.txtdnrodoc.Text = "40112234"
+                     Emp.btnguardar1.PerformClick()
+                 End Sub)
+        Assert.Empty(Mensajes)
+        Assert.IsType(Of DBNull)(Escalar("select emp_foto from T_EMPLEADOS where emp_documento='40112234'"))
     End Sub
 
     <Fact>
