@@ -604,37 +604,51 @@ Public Class ComprasConsultaOCTests
         CerrarTodo()
     End Sub
 
+    ''' <summary>A request of the OT's bus waiting in state OC, with a client cost centre; returns ped_id.</summary>
+    Private Function PedidoEnOC(ot As Integer, bus As String, motivo As String) As Integer
+        Dim ped = CInt(Escalar("select isnull(max(ped_id),0)+1 from PedidosTaller"))
+        Ejecutar("exec sppedidostaller_insert @p0, @p1, @p2, @p4, (select bus_id from T_Buses where bus_nro=@p3), 5, 1, 'Sistemas', 'admin', 'Compra', @p5, 'OC'", ped, ot, Now.AddDays(-1), bus, CrearCentroCliente("Cliente " & bus), motivo)
+        Return ped
+    End Function
+
+    ''' <summary>An OC of the request for the amount, with its pending payment due on vence; returns oc_id.</summary>
+    Private Function OCConProvision(ped As Integer, bus As String, prov As Integer, monto As Decimal, vence As Date) As Integer
+        Ejecutar("insert into Compras (oc_ped_id, oc_bus_id, oc_Cc_id, oc_fechasol, oc_prov_id, oc_tipomoneda, oc_forma_id, Oc_dtformapago, oc_monto, oc_estado) select @p0, bus_id, 1, @p1, @p2, 'SOLES', 1, 'Contado', @p4, 'OC' from T_Buses where bus_nro=@p3", ped, Now.AddDays(-1), prov, bus, monto)
+        Dim oc = CInt(Escalar("select max(oc_id) from Compras"))
+        Ejecutar("insert into ProvisionPagos values ((select max(prov_id)+1 from ProvisionPagos), @p0, 0, 'P', @p2, 0, 0, '', @p3, 'SOLES', @p4, 'PENDIENTE', 0, '', 'PENDIENTE', 1, 'Contado', @p1)", Now.Date, oc, prov, vence, monto)
+        Return oc
+    End Function
+
+    ''' <summary>Chooses the request and its OC, presses the button and accepts with the notes.</summary>
+    Private Sub ConNotas(f As FrmConsultaOC, boton As Button, ped As Integer, oc As Integer, notas As String)
+        Ejecutar(Sub()
+                     Elegir(f.DgvPedidos, "ped_id", ped)
+                     Elegir(f.DgvCompras, "oc_id", oc)
+                     boton.PerformClick()
+                     f.TxtNotasAdmin.Text = notas
+                     f.BtnAceptar.PerformClick()
+                 End Sub)
+    End Sub
+
     <Fact>
     Public Sub LaConsolaAutorizaAnulaYRecuperaLaOCDeUnPedido()
         Dim bus = "C" & Nuevo()
         Dim ot = CrearOT(bus)
         Dim art = CrearArticulo("Compresor " & bus)
         Dim prov = CrearProveedor("Aire Bus " & bus)
-        Dim ped = CInt(Escalar("select isnull(max(ped_id),0)+1 from PedidosTaller"))
-        Ejecutar("exec sppedidostaller_insert @p0, @p1, @p2, @p4, (select bus_id from T_Buses where bus_nro=@p3), 5, 1, 'Sistemas', 'admin', 'Compra', 'Compresor', 'OC'", ped, ot, Now.AddDays(-1), bus, CrearCentroCliente("Cliente " & bus))
-        Ejecutar("insert into Compras (oc_ped_id, oc_bus_id, oc_Cc_id, oc_fechasol, oc_prov_id, oc_tipomoneda, oc_forma_id, Oc_dtformapago, oc_monto, oc_estado) select @p0, bus_id, 1, @p1, @p2, 'SOLES', 1, 'Contado', 150.5, 'OC' from T_Buses where bus_nro=@p3", ped, Now.AddDays(-1), prov, bus)
-        Dim oc = CInt(Escalar("select max(oc_id) from Compras"))
+        Dim ped = PedidoEnOC(ot, bus, "Compresor")
+        Dim oc = OCConProvision(ped, bus, prov, 150.5D, Now.Date)
         Ejecutar("insert into DTPEDIDOSTALLER (dtp_ped_id, dtp_art_id, dtp_Precio, dtp_cantsol, dtp_cantcomp, dtp_estado, dtp_oc) values (@p0, @p1, 150.5, 1, 1, 'OC', @p2)", ped, art, oc)
-        Ejecutar("insert into ProvisionPagos values ((select max(prov_id)+1 from ProvisionPagos), @p0, 0, 'P-1', @p2, 0, 0, '', @p0, 'SOLES', 150.5, 'PENDIENTE', 0, '', 'PENDIENTE', 1, 'Contado', @p1)", Now.Date, oc, prov)
         Dim estados = Function() CStr(Escalar("select c.oc_estado + '/' + p.ped_estado + '/' + d.dtp_estado + '/' + v.prov_estado from Compras c, PedidosTaller p, DTPEDIDOSTALLER d, ProvisionPagos v where c.oc_id=@p0 and p.ped_id=c.oc_ped_id and d.dtp_oc=c.oc_id and v.prov_origen_id=c.oc_id", oc))
 
         Lanzar(Sub() Principal.ConsultaDeOCToolStripMenuItem.PerformClick())
         Dim f = Forma(Of FrmConsultaOC)()
-        Dim conNotas = Sub(boton As Button, notas As String)
-                           Ejecutar(Sub()
-                                        Elegir(f.DgvPedidos, "ped_id", ped)
-                                        Elegir(f.DgvCompras, "oc_id", oc)
-                                        boton.PerformClick()
-                                        f.TxtNotasAdmin.Text = notas
-                                        f.BtnAceptar.PerformClick()
-                                    End Sub)
-                       End Sub
         ' Pending list: the request, its OC and lines; authorize with a note.
         Ejecutar(Sub() Elegir(f.DgvPedidos, "ped_id", ped))
         Assert.Equal("OT: " & ot, Leer(Function() f.LblOT.Text))
         Assert.Equal(1, Leer(Function() Filas(f.DgvCompras)))
         Assert.Equal(1, Leer(Function() Filas(f.DgvDetPedidos)))
-        conNotas(f.BtnAutorizar, "Aprobado gerencia")
+        ConNotas(f, f.BtnAutorizar, ped, oc, "Aprobado gerencia")
         Assert.Equal("AUTORIZADO/AUTORIZADO/AUTORIZADO/AUTORIZADO", estados())
         Dim c = Consultar("select oc_locallog, OC_empautoriza_id, oc_fechaautoriza, OC_CORRELATIVO from Compras where oc_id=@p0", oc).Rows(0)
         Assert.Equal("Aprobado gerencia", c(0))
@@ -646,11 +660,11 @@ Public Class ComprasConsultaOCTests
         ' "Autorizadas" lists it; annulled (confirmed) it moves to "Anuladas", where it is recovered.
         Ejecutar(Sub() f.BtnAutorizadas.PerformClick())
         Respuestas.Enqueue(DialogResult.Yes)
-        conNotas(f.BtnAnular, "Proveedor sin stock")
+        ConNotas(f, f.BtnAnular, ped, oc, "Proveedor sin stock")
         Assert.Equal("ANULADO OC/ANULADO OC/ANULADO OC/ANULADO OC", estados())
         Ejecutar(Sub() f.BtnAnuladas.PerformClick())
         Respuestas.Enqueue(DialogResult.Yes)
-        conNotas(f.BtnAnular, "Recuperada")
+        ConNotas(f, f.BtnAnular, ped, oc, "Recuperada")
         Assert.Equal("OC/OC/OC/OC", estados())
     End Sub
 
@@ -660,13 +674,10 @@ Public Class ComprasConsultaOCTests
         Dim ot = CrearOT(bus)
         Dim prov = CrearProveedor("Lubricantes " & bus)
         Ejecutar("insert into Petroleo (pet_fecha, pet_prov_id, pet_tipodoc_id, pet_bus_id, pet_cantidad, pet_precio, pet_us_id, pet_loc_id, pet_cc_id) select @p0, @p1, 1, bus_id, 50, 15, 1, 5, 1 from T_Buses where bus_nro=@p2", Now.AddDays(-10), prov, bus)
-        Dim ped = CInt(Escalar("select isnull(max(ped_id),0)+1 from PedidosTaller"))
-        Ejecutar("exec sppedidostaller_insert @p0, @p1, @p2, @p4, (select bus_id from T_Buses where bus_nro=@p3), 5, 1, 'Sistemas', 'admin', 'Compra', 'Aceites', 'OC'", ped, ot, Now.AddDays(-1), bus, CrearCentroCliente("Cliente " & bus))
+        Dim ped = PedidoEnOC(ot, bus, "Aceites")
         Dim ocs As New List(Of Integer)
         For Each vence In {Now.Date, Now.Date.AddDays(7)}
-            Ejecutar("insert into Compras (oc_ped_id, oc_bus_id, oc_Cc_id, oc_fechasol, oc_prov_id, oc_tipomoneda, oc_forma_id, Oc_dtformapago, oc_monto, oc_estado) select @p0, bus_id, 1, @p1, @p2, 'SOLES', 1, 'Contado', 40, 'OC' from T_Buses where bus_nro=@p3", ped, Now.AddDays(-1), prov, bus)
-            ocs.Add(CInt(Escalar("select max(oc_id) from Compras")))
-            Ejecutar("insert into ProvisionPagos values ((select max(prov_id)+1 from ProvisionPagos), @p0, 0, 'P', @p2, 0, 0, '', @p3, 'SOLES', 40, 'PENDIENTE', 0, '', 'PENDIENTE', 1, 'Contado', @p1)", Now.Date, ocs.Last(), prov, vence)
+            ocs.Add(OCConProvision(ped, bus, prov, 40, vence))
         Next
         Lanzar(Sub() Principal.ConsultaDeOCToolStripMenuItem.PerformClick())
         Dim f = Forma(Of FrmConsultaOC)()
@@ -705,40 +716,28 @@ Public Class ComprasConsultaOCTests
         Dim ot = CrearOT(bus)
         Dim art = CrearArticulo("Zapata " & bus)
         Dim prov = CrearProveedor("Frenos " & bus)
-        Dim ped = CInt(Escalar("select isnull(max(ped_id),0)+1 from PedidosTaller"))
-        Ejecutar("exec sppedidostaller_insert @p0, @p1, @p2, @p4, (select bus_id from T_Buses where bus_nro=@p3), 5, 1, 'Sistemas', 'admin', 'Compra', 'Frenos', 'OC'", ped, ot, Now.AddDays(-1), bus, CrearCentroCliente("Cliente " & bus))
+        Dim ped = PedidoEnOC(ot, bus, "Frenos")
         Dim ocs As New List(Of Integer)
         For Each monto In {800, 700}
-            Ejecutar("insert into Compras (oc_ped_id, oc_bus_id, oc_Cc_id, oc_fechasol, oc_prov_id, oc_tipomoneda, oc_forma_id, Oc_dtformapago, oc_monto, oc_estado) select @p0, bus_id, 1, @p1, @p2, 'SOLES', 1, 'Contado', @p4, 'OC' from T_Buses where bus_nro=@p3", ped, Now.AddDays(-1), prov, bus, monto)
-            ocs.Add(CInt(Escalar("select max(oc_id) from Compras")))
+            ocs.Add(OCConProvision(ped, bus, prov, monto, Now.Date))
             Ejecutar("insert into DTPEDIDOSTALLER (dtp_ped_id, dtp_art_id, dtp_Precio, dtp_cantsol, dtp_cantcomp, dtp_estado, dtp_oc) values (@p0, @p1, @p2, 1, 1, 'OC', @p3)", ped, art, monto, ocs.Last())
-            Ejecutar("insert into ProvisionPagos values ((select max(prov_id)+1 from ProvisionPagos), @p0, 0, 'P', @p2, 0, 0, '', @p0, 'SOLES', @p3, 'PENDIENTE', 0, '', 'PENDIENTE', 1, 'Contado', @p1)", Now.Date, ocs.Last(), prov, monto)
         Next
         Dim estados = Function() Consultar("select c.oc_estado + '/' + d.dtp_estado + '/' + v.prov_estado from Compras c, DTPEDIDOSTALLER d, ProvisionPagos v where c.oc_ped_id=@p0 and d.dtp_oc=c.oc_id and v.prov_origen_id=c.oc_id order by c.oc_id", ped).Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))).ToArray()
         Lanzar(Sub() Principal.ConsultaDeOCToolStripMenuItem.PerformClick())
         Dim f = Forma(Of FrmConsultaOC)()
-        Dim conNotas = Sub(boton As Button, oc As Integer)
-                           Ejecutar(Sub()
-                                        Elegir(f.DgvPedidos, "ped_id", ped)
-                                        Elegir(f.DgvCompras, "oc_id", oc)
-                                        boton.PerformClick()
-                                        f.TxtNotasAdmin.Text = "Frenos"
-                                        f.BtnAceptar.PerformClick()
-                                    End Sub)
-                       End Sub
         ' "Una" authorizes only the chosen OC, with its own number; the request keeps the 1,500.00 of both.
-        conNotas(f.BtnAutorizar, ocs(0))
+        ConNotas(f, f.BtnAutorizar, ped, ocs(0), "Frenos")
         Ejecutar(Sub() f.BtnUna.PerformClick())
         Assert.Equal({"AUTORIZADO/AUTORIZADO/AUTORIZADO", "OC/OC/PENDIENTE"}, estados())
         Assert.Equal(ocs(0), CInt(Escalar("select OC_CORRELATIVO from Compras where oc_id=@p0", ocs(0))))
         Assert.Equal(1500D, CDec(Escalar("select PED_MONTO from PedidosTaller where ped_id=@p0", ped)))
         ' Annulling and recovering the other OC leaves the authorized one, its lines and its payment alone.
         Respuestas.Enqueue(DialogResult.Yes)
-        conNotas(f.BtnAnular, ocs(1))
+        ConNotas(f, f.BtnAnular, ped, ocs(1), "Frenos")
         Assert.Equal({"AUTORIZADO/AUTORIZADO/AUTORIZADO", "ANULADO OC/ANULADO OC/ANULADO OC"}, estados())
         Ejecutar(Sub() f.BtnAnuladas.PerformClick())
         Respuestas.Enqueue(DialogResult.Yes)
-        conNotas(f.BtnAnular, ocs(1))
+        ConNotas(f, f.BtnAnular, ped, ocs(1), "Frenos")
         Assert.Equal({"AUTORIZADO/AUTORIZADO/AUTORIZADO", "OC/OC/OC"}, estados())
     End Sub
 
@@ -746,8 +745,7 @@ Public Class ComprasConsultaOCTests
     Public Sub SoloAlgunasSedesAutorizanOAnulan()
         Dim bus = "D" & Nuevo()
         Dim ot = CrearOT(bus)
-        Dim ped = CInt(Escalar("select isnull(max(ped_id),0)+1 from PedidosTaller"))
-        Ejecutar("exec sppedidostaller_insert @p0, @p1, @p2, @p4, (select bus_id from T_Buses where bus_nro=@p3), 5, 1, 'Sistemas', 'admin', 'Compra', 'Puerta', 'OC'", ped, ot, Now.AddDays(-1), bus, CrearCentroCliente("Cliente " & bus))
+        Dim ped = PedidoEnOC(ot, bus, "Puerta")
         Ejecutar("insert into Compras (oc_ped_id, oc_bus_id, oc_Cc_id, oc_fechasol, oc_prov_id, oc_tipomoneda, oc_forma_id, Oc_dtformapago, oc_monto, oc_estado) select @p0, bus_id, 1, @p1, @p2, 'SOLES', 1, 'Contado', 90, 'OC' from T_Buses where bus_nro=@p3", ped, Now.AddDays(-1), CrearProveedor("Puertas " & bus), bus)
         Dim oc = CInt(Escalar("select max(oc_id) from Compras"))
         Dim emp = CrearEmpleado("Jefe" & bus, "MECANICA", "j" & bus, "Taller-Lima", 5)
